@@ -1,0 +1,70 @@
+Imports it.zenvozo.telsatix
+Imports it.zenvozo.base
+
+Public Class FrmRigDin
+    Sub New()
+        MyBase.New()
+
+        ' Chiamata richiesta da Progettazione Windows.
+        InitializeComponent()
+
+        ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
+        ColForm(Me, My.Resources.dalsanix, modCom.ApplCol)
+
+    End Sub
+    Private s1 As New System.Collections.ObjectModel.Collection(Of Double)
+    Public S1tot As Double
+    Private Sub FrmRigDin_Load(sender As Object, e As EventArgs) Handles Me.Load
+    End Sub
+    ''' <summary>
+    ''' Layers act as springs in series: 1/s' = sum of 1/s'i, skipping zero or negative entries. For
+    ''' example, 20 and 30 MN/m³ give 1/(1/20+1/30) = 12.
+    ''' </summary>
+    Private Sub CalcRigDin()
+        Dim Somma As Double = 0
+        For Each xc As Double In s1
+            If xc > 0 Then Somma = Somma + 1 / xc
+        Next
+        ' With no positive entry, S1tot keeps its previous value.
+        If Somma > 0 Then
+            S1tot = 1 / Somma
+        End If
+    End Sub
+
+    Private Sub GrdRigDin_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles GrdRigDin.CellContentClick
+
+    End Sub
+
+    ''' <summary>
+    ''' s1 holds one value per grid row, at the same index, so s1(e.RowIndex) matches the edited
+    ''' row.
+    ''' </summary>
+    Private Sub GrdRigDin_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles GrdRigDin.RowsAdded
+        Dim w As Double = 0
+        s1.Add(w)
+    End Sub
+
+    Private Sub GrdRigDin_RowsRemoved(sender As Object, e As DataGridViewRowsRemovedEventArgs) Handles GrdRigDin.RowsRemoved
+        s1.RemoveAt(e.RowIndex)
+    End Sub
+
+    Private Sub GrdRigDin_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles GrdRigDin.CellEndEdit
+        With GrdRigDin.Rows(e.RowIndex).Cells(0)
+            ValCella(.Value, 0, -1, 0)
+        End With
+        s1(e.RowIndex) = Val(VirgPunto(GrdRigDin.Rows(e.RowIndex).Cells(0).Value.ToString))
+        CalcRigDin()
+        LblRigDin.Text = S1tot.ToString("0.0")
+    End Sub
+
+
+    Private Sub BtnAnnulla_Click(sender As Object, e As EventArgs) Handles BtnAnnulla.Click
+        ' Zero tells the caller the dialog was cancelled.
+        S1tot = 0
+        Me.Hide()
+    End Sub
+
+    Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles BtnOK.Click
+        Me.Hide()
+    End Sub
+End Class

@@ -1,0 +1,158 @@
+Imports System.Drawing.Imaging
+Imports it.zenvozo.base
+Imports it.zenvozo.telsatix
+
+Module modGraf
+    ''' <summary>
+    ''' Clears the chart and draws the grid. The plot starts bl from the left and leaves bh at the
+    ''' bottom for the frequency labels.
+    ''' </summary>
+    Sub InitGrafAss(ByRef g As Graphics, L As Integer, H As Integer, bl As Integer, bh As Integer, valMax As Double)
+
+        Dim Font As Font = New Font(FrmMainEcho.Font, FontStyle.Regular)
+        g.FillRectangle(Brushes.White, 0, 0, L, H)
+        g.DrawRectangle(Pens.Black, bl, 0, L - bl - 1, H - bh)
+        Dim x As Single = bl
+        Dim y1 As Single = L
+        Dim y As Single = 0
+        Dim y0 As Single = H - bh
+        Dim dx As Single = (L - bl) / 7
+        ' Seven columns give lines at six octave bands; six rows put the top edge at 1.2 times
+        ' valMax.
+        Dim dy As Single = (H - bh) / 6
+        'Scale verticale
+        Dim step1 As String
+        ' The label on line i is (6 - i)/6 of 1.2*valMax. For example, valMax 2 gives 2.0, 1.6,
+        ' 1.2, 0.8 and 0.4 s. Below 1, two decimals are kept.
+        For i = 1 To 5
+            If valMax < 1 Then
+                step1 = ((6 - i) * valMax * 1.2 / 6).ToString("0.00") & "s"
+            Else
+                step1 = ((6 - i) * valMax * 1.2 / 6).ToString("0.0") & "s"
+            End If
+            y = y + dy
+            g.DrawLine(Pens.Blue, x, y, y1, y)
+            g.DrawString(step1, Font, Brushes.Black, 0, y - Font.Height / 2)
+        Next
+
+        'Scale orizontale
+        y = 0
+        Dim s As Integer = 125
+        step1 = s & "Hz"
+
+        For i = 1 To 6
+            x = x + dx
+            g.DrawLine(Pens.Blue, x, y, x, y0)
+            g.DrawString(step1, Font, Brushes.Black, x - 10, H - Font.Height)
+            s = s * 2
+            ' After 500 the value restarts at 1 and is printed in kHz: 125, 250, 500 Hz, then 1,
+            ' 2, 4 kHz.
+            If s = 1000 Then s = 1
+            If s < 10 Then
+                step1 = s & "kHz"
+            Else
+                step1 = s & "Hz"
+            End If
+        Next
+    End Sub
+    ''' <summary>
+    ''' Returns True when an image was shown or saved.
+    ''' </summary>
+    Public Function MostraImg(elem As ClsParete, ByRef pic As PictureBox, Optional ByRef sFile As String = "") As Boolean
+        Dim bRet As Boolean = False
+        If elem.Cat Like "*U" Or elem.Cat Like "*A" Then
+            If elem.file <> "" Then
+                'immagine prodotto definito WELTAVAN
+
+                Try
+                    ' A missing or unreadable file is swallowed and leaves the result False.
+                    Dim img = Image.FromFile(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Software ZENVOZO\WELTAVAN 7\" & elem.azienda & "\" & elem.file & ".png")
+                    If pic IsNot Nothing Then
+                        pic.Image = img
+                        bRet = True
+
+                    End If
+                    If sFile <> "" Then
+                        img.Save(sFile)
+                        bRet = True
+                    End If
+                Catch
+
+                End Try
+            Else
+                If elem.materiali.Count > 0 Then 'prodotto generico
+                    If pic Is Nothing Then
+
+                        Dim pict As PictureBox = Nothing
+                        GrafTelsatix(pict, elem, 10, 20, 10, 20, 1, sFile, 200, 200, 100)
+                    Else
+                        GrafTelsatix(pic, elem, 10, 20, 10, 20, 1, sFile, pic.Width, pic.Height, 100)
+                    End If
+                    bRet = True
+                Else
+                    If pic IsNot Nothing Then
+                        pic.Image = Nothing
+
+                    End If
+                    bRet = False
+                End If
+            End If
+        Else
+            If elem.file <> "" Then
+                If pic IsNot Nothing Then
+
+                    pic.Image = My.Resources.ResourceManager.GetObject(elem.file)
+                    bRet = True
+                End If
+                If sFile <> "" Then
+                    CType(My.Resources.ResourceManager.GetObject(elem.file), Image).Save(sFile)
+                    ' sFile is ByRef, so the caller gets the path of the reduced copy, not the
+                    ' file just saved.
+                    sFile = RidImg(sFile, 5, 0)
+
+                    bRet = True
+                End If
+
+            End If
+
+        End If
+
+        Return bRet
+
+    End Function
+    ''' <summary>
+    ''' w and maxH are in centimetres at 72 dpi, and a maxH of 0 means no height limit. Returns
+    ''' Nothing if fImg cannot be loaded.
+    ''' </summary>
+    Public Function RidImg(fImg As String, w As Double, maxH As Double) As String
+
+        ' Now.ToBinary gives each call its own temp file name.
+        Dim myImg As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\fImg" & Now.ToBinary & "Rid.png"
+
+        Dim ImgOr As Image
+        Try
+            ImgOr = Image.FromFile(fImg)
+        Catch ex As Exception
+            Return Nothing
+        End Try
+        Dim H As Double = w * ImgOr.Height / ImgOr.Width
+        If maxH > 0 Then
+            If H > maxH Then
+                H = maxH
+
+            End If
+
+        End If
+        ' For example, w 5 on a 400x200 image gives H 2.5 cm, which is 142 by 71 pixels.
+        Dim W1 As Integer = w * 72 / 2.54
+        Dim H1 As Integer = H * 72 / 2.54
+        Dim ImgResized As New Bitmap(W1, H1)
+        ImgResized.SetResolution(72, 72)
+        Dim g As Graphics = Graphics.FromImage(ImgResized)
+        g.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
+        g.DrawImage(ImgOr, 0, 0, W1, H1)
+        ImgResized.Save(myImg, ImageFormat.Png)
+        Return myImg
+
+    End Function
+End Module
