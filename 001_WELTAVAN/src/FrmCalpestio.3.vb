@@ -654,13 +654,13 @@ Partial Public Class FrmCalpestio
         With GrdKij
             'La riga del carico normalizzato 500
             If calp.Tipo = 1 Then
-                .Rows(0).Cells(1).Value = calp.Kij(2, coeff.C).ToString("0.00")
-                .Rows(0).Cells(2).Value = calp.lKij(2, coeff.C).ToString("0.00")
-                .Rows(1).Cells(1).Value = calp.Kij(2, coeff.Csottr).ToString("0.00")
-                .Rows(1).Cells(2).Value = calp.lKij(2, coeff.Csottr).ToString("0.00")
+                .Rows(0).Cells(1).Value = calp(2, coeff.C).ToString("0.00")
+                .Rows(0).Cells(2).Value = calp.Kij(2, coeff.C).ToString("0.00")
+                .Rows(1).Cells(1).Value = calp(2, coeff.Csottr).ToString("0.00")
+                .Rows(1).Cells(2).Value = calp.Kij(2, coeff.Csottr).ToString("0.00")
             Else
-                .Rows(Index - 1).Cells(1).Value = calp.Kij(Index, coeff.carValFm).ToString("0.00")
-                .Rows(Index - 1).Cells(2).Value = calp.lKij(Index, coeff.carValFm).ToString("0.00")
+                .Rows(Index - 1).Cells(1).Value = calp(Index, coeff.carValFm).ToString("0.00")
+                .Rows(Index - 1).Cells(2).Value = calp.Kij(Index, coeff.carValFm).ToString("0.00")
             End If
 
         End With

@@ -953,8 +953,8 @@ Public Class FrmRTFrep
         titolo = saveFileDlg.FileName
         If titolo = "" Then Exit Sub
 
-        ' False selects non-Unicode text encoding, and fonts are embedded with the default policy.
-        Dim pdfren As New PdfDocumentRenderer(False, PdfFontEmbedding.Default)
+        ' Text is always Unicode, and the fonts used are embedded as subsets.
+        Dim pdfren As New PdfDocumentRenderer()
         pdfren.Document = view.Document
         pdfren.RenderDocument()
         pdfren.PdfDocument.Save(titolo)

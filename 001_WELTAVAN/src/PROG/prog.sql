@@ -1,0 +1,3 @@
+-- Empty project (PROG\prog.eg), copied and filled by modIO.Salva.
+CREATE TABLE UI (descr TEXT, tipoCalc INTEGER DEFAULT 0, destUso INTEGER DEFAULT 0, bFiducia INTEGER DEFAULT 0, bClass INTEGER DEFAULT 0);
+CREATE TABLE impianti (ID INTEGER DEFAULT 0, tipo INTEGER DEFAULT 0, descr TEXT, Mui INTEGER DEFAULT 0, Li DOUBLE DEFAULT 0);

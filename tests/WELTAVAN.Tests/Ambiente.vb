@@ -1,0 +1,47 @@
+Imports System.IO
+Imports System.Reflection
+Imports it.zenvozo.base
+Imports it.zenvozo.telsatix
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Shared setup of the tests: a first start of a new user (test.runsettings gives the test host
+''' its own HOME) and a closer for the message boxes the program shows.
+''' </summary>
+Public Module Ambiente
+
+    ''' <summary>Empties the user's folder and opens the databases as the start does; returns HOME.</summary>
+    Public Function NuovoUtente() As String
+        Dim home As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments
+        If ZenvozoIO.connUte IsNot Nothing Then ZenvozoIO.connUte.Close()
+        If Directory.Exists(Path.Combine(home, "TelsatixGroup")) Then Directory.Delete(Path.Combine(home, "TelsatixGroup"), True)
+        Database.ImpostaTelsatixDB()
+        Return home
+    End Function
+
+    ''' <summary>
+    ''' Runs azione while a timer closes every message box it opens; returns their texts.
+    ''' </summary>
+    Public Function ConMessaggi(ByVal azione As Action) As List(Of String)
+        Dim testi As New List(Of String)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If f.GetType.Name.Contains("MessageBox") Then
+                                       testi.Add(String.Join(" ", f.GetType.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
+                                                 Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) c.GetValue(f))))
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            azione()
+        Finally
+            t.Stop()
+        End Try
+        Return testi
+    End Function
+
+End Module
