@@ -6,8 +6,8 @@ Imports it.zenvozo.telsatix
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Shared setup of the tests: a first start of a new user (test.runsettings gives the test host
-''' its own HOME) and a closer for the message boxes the program shows.
+''' Shared setup of the tests: a first start of a new user (the test host gets a HOME of its own,
+''' in obj) and a closer for the message boxes the program shows.
 ''' </summary>
 Public Module Ambiente
 
