@@ -1,13 +1,11 @@
 ''' <summary>Kind of value a grid cell holds, for ZenvozoForm.ValCella.</summary>
 Public Enum VALUTA As Integer
     NONINTERO = 0
-    INTERO = 1
 End Enum
 
 ''' <summary>Kind of value a grid cell holds, for ZenvozoForm.ValCella.</summary>
 Public Enum enTipoCella As Integer
     ct_Numero = 0
-    ct_Intero = 1
 End Enum
 
 ''' <summary>
