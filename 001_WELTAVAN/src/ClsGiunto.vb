@@ -9,7 +9,7 @@ Public Class ClsGiunto
     Private mTipo As Integer
     Private mlungh As Double
     ''' <summary>
-    ''' Four slots, indices 0 to 3, filled in trasm order by the Tipo setter.
+    ''' Slot j holds path j (1 to 3, ENUMKij), filled in trasm order by the Tipo setter.
     ''' </summary>
     Private mTrasm(3) As StrTrasm
     Private mS1 As Double
@@ -109,12 +109,12 @@ Public Class ClsGiunto
                     mDescr = "UNI TR 11175 - Collegamento a T tra elementi leggeri (Caso B)"
             End Select
             ' Needs ZenvozoIO.conn open. ORDER BY trasm makes slot i the i-th path in trasm
-            ' order, which is what the Trasm indexer returns.
+            ' order, which is what the Trasm indexer returns to CalcKij (paths 1 to 3).
             Dim cmd As New SQLite.SQLiteCommand("SELECT * FROM giunti " +
                                                        "WHERE giunto=" & mTipo & " ORDER BY trasm", ZenvozoIO.conn)
             Dim reader As SQLite.SQLiteDataReader = cmd.ExecuteReader()
-            Dim i As Integer = 0
-            ' Each row fills the next slot, starting from slot 0.
+            Dim i As Integer = 1
+            ' Each row fills the next slot, starting from slot 1.
             While reader.Read()
                 mTrasm(i).c0 = reader("c0")
                 mTrasm(i).c1 = reader("c1")
@@ -142,7 +142,7 @@ Public Class ClsGiunto
         Public nrDeltaL As Byte
     End Structure
     ''' <summary>
-    ''' Index runs 0 to 3, in the order of the trasm column.
+    ''' Index runs 1 to 3, in the order of the trasm column.
     ''' </summary>
     Default Public ReadOnly Property Trasm(Index As Integer) As StrTrasm
         Get

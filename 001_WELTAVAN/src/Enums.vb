@@ -24,9 +24,9 @@ Public Enum enTipoGiunto As Integer
     tgCLT_Leg = 10
 End Enum
 
-''' <summary>Paths of a junction of ClsCalpestio: C and Csottr for the floor of Tipo 1, carValFm for Tipo 0.</summary>
+''' <summary>Paths of a junction of ClsCalpestio: C (row S-1, to par(0)) and Csottr (row S-2, to par(6)) for the floor of Tipo 1, carValFm for Tipo 0.</summary>
 Public Enum coeff As Integer
-    C = 1
-    Csottr = 2
+    C = 2
+    Csottr = 1
     carValFm = 3
 End Enum

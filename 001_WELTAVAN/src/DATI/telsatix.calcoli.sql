@@ -1,0 +1,92 @@
+-- Catalogue tables of the façade, partition and impact-noise calculations (issue 6).
+-- DeltaLfs: façade shape level difference in dB (EN 12354-3 Annex C, fig. C.1), read by
+-- ClsFacciata: tipo = shape (frmFormaFacc list position 0-9), h = line-of-sight height (0: <1.5 m,
+-- 1: 1.5-2.5 m, 2: >2.5 m), a0..a2 = ceiling absorption alpha_w (<=0.3, 0.6, >=0.9); cells the
+-- standard leaves without a value (n.a.) hold 0.
+CREATE TABLE DeltaLfs (ID INTEGER PRIMARY KEY, tipo INTEGER, h INTEGER, a0 INTEGER, a1 INTEGER, a2 INTEGER);
+INSERT INTO DeltaLfs (tipo, h, a0, a1, a2) VALUES
+(0,0,0,0,0),
+(0,1,0,0,0),
+(0,2,0,0,0),
+(1,0,0,0,0),
+(1,1,-1,-1,0),
+(1,2,0,0,1),
+(2,0,0,0,0),
+(2,1,-1,0,0),
+(2,2,0,1,2),
+(3,0,0,0,0),
+(3,1,0,0,1),
+(3,2,1,2,3),
+(4,0,0,0,0),
+(4,1,1,1,2),
+(4,2,2,3,4),
+(5,0,0,0,0),
+(5,1,0,0,1),
+(5,2,1,1,2),
+(6,0,0,0,1),
+(6,1,1,1,2),
+(6,2,2,2,3),
+(7,0,1,1,2),
+(7,1,2,2,3),
+(7,2,3,4,5),
+(8,0,1,1,1),
+(8,1,2,2,2),
+(8,2,3,3,4),
+(9,0,2,2,2),
+(9,1,3,3,3),
+(9,2,4,4,5);
+-- giunti: vibration reduction index Kij of the junctions of ClsGiunto (EN 12354-1 Annex E),
+-- Kij = c0 + c1*M + c2*M^2 + cAbs*|M| + nrDeltaL*DeltaL, kept between min and max (-100/100: no
+-- limit). trasm is the path (1: i-(i+4) flanking-flanking, 2: i-S, 3: S-(i+4)); tipoM picks the
+-- mass ratio of M as in ClsDivisorio.CalcKij (0: S/i, 1: (i+4)/S, 2: i/S, 3: (i+4)/i).
+-- Rigid cross and T (case A: the separating element abuts the continuous flanking element; case B:
+-- the separating element is continuous and meets the flanking element at right angle on the
+-- receiving side), with flexible interlayers (+DeltaL for each interlayer crossed), light walls
+-- (lightweight double-leaf walls with homogeneous elements), corner and change of thickness.
+CREATE TABLE giunti (giunto INTEGER, trasm INTEGER, c0 DOUBLE, c1 DOUBLE, c2 DOUBLE, cAbs DOUBLE, max DOUBLE, min DOUBLE, tipoM INTEGER, bMassaMedia INTEGER, nrDeltaL INTEGER);
+INSERT INTO giunti (giunto, trasm, c0, c1, c2, cAbs, max, min, tipoM, bMassaMedia, nrDeltaL) VALUES
+(1,1,8.7,17.1,5.7,0,100,-100,0,0,0),
+(1,2,8.7,0,5.7,0,100,-100,0,0,0),
+(1,3,8.7,0,5.7,0,100,-100,1,0,0),
+(2,1,5.7,14.1,5.7,0,100,-100,0,0,0),
+(2,2,5.7,0,5.7,0,100,-100,0,0,0),
+(2,3,5.7,0,5.7,0,100,-100,1,0,0),
+(3,1,5.7,0,5.7,0,100,-100,3,0,0),
+(3,2,5.7,14.1,5.7,0,100,-100,3,0,0),
+(3,3,5.7,0,5.7,0,100,-100,1,0,0),
+(4,1,3.7,14.1,5.7,0,100,-4,0,0,0),
+(4,2,5.7,0,5.7,0,100,-100,0,0,1),
+(4,3,5.7,0,5.7,0,100,-100,1,0,1),
+(5,1,5.7,14.1,5.7,0,100,-100,0,0,2),
+(5,2,5.7,0,5.7,0,100,-100,0,0,1),
+(5,3,5.7,0,5.7,0,100,-100,1,0,1),
+(6,1,5.7,14.1,5.7,0,100,-100,0,0,2),
+(6,2,5.7,0,5.7,0,100,-100,0,0,1),
+(6,3,5.7,0,5.7,0,100,-100,1,0,1),
+(7,1,5.7,14.1,5.7,0,100,-100,0,0,0),
+(7,2,5.7,0,5.7,0,100,-100,0,0,1),
+(7,3,5.7,0,5.7,0,100,-100,1,0,1),
+(8,1,5.7,0,5.7,0,100,-100,3,0,1),
+(8,2,5.7,14.1,5.7,0,100,-100,3,0,1),
+(8,3,5.7,0,5.7,0,100,-100,1,0,0),
+(9,1,5.7,0,5.7,0,100,-100,3,0,1),
+(9,2,5.7,14.1,5.7,0,100,-100,3,0,0),
+(9,3,5.7,0,5.7,0,100,-100,1,0,1),
+(10,1,10,20,0,0,100,-100,0,0,0),
+(10,2,10,0,0,10,100,-100,0,0,0),
+(10,3,10,0,0,10,100,-100,1,0,0),
+(11,1,3,-14.2,32.2,0,100,-100,0,0,0),
+(11,2,10,0,0,10,100,-100,0,0,0),
+(11,3,10,0,0,10,100,-100,1,0,0),
+(12,1,10,20,0,0,100,-100,0,0,0),
+(12,2,10,0,0,10,100,-100,0,0,0),
+(12,3,10,0,0,10,100,-100,1,0,0),
+(13,1,3,-14.2,32.2,0,100,-100,0,0,0),
+(13,2,10,0,0,10,100,-100,0,0,0),
+(13,3,10,0,0,10,100,-100,1,0,0),
+(14,1,-3,0,0,15,100,-2,0,0,0),
+(14,2,-3,0,0,15,100,-2,0,0,0),
+(14,3,-3,0,0,15,100,-2,1,0,0),
+(15,1,-5,0,5,0,100,-100,0,0,0),
+(15,2,-5,0,5,0,100,-100,0,0,0),
+(15,3,-5,0,5,0,100,-100,1,0,0);

@@ -1,0 +1,161 @@
+Imports it.zenvozo.base
+Imports WELTAVAN
+
+''' <summary>
+''' Jobs 5, 6 and 7: façade D2m,nT,w, partition R'w / DnT,w and impact noise L'nw, through the
+''' classes as FrmFacciata, FrmDivInt and FrmCalpestio join them. Expected values are hand
+''' computations of the formulas of ClsFacciata, ClsDivisorio and ClsCalpestio with the catalogue
+''' rows of DATI/telsatix.calcoli.sql.
+''' </summary>
+Public Class CalcoliTest
+
+    Private Shared Function Elemento(cat As String, area As Double, rw As Double, Optional massa As Double = 0) As ClsParete
+        Dim par As New ClsParete(Nothing) With {.cat = cat, .MassaSup = massa}
+        par.Area(0) = area
+        par.acu.Rw = rw
+        Return par
+    End Function
+
+    ''' <summary>
+    ''' Wall 12 m² Rw 55 and window 3 m² Rw 40: Rw = -10 lg((12·10^-5.5 + 3·10^-4) / 15) = 46.47;
+    ''' shape 3 (gallery), h > 2.5 m, alpha 0.6 gives DeltaLfs 2; V 60 m³ adds 10 lg(60/45) = 1.25,
+    ''' so D2m,nT,w = 49.72. For schools (limit 48) and a further window of 2 m², RwMinFin = 40.85;
+    ''' the window of Rw 41 that FrmFacciata inserts brings the index to 48.05.
+    ''' </summary>
+    <Fact>
+    Public Sub Facciata_DueElementiEFinestra_D2mnTwERwMinimoFinestra()
+        NuovoUtente()
+        Dim facc As New ClsFacciata
+        facc.elementi.Add(Elemento("TPU", 12, 55))
+        facc.elementi.Add(Elemento("SU", 3, 40))
+        facc.Vol = 60
+        facc.CorrK = 0
+        facc.IndForma = 3
+        facc.IndH = 2
+        facc.IndAlpha = 1
+        facc.CalcIndice()
+        Assert.Equal(2, facc.DeltaLfs)
+        Assert.Equal(15, facc.Area)
+        Assert.Equal(46.47, facc.Rw, 2)
+        Assert.Equal(49.72, facc.Indice, 2)
+        facc.DestUso = 5
+        facc.AreaF = 2
+        Assert.Equal(40.85, facc.RwMinFin, 2)
+        facc.elementi.Add(Elemento("SU", 2, Int(facc.RwMinFin) + 1))
+        facc.CalcIndice()
+        Assert.Equal(48.05, facc.Indice, 2)
+        Assert.True(facc.Indice >= facc.IndiceRif)
+    End Sub
+
+    ''' <summary>
+    ''' Separating wall 200 kg/m², Rw 50, 10 m²; eight flanking walls 300 kg/m², Rw 53; junctions 1
+    ''' and 3 rigid T (case A) 2.5 m long, 2 and 4 rigid cross 4 m. M = lg(200/300) = -0.176: T gives
+    ''' Kij 3.39 / 5.88 / 5.88, cross 5.87 / 8.88 / 8.88; Rij = mean Rw + Kij + 10 lg(S/l), e.g.
+    ''' 53 + 3.39 + 6.02 = 62.41. The energy sum gives R'w 48.10 and, with V 45 m³, DnT,w 49.86.
+    ''' </summary>
+    <Fact>
+    Public Sub Divisorio_QuattroPareteLateraliEGiunti_RwEDnTw()
+        NuovoUtente()
+        Dim div As ClsDivisorio = Divisorio()
+        div.CalcIndice()
+        Assert.Equal(3.39, div.Kij(1, ENUMKij.Kij), 2)
+        Assert.Equal(5.88, div.Kij(1, ENUMKij.Kji), 2)
+        Assert.Equal(8.88, div.Kij(2, ENUMKij.Kjj), 2)
+        Assert.Equal(-0.176, div(1, ENUMKij.Kij), 3)
+        Assert.Equal(62.41, div.Rij(1, 1), 2)
+        Assert.Equal(64.36, div.Rij(2, 3), 2)
+        Assert.Equal(48.1, div.Rw, 2)
+        div.Vol = 45
+        Assert.Equal(49.86, div.DnTw, 2)
+    End Sub
+
+    Private Shared Function Divisorio() As ClsDivisorio
+        Dim div As New ClsDivisorio(2)
+        div.par(0) = Elemento("TPU", 10, 50, 200)
+        For i As Integer = 1 To 8
+            div.par(i) = Elemento("TPU", 0, 53, 300)
+        Next
+        For i As Integer = 1 To 4
+            div.giunto(i).Lungh = If(i Mod 2 = 1, 2.5, 4)
+            div.giunto(i).Tipo = If(i Mod 2 = 1, 2, 1)
+        Next
+        Return div
+    End Function
+
+    ''' <summary>
+    ''' Linings of 4 dB on the source face and 8 dB on the receiving face of the separating wall:
+    ''' the direct path gets 8 + 4/2 = 10 dB, the paths into the wall (i-S) 8 dB and those out of it
+    ''' (S-(i+4)) 4 dB, so R'w goes from 48.10 to 53.87.
+    ''' </summary>
+    <Fact>
+    Public Sub Divisorio_RivestimentiSuiDueLati_SiSommanoPerPercorso()
+        NuovoUtente()
+        Dim div As ClsDivisorio = Divisorio()
+        div.strAdd(0).acu.DeltaRw = 4
+        div.strAdd(9).acu.DeltaRw = 8
+        div.CalcIndice()
+        Assert.Equal(60, div.Rij(0, 0), 2)
+        Assert.Equal(63.4 + 8, div.Rij(1, 2), 1)
+        Assert.Equal(63.4 + 4, div.Rij(1, 3), 1)
+        Assert.Equal(53.87, div.Rw, 2)
+    End Sub
+
+    ''' <summary>
+    ''' Floor 400 kg/m², 20 m², Ln,w 78, Rw 55 with a floating screed of DeltaLw 25 (handed back by
+    ''' FrmDeltaLw as a clone of its ClsAcu); four walls below, 250 kg/m², Rw 50, on rigid cross
+    ''' junctions 4 and 5 m long. Kij = 8.7 + 5.7·lg(250/400)² = 8.94, Lij = 53 + 2.5 - 8.94 -
+    ''' 10 lg(20/l) = 39.57 / 40.54; with the direct 53 dB, L'nw = 53.81.
+    ''' </summary>
+    <Fact>
+    Public Sub Calpestio_SolaioConMassettoGalleggiante_Lnw()
+        NuovoUtente()
+        Dim calp As New ClsCalpestio(0)
+        calp.par(0) = Elemento("TSL", 20, 55, 400)
+        calp.par(0).acu.Lnw = 78
+        Dim massetto As New ClsAcu With {.DeltaLw = 25}
+        calp.strAdd(0).acu = massetto.Clone
+        For i As Integer = 1 To 4
+            calp.par(i + 4) = Elemento("TPU", 0, 50, 250)
+            calp.giunto(i).Lungh = If(i Mod 2 = 1, 4, 5)
+            calp.giunto(i).Tipo = 1
+        Next
+        calp.DestUso = 1
+        calp.CalcIndice()
+        Assert.Equal(53, calp.Lij(0, 0), 2)
+        Assert.Equal(8.94, calp.Kij(1, coeff.carValFm), 2)
+        Assert.Equal(39.57, calp.Lij(1, 3), 2)
+        Assert.Equal(40.54, calp.Lij(2, 3), 2)
+        Assert.Equal(53.81, calp.Indice, 2)
+        Assert.True(calp.Indice < calp.IndiceRif)
+    End Sub
+
+    ''' <summary>DPCM 5-12-97, table B: uses 1-5 are residences, hotels, offices, hospitals, schools.</summary>
+    <Theory>
+    <InlineData(1, 40, 50, 63)>
+    <InlineData(2, 40, 50, 63)>
+    <InlineData(3, 42, 50, 55)>
+    <InlineData(4, 45, 55, 58)>
+    <InlineData(5, 48, 50, 58)>
+    Public Sub DestinazioneDUso_LimitiDelDpcm(destUso As Integer, d2m As Double, rw As Double, lnw As Double)
+        Assert.Equal(d2m, New ClsFacciata With {.DestUso = CByte(destUso)}.IndiceRif)
+        Assert.Equal(rw, New ClsDivisorio(2) With {.DestUso = CByte(destUso)}.IndiceRif)
+        Assert.Equal(lnw, New ClsCalpestio(0) With {.DestUso = CByte(destUso)}.IndiceRif)
+    End Sub
+
+    ''' <summary>Without the area of the partition or of the floor the calculation stops with no result.</summary>
+    <Fact>
+    Public Sub AreaMancante_FermaIlCalcolo()
+        NuovoUtente()
+        Dim div As ClsDivisorio = Divisorio()
+        div.par(0).Area(0) = 0
+        div.CalcIndice()
+        Assert.Equal(0, div.Rw)
+        Assert.Equal(0, div.Rij(1, 1))
+        Dim calp As New ClsCalpestio(0)
+        calp.par(0) = Elemento("TSL", 0, 55, 400)
+        calp.par(0).acu.Lnw = 78
+        calp.CalcIndice()
+        Assert.Equal(0, calp.Indice)
+    End Sub
+
+End Class
