@@ -15,6 +15,11 @@ Public Class FrmRTFrep
     ''' </summary>
     Private pagTot As Integer
 
+    ''' <summary>PDFsharp 6 lays text out only with a font resolver: set once, before any report.</summary>
+    Shared Sub New()
+        PdfSharp.Fonts.GlobalFontSettings.FontResolver = New PdfSharp.Snippets.Font.FailsafeFontResolver
+    End Sub
+
     Public Sub New()
         InitializeComponent()
 
@@ -702,7 +707,7 @@ Public Class FrmRTFrep
         ' The image file name is built only from nrCalc and nrImg, so two pictures stay distinct
         ' only while that pair differs. Callers number calculations, elements and additional
         ' layers so the pairs do not repeat within one document.
-        percorso = My.Computer.FileSystem.SpecialDirectories.Temp & "\WELTAVAN 7\graf" & nrCalc & "-" & nrImg & ".png"
+        percorso = System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "WELTAVAN 7", "graf" & nrCalc & "-" & nrImg & ".png")
         Dim bImg As Boolean = MostraImg(parete, Nothing, percorso)
         ' The document keeps the path and reads the file when it is rendered. The file must
         ' therefore still be in place, unchanged, for preview, export and print.
@@ -865,6 +870,11 @@ Public Class FrmRTFrep
         tabh.Borders.Color = Color.FromCmyk(100, 36.9, 0, 23.5)
 
         For Each sec As Section In doc.Sections
+            ' MigraDoc 6 keeps DefaultPageSetup unchanged: each section gets a copy with the margins.
+            ' The 4 cm top margin is where the header table with the logo is placed.
+            sec.PageSetup = doc.DefaultPageSetup.Clone
+            sec.PageSetup.LeftMargin = "2cm"
+            sec.PageSetup.TopMargin = "4cm"
             ' With separate odd and even headers and footers, Primary is used on odd pages and
             ' EvenPage on even pages, so both slots are filled.
             sec.PageSetup.OddAndEvenPagesHeaderFooter = True
@@ -886,10 +896,6 @@ Public Class FrmRTFrep
     ''' Arial, 10 pt, black.
     ''' </summary>
     Private Sub DefinisciStili(ByVal doc As Document)
-        doc.DefaultPageSetup.LeftMargin = "2cm"
-        ' The 4 cm top margin is where the header table with the logo is placed.
-        doc.DefaultPageSetup.TopMargin = "4cm"
-
         Dim stile As Style = doc.Styles("Normal")
         stile.Font.Name = "Arial"
         stile.Font.Size = 10
@@ -1293,8 +1299,8 @@ Public Class FrmRTFrep
 
         ' Grafico writes the chart at 300 × 200 to a file named from nrCalc. A later call with the
         ' same nrCalc overwrites that file.
-        ass.Grafico(Nothing, My.Computer.FileSystem.SpecialDirectories.Temp & "\ass" & nrCalc & ".jpg", 300, 200)
-        riga(0).AddImage(My.Computer.FileSystem.SpecialDirectories.Temp & "\ass" & nrCalc & ".jpg")
+        ass.Grafico(Nothing, System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "ass" & nrCalc & ".jpg"), 300, 200)
+        riga(0).AddImage(System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "ass" & nrCalc & ".jpg"))
         riga = tabella.Rows(1)
         riga.Height = "1.0cm"
         riga(1).VerticalAlignment = VerticalAlignment.Center
