@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Text.RegularExpressions
 Imports MigraDoc.Rendering
 Imports MigraDoc.RtfRendering
 Imports WELTAVAN
@@ -25,22 +26,53 @@ Public Class RelazioniTest
         Return {testo, File.ReadAllText(rtf)}
     End Function
 
-    <Fact>
-    Public Sub CreaDocCamp_RelazioneDelCampione()
-        NuovoUtente()
+    ''' <summary>A field-test sample of Ch measures from 50 dB up, as FrmCampione fills it.</summary>
+    Private Shared Function Campione(ByVal ch As Integer) As ClsCampione
         Prog = New ClsUnitaImm(2)
         Dim camp As New ClsCampione(0)
         camp.descr = "Pareti del vano scala"
-        camp.Mh = 4
-        camp.Ch = 2
-        camp.X(1) = 51.5
-        camp.X(2) = 53
-        Forms.FrmRTFrep.CreaDocCamp(camp)
+        camp.Mh = ch
+        camp.Ch = ch
+        For i As Integer = 1 To ch
+            camp.X(i) = 50 + i / 2
+        Next
+        Return camp
+    End Function
+
+    <Fact>
+    Public Sub CreaDocCamp_RelazioneDelCampione()
+        NuovoUtente()
+        Forms.FrmRTFrep.CreaDocCamp(Campione(2))
         Dim t As String() = Esporta(Forms.FrmRTFrep)
-        File.WriteAllText("/tmp/i7/camp.txt", t(0))
-        File.WriteAllText("/tmp/i7/camp.rtf", t(1))
-        Assert.Contains("Pareti del vano scala", t(0))
         Assert.Equal(1, Forms.FrmRTFrep.view.PageCount)
+        For Each testo As String In t
+            Assert.Contains("Pareti del vano scala", testo)
+            Assert.Contains("50.5", testo)
+        Next
+        ' The arithmetic mean of 50.5 and 51 dB.
+        Assert.Matches("Media aritmetica\s+50.8 dB", t(0))
+    End Sub
+
+    <Fact>
+    Public Sub Anteprima_PagineEntroIlDocumento()
+        NuovoUtente()
+        Dim frm As FrmRTFrep = Forms.FrmRTFrep
+        frm.CreaDocCamp(Campione(100))
+        Dim pagine As Integer = frm.view.PageCount
+        Assert.True(pagine > 1)
+        Assert.Equal("/ " & pagine, frm.lblPagTot.Text)
+        Assert.Equal("1", frm.txtPag.Text)
+        frm.view.PrevPage()
+        Assert.Equal(1, frm.view.Page)
+        frm.txtPag.Text = (pagine + 5).ToString
+        Assert.Equal(pagine.ToString, frm.txtPag.Text)
+        Assert.Equal(pagine, frm.view.Page)
+        frm.view.NextPage()
+        Assert.Equal(pagine, frm.view.Page)
+        frm.txtPag.Text = "0"
+        Assert.Equal(1, frm.view.Page)
+        Dim t As String() = Esporta(frm)
+        Assert.Equal(pagine, Regex.Matches(t(0), "Calcoli eseguiti con il software").Count)
     End Sub
 
 End Class
