@@ -56,6 +56,40 @@ Module modGraf
         Next
     End Sub
     ''' <summary>
+    ''' Draws the six band values on the grid of InitGrafAss, with optional horizontal lines for the
+    ''' optimum (green) and the maximum (red) over 250 Hz .. 2 kHz; shows it on pic and/or writes
+    ''' the JPEG file sFile. L or H 0 takes the size of pic.
+    ''' </summary>
+    Sub GrafAss(pic As PictureBox, sFile As String, L As Integer, H As Integer, valMax As Double, valori() As Double, ott As Double, max As Double)
+        If pic IsNot Nothing AndAlso (L = 0 Or H = 0) Then
+            L = pic.Width
+            H = pic.Height
+        End If
+        If L <= 0 Or H <= 0 Then Exit Sub
+        Dim bl As Integer = 40, bh As Integer = 20
+        Dim bm As New Bitmap(L, H)
+        Dim g As Graphics = Graphics.FromImage(bm)
+        InitGrafAss(g, L, H, bl, bh, valMax)
+        Dim dx As Single = (L - bl) / 7
+        Dim y0 As Single = H - bh
+        Dim y = Function(v As Double) CSng(y0 - v / (1.2 * valMax) * y0)
+        Dim pt(5) As PointF
+        For i As Integer = 0 To 5
+            pt(i) = New PointF(bl + dx * (i + 1), y(valori(i)))
+        Next
+        g.DrawLines(New Pen(Color.Black, 2), pt)
+        If ott > 0 Then g.DrawLine(New Pen(Color.Green, 2), pt(1).X, y(ott), pt(4).X, y(ott))
+        If max > 0 Then g.DrawLine(New Pen(Color.Red, 2), pt(1).X, y(max), pt(4).X, y(max))
+        g.Dispose()
+        If sFile <> "" Then
+            ' Through a stream: Bitmap.Save with a path does not take the backslashes of the callers.
+            Using fs As New IO.FileStream(sFile, IO.FileMode.Create)
+                bm.Save(fs, ImageFormat.Jpeg)
+            End Using
+        End If
+        If pic IsNot Nothing Then pic.Image = bm
+    End Sub
+    ''' <summary>
     ''' Returns True when an image was shown or saved.
     ''' </summary>
     Public Function MostraImg(elem As ClsParete, ByRef pic As PictureBox, Optional ByRef sFile As String = "") As Boolean
