@@ -514,6 +514,8 @@ Public Class FrmParete
         Dim Strato As ClsMateriale
         Dim i As Integer
         parete.CalcTot()
+        ' The rows below read Bvent, BsupE, Rse and Rsi, which CalcF sets.
+        parete.CalcF()
         With grdStrati
             Try
                 .Rows.Clear()
@@ -547,7 +549,6 @@ Public Class FrmParete
         lblSpess.Text = parete.Spess.ToString("0.000")
         lblMassaSup.Text = parete.MassaSup.ToString("0.00")
         Grafica.GrafTelsatix(picGraf, parete, 10, 20, 10, 20, 1, "", 0, 0, 100)
-        parete.CalcF()
         ' In insert mode the position moves to one past the last layer, so the next addition
         ' appends.
         If rbtIns.Checked Then

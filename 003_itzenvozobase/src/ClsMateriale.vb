@@ -4,7 +4,10 @@
 ''' </summary>
 Public Class ClsMateriale
 
-    Private Const NI As String = "Walls, materials and the archives: ClsMateriale, ClsParete, ZenvozoIO, ZenvozoUtil, ZenvozoForm.ValCella"
+    ''' <summary>Radiative coefficient of a black body at 10 °C, 4σT³, in W/(m² K) (EN ISO 6946, Annex B).</summary>
+    Private Const HR0 As Double = 5.1
+
+    Friend mVent As Integer
 
     ''' <summary>Row number of the material in its archive.</summary>
     Public Property ID As Integer
@@ -27,38 +30,61 @@ Public Class ClsMateriale
     Public Property RigDin As Double
     ''' <summary>Orientation of the element holding an air layer (1 wall, 0 floor).</summary>
     Public Property Orient As Integer
-    ''' <summary>Emissivity of the outer and inner face of an air layer.</summary>
-    Public Property EpsEst As Double
-    Public Property EpsInt As Double
+    ''' <summary>Emissivity of the outer and inner face of an air layer (0.9 for common building materials).</summary>
+    Public Property EpsEst As Double = 0.9
+    Public Property EpsInt As Double = 0.9
 
+    ''' <summary>Ventilation of an air layer (column vent of the archive): 0 none, 1 slightly, 2 well ventilated.</summary>
     Public ReadOnly Property Vent As Integer
         Get
-            Throw New NotImplementedException(NI)
+            Return mVent
         End Get
     End Property
+
+    ''' <summary>Surface mass in kg/m2: thickness times density.</summary>
     Public ReadOnly Property MassaSup As Double
         Get
-            Throw New NotImplementedException(NI)
+            Return Spess * Rho
         End Get
     End Property
+
+    ''' <summary>
+    ''' Thermal resistance in m2K/W: thickness over conductivity; for an air layer (INA) the
+    ''' unventilated value 1/(ha + E hr0) of EN ISO 6946 Annex B, heat flow horizontal in a wall
+    ''' (Orient above 0), upward otherwise.
+    ''' </summary>
     Public ReadOnly Property Res As Double
         Get
-            Throw New NotImplementedException(NI)
+            If cat = "INA" And Spess > 0 Then
+                Dim ha As Double
+                If Orient > 0 Then ha = Math.Max(1.25, 0.025 / Spess) Else ha = Math.Max(1.95, 0.025 / Spess)
+                Dim E As Double = 1 / (1 / EpsEst + 1 / EpsInt - 1)
+                Return 1 / (ha + E * HR0)
+            End If
+            If Lambda = 0 Then Return 0
+            Return Spess / Lambda
         End Get
     End Property
+
+    ''' <summary>Resistance of a slightly ventilated air layer: half the unventilated one (EN ISO 6946).</summary>
     Public ReadOnly Property resDebVent As Double
         Get
-            Throw New NotImplementedException(NI)
+            Return Res / 2
         End Get
     End Property
+
+    ''' <summary>Equivalent air thickness for vapour diffusion, sd = Mu * Spess, in m.</summary>
     Public ReadOnly Property SpEq As Double
         Get
-            Throw New NotImplementedException(NI)
+            Return Mu * Spess
         End Get
     End Property
+
+    ''' <summary>Thermal diffusivity Lambda / (Rho * C), in m2/s.</summary>
     Public ReadOnly Property Diff As Double
         Get
-            Throw New NotImplementedException(NI)
+            If Rho * C = 0 Then Return 0
+            Return Lambda / (Rho * C)
         End Get
     End Property
 

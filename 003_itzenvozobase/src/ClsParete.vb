@@ -4,10 +4,10 @@
 ''' </summary>
 Public Class ClsParete
 
-    Private Const NI As String = "Walls, materials and the archives: ClsMateriale, ClsParete, ZenvozoIO, ZenvozoUtil, ZenvozoForm.ValCella"
-
     Private mMateriali As New List(Of ClsMateriale)
     Private mArea As Double
+    Private mBvent, mBsupE As Integer
+    Private mRse, mRsi As Double
 
     Public Sub New()
         acu = New ClsAcu
@@ -49,37 +49,78 @@ Public Class ClsParete
         End Set
     End Property
 
+    ''' <summary>
+    ''' Set by CalcF: 1-based position of the layer just inside the outermost well-ventilated air
+    ''' layer (Vent 2), 0 = none. That air layer and the layers outside it are left out of the
+    ''' thermal resistance (EN ISO 6946).
+    ''' </summary>
     Public ReadOnly Property Bvent As Integer
         Get
-            Throw New NotImplementedException(NI)
+            Return mBvent
         End Get
     End Property
+    ''' <summary>
+    ''' Set by CalcF: kind of the outer surface, 1 internal with horizontal heat flow, 2 internal
+    ''' with upward heat flow (behind a well-ventilated air layer), 4 external.
+    ''' </summary>
     Public ReadOnly Property BsupE As Integer
         Get
-            Throw New NotImplementedException(NI)
+            Return mBsupE
         End Get
     End Property
+    ''' <summary>Set by CalcF: external surface resistance in m2K/W (EN ISO 6946 Table 1).</summary>
     Public ReadOnly Property Rse As Double
         Get
-            Throw New NotImplementedException(NI)
+            Return mRse
         End Get
     End Property
+    ''' <summary>Set by CalcF: internal surface resistance in m2K/W (EN ISO 6946 Table 1).</summary>
     Public ReadOnly Property Rsi As Double
         Get
-            Throw New NotImplementedException(NI)
+            Return mRsi
         End Get
     End Property
 
+    ''' <summary>Total thickness and surface mass from the layers; an element without layers keeps its own.</summary>
     Public Sub CalcTot()
-        Throw New NotImplementedException(NI)
+        If mMateriali.Count = 0 Then Return
+        Spess = 0
+        MassaSup = 0
+        For Each m As ClsMateriale In mMateriali
+            Spess += m.Spess
+            MassaSup += m.MassaSup
+        Next
     End Sub
 
+    ''' <summary>
+    ''' Surface resistances of EN ISO 6946: Rsi 0.13 with horizontal heat flow (a wall, Orient
+    ''' above 0), 0.10 upward (a floor); Rse 0.04, or Rsi when a well-ventilated air layer lies
+    ''' outside (Bvent above 0).
+    ''' </summary>
     Public Sub CalcF()
-        Throw New NotImplementedException(NI)
+        mBvent = 0
+        For i As Integer = 0 To mMateriali.Count - 1
+            If mMateriali(i).cat = "INA" And mMateriali(i).Vent = 2 Then mBvent = i + 2
+        Next
+        If Orient > 0 Then mRsi = 0.13 Else mRsi = 0.1
+        If mBvent > 0 Then
+            If Orient > 0 Then mBsupE = 1 Else mBsupE = 2
+            mRse = mRsi
+        Else
+            mBsupE = 4
+            mRse = 0.04
+        End If
     End Sub
 
+    ''' <summary>A deep copy: its own layers and acoustic data.</summary>
     Public Function Clone() As ClsParete
-        Throw New NotImplementedException(NI)
+        Dim c As ClsParete = CType(Me.MemberwiseClone, ClsParete)
+        c.mMateriali = New List(Of ClsMateriale)
+        For Each m As ClsMateriale In mMateriali
+            c.mMateriali.Add(m.Clone)
+        Next
+        c.acu = acu.Clone
+        Return c
     End Function
 
 End Class

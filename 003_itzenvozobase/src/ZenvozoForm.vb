@@ -48,10 +48,19 @@ Public NotInheritable Class ZenvozoForm
 
     ''' <summary>
     ''' Checks a grid cell's value in place: tipo 0 a real number, 1 an integer, between min and
-    ''' max (max -1 = no upper bound).
+    ''' max (max -1 = no upper bound). Text that is no number becomes min, a value out of bounds
+    ''' the bound, a fraction in an integer cell the nearest integer.
     ''' </summary>
     Public Shared Sub ValCella(ByRef valore As Object, ByVal tipo As Integer, Optional ByVal max As Double = -1, Optional ByVal min As Double = 0)
-        Throw New NotImplementedException("Walls, materials and the archives: ClsMateriale, ClsParete, ZenvozoIO, ZenvozoUtil, ZenvozoForm.ValCella")
+        Dim n As Double
+        Dim s As String = ZenvozoUtil.VirgPunto(If(valore Is Nothing, "", valore.ToString).Trim)
+        Dim ok As Boolean = Double.TryParse(s, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, n)
+        If Not ok Then n = min
+        If tipo = 1 And n <> Math.Round(n) Then n = Math.Round(n) : ok = False
+        If n < min Then n = min : ok = False
+        If max <> -1 And n > max Then n = max : ok = False
+        ' A valid value is left as typed; anything else becomes the number it was turned into.
+        If Not ok Then valore = n.ToString
     End Sub
 
 End Class

@@ -1,0 +1,186 @@
+Imports System.Data.SQLite
+Imports System.Reflection
+Imports it.zenvozo.base
+Imports WELTAVAN
+
+''' <summary>Jobs 13-16, the archives: layered walls, materials, elements, absorbers; and the rules they rest on.</summary>
+Public Class ArchiviTest
+
+    ''' <summary>Runs a form's own (private) event handler, as the control would.</summary>
+    Private Shared Sub Evento(ByVal f As Form, ByVal nome As String, Optional ByVal e As EventArgs = Nothing)
+        f.GetType.GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, {Nothing, e})
+    End Sub
+
+    Private Shared Sub Scrivi(ByVal f As Form, ByVal txt As TextBox, ByVal testo As String, ByVal keyUp As String)
+        txt.Text = testo
+        Evento(f, keyUp, New KeyEventArgs(Keys.None))
+    End Sub
+
+    <Fact>
+    Public Sub Stratigrafia_DueMateriali_TotaliValoriTermiciSalvataERiaperta()
+        NuovoUtente()
+        Dim f As FrmParete = WELTAVAN.My.MyProject.Forms.FrmParete
+        f.Show()
+        Application.DoEvents()
+        f.cboTipo.SelectedIndex = 0
+        ' Plaster 1.5 cm (UNI 10351: 1400 kg/m3, 0.70 W/mK), then a 12 cm hollow brick wall (UNI 10355).
+        f.cboCat.SelectedIndex = f.cboCat.FindString("INT")
+        f.rbtDato10351.Checked = True
+        Evento(f, "GrdMat_CellClick", New DataGridViewCellEventArgs(0, 0))
+        f.btnAgg.PerformClick()
+        f.cboCat.SelectedIndex = f.cboCat.FindString("MUR")
+        f.rbtDato10355.Checked = True
+        Evento(f, "GrdMat_CellClick", New DataGridViewCellEventArgs(0, 1))
+        f.btnAgg.PerformClick()
+
+        Assert.Equal(2, f.parete.materiali.Count)
+        Assert.Equal("0.135", f.lblSpess.Text)           ' 0.015 + 0.12 m
+        Assert.Equal("111.00", f.lblMassaSup.Text)       ' 0.015*1400 + 0.12*750 kg/m2
+        With f.grdStrati
+            Assert.Equal("0.040", .Rows(0).Cells(8).Value)            ' Rse
+            Assert.Equal("0.021", .Rows(1).Cells(8).Value)            ' 0.015/0.70
+            Assert.Equal("0.310", .Rows(2).Cells(8).Value)            ' 0.12/0.387
+            Assert.Equal(0.13, CDbl(.Rows(3).Cells(8).Value))         ' Rsi of a wall
+            Assert.Equal("0.500", .Rows(1).Cells(10).Value)           ' 0.70/(1400*1000.6) = 0.500 m2/Ms
+            Assert.Equal("1001", .Rows(1).Cells(5).Value)             ' 0.239 kcal/kgK in J
+        End With
+
+        f.txtDescr.Text = "Parete dell'ingresso"
+        Assert.Contains("Salvataggio effettuato", ConMessaggi(Sub() f.btnSalva.PerformClick())(0))
+        f.Close()
+        f.Dispose()
+
+        ' Reopened through frmApriPar into a new FrmParete.
+        Dim g As FrmParete = WELTAVAN.My.MyProject.Forms.FrmParete
+        Dim a As frmApriPar = WELTAVAN.My.MyProject.Forms.frmApriPar
+        a.Show()
+        a.cboTipo.SelectedIndex = 0
+        Assert.Equal("Parete dell'ingresso", a.grdPar.Rows(0).Cells(0).Value)
+        Evento(a, "GrdPar_CellClick", New DataGridViewCellEventArgs(0, 0))
+        Assert.Equal(2, a.grdMat.Rows.Count)
+        Assert.Equal("90.0", a.grdMat.Rows(1).Cells(3).Value)
+        a.btnApri.PerformClick()
+        With g.parete
+            .CalcTot()
+            Assert.Equal("TPU", .cat)
+            Assert.Equal(0.135, .Spess, 6)
+            Assert.Equal(111, .MassaSup, 6)
+            Assert.Equal(0.387, .materiali(1).Lambda, 6)
+            Assert.Equal(0.239 * ZenvozoUtil.CalToJ, .materiali(0).C, 6)
+        End With
+        a.Close()
+        g.Close()
+        g.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub MaterialeUtente_SalvatoEElencato_ConApostrofo()
+        NuovoUtente()
+        Dim f As FrmArchMat = WELTAVAN.My.MyProject.Forms.FrmArchMat
+        f.Show()
+        ' The user db has no materiali table yet: the first listing creates it.
+        f.cboCat.SelectedIndex = f.cboCat.FindString("ISO")
+        f.txtDescr.Text = "Fibra di legno d'abete"
+        Scrivi(f, f.TxtSpess, "0,06", "TxtSpess_KeyUp")
+        Scrivi(f, f.txtRho, "160", "TxtRho_KeyUp")
+        Scrivi(f, f.txtLambda, "0.04", "TxtLambda_KeyUp")
+        Scrivi(f, f.txtMu, "5", "TxtMu_KeyUp")
+        Scrivi(f, f.txtCJ, "2100", "TxtCJ_KeyUp")
+        Assert.Equal("0.502", f.txtC.Text)               ' 2100 / 4186.8
+        f.btnSalva.PerformClick()
+
+        With f.GrdMat.Rows(0)
+            Assert.Equal("Fibra di legno d'abete", .Cells(1).Value)
+            Assert.Equal("0.060", .Cells(2).Value)
+            Assert.Equal("9.6", .Cells(5).Value)         ' 0.06 * 160 kg/m2
+            Assert.Equal("1.50", .Cells(6).Value)        ' 0.06 / 0.04 m2K/W
+            Assert.Equal("0.50", .Cells(7).Value)        ' kcal/kgK
+        End With
+        Evento(f, "GrdMat_CellClick", New DataGridViewCellEventArgs(1, 0))
+        Assert.Equal("2100", f.txtCJ.Text)
+        Assert.Equal("9.6", f.txtMassaSup.Text)
+        ' Saved again under the same name with a quote: the program finds it and asks to overwrite.
+        Assert.Contains("Sovrascrivere", ConMessaggi(Sub() f.btnSalva.PerformClick())(0))
+        Assert.Equal(1, f.GrdMat.Rows.Count)
+        f.Close()
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ElementoUtente_SalvatoEdElencatoDaCaricaElementi()
+        NuovoUtente()
+        ' From the menu of the main window, as the user reaches it.
+        Dim m As FrmMainEcho = WELTAVAN.My.MyProject.Forms.FrmMainEcho
+        ConMessaggi(Sub()
+                        m.Show()
+                        Application.DoEvents()
+                    End Sub)
+        m.ArchivioElementiToolStripMenuItem.PerformClick()
+        Dim f As FrmArchElem = WELTAVAN.My.MyProject.Forms.FrmArchElem
+        f.trvElem.SelectedNode = f.trvElem.Nodes.Find("TPS", True)(0)
+        Assert.Equal(3, f.GrdElem.Rows.Count)            ' the catalogue's single walls, with pictures
+        Assert.IsAssignableFrom(Of Drawing.Image)(f.GrdElem.Rows(2).Cells(0).Value)
+        f.trvElem.SelectedNode = f.trvElem.Nodes.Find("TSU", True)(0)
+        Scrivi(f, f.txtDescr, "Solaio in legno con massetto", "TxtDescr_KeyUp")
+        Scrivi(f, f.txtSpess, "28", "TxtSpess_KeyUp")
+        Scrivi(f, f.txtMassaSup, "180", "TxtMassaSup_KeyUp")
+        Scrivi(f, f.txtRw, "49,5", "TxtRw_KeyUp")
+        Scrivi(f, f.txtLnw, "68", "TxtLnw_KeyUp")
+        Assert.Contains("Struttura salvata", ConMessaggi(Sub() f.btnSalva.PerformClick())(0))
+
+        With f.GrdElem.Rows(0)
+            Assert.Equal("1", .HeaderCell.Value)
+            Assert.Equal("Solaio in legno con massetto", .Cells(1).Value)
+            Assert.Equal("28.0", .Cells(2).Value)
+            Assert.Equal("180.0", .Cells(4).Value)
+            Assert.Equal("49.5", .Cells(5).Value)
+            Assert.Equal("68.0", .Cells(6).Value)
+        End With
+        f.Close()
+        m.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub TabellaMancante_CreataAlPrimoUso()
+        NuovoUtente()
+        Call New SQLiteCommand("DROP TABLE pareti", ZenvozoIO.connUte).ExecuteNonQuery()
+        Dim f As New FrmElem
+        modEcho.CaricaElementi("TPU", f.GrdElem)
+        Assert.Equal(0, f.GrdElem.Rows.Count)
+        Dim p As New ClsParete(Nothing)
+        p.cat = "APU" : p.descr = "Controparete" : p.acu.DeltaRw = 9 : p.acu.TipoDeltaR = 2 : p.acu.SpessD(0) = 0.05
+        ZenvozoIO.SalvaParete(ZenvozoIO.connUte, p, 7)
+        Dim q As New ClsParete(Nothing)
+        ZenvozoIO.ApriParete(q, 7, ZenvozoIO.connUte, "", "pareti", Nothing)
+        Assert.Equal(9, q.acu.DeltaRw)                   ' linings keep DeltaRw in the Rw column
+        Assert.Equal(0.05, q.acu.SpessD(0))
+    End Sub
+
+    <Fact>
+    Public Sub FiltriKeyPress_LascianoSoloNumeri()
+        Dim f As New FrmArchMat
+        For Each c As Char In "0,.-" & ControlChars.Back
+            Dim e As New KeyPressEventArgs(c)
+            Evento(f, "TxtSpess_KeyPress", e)
+            Assert.Equal(c, e.KeyChar)
+        Next
+        Dim x As New KeyPressEventArgs("a"c)
+        Evento(f, "TxtSpess_KeyPress", x)
+        Assert.Equal(Chr(0), x.KeyChar)
+        Assert.Equal("7"c, ZenvozoUtil.Interi("7"c))
+        Assert.Equal(Chr(0), ZenvozoUtil.Interi(","c))
+    End Sub
+
+    <Fact>
+    Public Sub ValCella_LimitiETipo()
+        Dim v As Object = "abc"
+        ZenvozoForm.ValCella(v, 0, 1000, 0)
+        Assert.Equal(0.0, Val(v))
+        v = "1500" : ZenvozoForm.ValCella(v, 0, 1000, 0) : Assert.Equal(1000.0, Val(v))
+        v = "-3" : ZenvozoForm.ValCella(v, 0) : Assert.Equal(0.0, Val(v))
+        v = "1e7" : ZenvozoForm.ValCella(v, 0, -1, 0) : Assert.Equal(10000000.0, Val(v))
+        v = "0,35" : ZenvozoForm.ValCella(v, 0, 1, 0) : Assert.Equal("0,35", v)
+        v = "2,6" : ZenvozoForm.ValCella(v, 1) : Assert.Equal(3.0, Val(v))
+    End Sub
+
+End Class
