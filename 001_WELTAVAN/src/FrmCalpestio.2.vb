@@ -207,13 +207,16 @@ Partial Public Class FrmCalpestio
 
     ''' <summary>
     ''' Runs on every activation, including switching back to this MDI child, so the grids are
-    ''' cleared and rebuilt from the stored ClsCalpestio each time. With ID = 0, calp stays unset
-    ''' and nothing loads.
+    ''' cleared and rebuilt from the stored ClsCalpestio each time. With ID = 0 (menu Calcoli su
+    ''' singoli elementi) the form works on a floor of its own, of the type chosen in FrmTipoCalp.
     ''' </summary>
     Private Sub FrmCalpestio_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-        If ID = 0 Then Exit Sub
-        ' The cast throws InvalidCastException if the entry stored under ID is not a ClsCalpestio.
-        calp = CType(Prog.calcoli(TipoRap)(ID), ClsCalpestio)
+        If ID = 0 Then
+            If calp Is Nothing OrElse calp.Tipo <> FrmTipoCalp.TipoCalp Then calp = New ClsCalpestio(FrmTipoCalp.TipoCalp)
+        Else
+            ' The cast throws InvalidCastException if the entry stored under ID is not a ClsCalpestio.
+            calp = CType(Prog.calcoli(TipoRap)(ID), ClsCalpestio)
+        End If
         ' Tests Tipo = 0, while InitGrd tests Tipo = 1. A Tipo outside 0 and 1 gets the six-row
         ' grids with the neutraDritta picture.
         If calp.Tipo = 0 Then

@@ -104,12 +104,14 @@ Partial Public Class FrmDivInt
     End Sub
 
     Private Sub FrmDivInt_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
-        ' An ID of 0 leaves div unassigned. The tab handler reads div.Tipo, so it depends on a
-        ' previous activation with a non-zero ID.
-        If ID = 0 Then Exit Sub
-        ' The partition is fetched again and every grid is refilled on each activation, so the
-        ' form always shows the current state of div.
-        div = DirectCast(Prog.calcoli(TipoRap)(ID), ClsDivisorio)
+        ' An ID of 0 (menu Calcoli su singoli elementi) works on a partition of the form's own, of
+        ' type TipoRap. Otherwise the partition is fetched again and every grid is refilled on each
+        ' activation, so the form always shows the current state of div.
+        If ID = 0 Then
+            If div Is Nothing OrElse div.Tipo <> TipoRap Then div = New ClsDivisorio(TipoRap)
+        Else
+            div = DirectCast(Prog.calcoli(TipoRap)(ID), ClsDivisorio)
+        End If
         ' Tipo 0 and 8 use the rotated drawing and upper/lower labels. Every other type uses the
         ' upright drawing and emitting/receiving labels.
         If div.tipo = 0 Or div.tipo = 8 Then

@@ -493,6 +493,8 @@ Public Class FrmMainEcho
     Private Sub RwParetiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RwParetiToolStripMenuItem.Click
         PulisciForm()
         With FrmDivInt
+            .ID = 0
+            .TipoRap = 2
             .MdiParent = Me
             .WindowState = FormWindowState.Maximized
             .Size = MisuraInt()
@@ -503,6 +505,8 @@ Public Class FrmMainEcho
     Private Sub RwSolaiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RwSolaiToolStripMenuItem.Click
         PulisciForm()
         With FrmDivInt
+            .ID = 0
+            .TipoRap = 0
             .MdiParent = Me
             .Size = MisuraInt()
             .WindowState = FormWindowState.Maximized
@@ -512,7 +516,9 @@ Public Class FrmMainEcho
 
     Private Sub LnwToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LnwToolStripMenuItem.Click
         PulisciForm()
+        FrmTipoCalp.ShowDialog()
         With FrmCalpestio
+            .ID = 0
             .MdiParent = Me
             .Size = MisuraInt()
             .WindowState = FormWindowState.Maximized
@@ -840,6 +846,8 @@ Public Class FrmMainEcho
 
     Private Sub FrmMainEcho_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         If FrmSplashEcho IsNot Nothing Then FrmSplashEcho.Hide()
+        ' The menu of calculations on single elements is hidden in the designer and shown here.
+        RapMenu.Visible = True
 
         If Command() <> "" Then
             If Command.Trim(""""c).EndsWith(".eg", StringComparison.Ordinal) Then
