@@ -158,4 +158,55 @@ Public Class CalcoliTest
         Assert.Equal(0, calp.Indice)
     End Sub
 
+    ''' <summary>
+    ''' The three calculations go into a copy of the project template with SalvaFacc, SalvaDiv and
+    ''' SalvaCalp (as modIO.SalvaProg calls them) and come back whole with ApriFacc, ApriDiv and
+    ''' ApriCalp (as FrmMainEcho.ApriProg does), index included.
+    ''' </summary>
+    <Fact>
+    Public Sub SalvaEApri_RestituisconoICalcoli()
+        NuovoUtente()
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, "calcoli-i6.eg")
+        IO.File.Copy(IO.Path.Combine(ZenvozoIO.percorsoAppl, "PROG", "prog.eg"), file, True)
+        Dim facc As New ClsFacciata With {.descr = "Facciata sud", .Mui = 2, .Vol = 60, .IndForma = 3, .IndH = 2, .IndAlpha = 1, .DestUso = 5}
+        facc.elementi.Add(Elemento("TPU", 12, 55))
+        facc.elementi.Add(Elemento("SU", 3, 40))
+        facc.CalcIndice()
+        Dim div As ClsDivisorio = Divisorio()
+        div.descr = "Parete tra alloggi"
+        div.DestUso = 1
+        div.Vol = 45
+        div.strAdd(9).acu.DeltaRw = 8
+        div.CalcIndice()
+        Dim calp As New ClsCalpestio(0) With {.descr = "Solaio"}
+        calp.par(0) = Elemento("TSL", 20, 55, 400)
+        calp.par(0).acu.Lnw = 78
+        calp.strAdd(0).acu.DeltaLw = 25
+        calp.giunto(1).Lungh = 4
+        calp.giunto(1).Tipo = 1
+        calp.CalcIndice()
+        Using cnn As New SQLite.SQLiteConnection("Data Source=" & file)
+            cnn.Open()
+            CreaTabFacc(cnn)
+            SalvaFacc(1, facc, cnn)
+            SalvaDiv(div, cnn, 1, 2)
+            SalvaCalp(1, calp, cnn, 3)
+            Dim f As ClsFacciata = ApriFacc(1, cnn)
+            Assert.Equal("Facciata sud", f.descr)
+            Assert.Equal(2, f.elementi.Count)
+            Assert.Equal(40, f.elementi(1).acu.Rw)
+            Assert.Equal(facc.Indice, f.Indice, 6)
+            Dim d As ClsDivisorio = ApriDiv(1, cnn)
+            Assert.Equal(2, d.Tipo)
+            Assert.Equal(8, d.strAdd(9).acu.DeltaRw)
+            Assert.Equal(4, d.giunto(2).Lungh)
+            Assert.Equal(1, d.giunto(2).Tipo)
+            Assert.Equal(div.Rw, d.Rw, 6)
+            Assert.Equal(div.DnTw, d.DnTw, 6)
+            Dim c As ClsCalpestio = ApriCalp(1, cnn)
+            Assert.Equal(25, c.strAdd(0).acu.DeltaLw)
+            Assert.Equal(calp.Indice, c.Indice, 6)
+        End Using
+    End Sub
+
 End Class
