@@ -268,8 +268,32 @@ Public NotInheritable Class ZenvozoIO
 #End Region
 
 #Region "Archivio condiviso"
+    ''' <summary>
+    ''' Moves the user database telsatixU.db into the folder of sFile (the file chosen in the dialog),
+    ''' records that folder in percorsoDb.txt and reopens connUte there. A telsatixU.db already in
+    ''' that folder is kept and opened instead.
+    ''' </summary>
     Public Shared Sub SpostaDb(ByVal sFile As String)
-        Throw New NotImplementedException("Archive path, closing, help and About")
+        Dim sCartella As String = IO.Path.GetDirectoryName(sFile)
+        ChiudiConnServer()
+        If connUte IsNot Nothing AndAlso connUte.State = ConnectionState.Open Then connUte.Close()
+        Try
+            If Not My.Computer.FileSystem.FileExists(sCartella & "\telsatixU.db") Then My.Computer.FileSystem.MoveFile(percorsoDb & "\telsatixU.db", sCartella & "\telsatixU.db")
+            percorsoDb = sCartella
+            Dim sw As IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(percorsoUte & "\percorsoDb.txt", False)
+            sw.WriteLine(percorsoDb)
+            sw.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+
+        If connUte Is Nothing Then connUte = New SQLiteConnection
+        connUte.ConnectionString = "Data Source=" & percorsoDb & "\telsatixU.db;Version=3;"
+        Try
+            connUte.Open()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
     End Sub
 
     ''' <summary>
@@ -279,7 +303,8 @@ Public NotInheritable Class ZenvozoIO
     Public Shared Sub ChiudiConnServer()
         If Not bDatiServer Then Return
         If connUte IsNot Nothing AndAlso connUte.State = ConnectionState.Open Then connUte.Close()
-        My.Computer.FileSystem.MoveFile(My.Computer.FileSystem.SpecialDirectories.Temp & "\telsatixU.db", percorsoDb & "\telsatixU.db", True)
+        ' The takeover may have stopped before the move (bDatiServer is set first); the marker goes all the same.
+        If My.Computer.FileSystem.FileExists(My.Computer.FileSystem.SpecialDirectories.Temp & "\telsatixU.db") Then My.Computer.FileSystem.MoveFile(My.Computer.FileSystem.SpecialDirectories.Temp & "\telsatixU.db", percorsoDb & "\telsatixU.db", True)
         If My.Computer.FileSystem.FileExists(percorsoDb & "\telsatixU.temp") Then My.Computer.FileSystem.DeleteFile(percorsoDb & "\telsatixU.temp")
         bDatiServer = False
     End Sub
