@@ -11,6 +11,14 @@ Imports WELTAVAN
 ''' </summary>
 Public Class PercorsoTest
 
+    ''' <summary>An empty folder under HOME (left over from an earlier run, it is emptied).</summary>
+    Private Shared Function CartellaVuota(ByVal home As String, ByVal nome As String) As String
+        Dim cartella As String = Path.Combine(home, nome)
+        If Directory.Exists(cartella) Then Directory.Delete(cartella, True)
+        Directory.CreateDirectory(cartella)
+        Return cartella
+    End Function
+
     Private Shared Function Righe(ByVal cnn As SQLiteConnection, ByVal sql As String) As Object
         Return New SQLiteCommand(sql, cnn).ExecuteScalar()
     End Function
@@ -19,8 +27,7 @@ Public Class PercorsoTest
     Public Sub SpostaDb_InNuovaCartellaEIndietro_ConservaLeRighe()
         Dim home As String = NuovoUtente()
         Dim vecchia As String = Path.Combine(home, "TelsatixGroup")
-        Dim nuova As String = Path.Combine(home, "archivio nuovo")
-        Directory.CreateDirectory(nuova)
+        Dim nuova As String = CartellaVuota(home, "archivio nuovo")
         Database.CreaTabVetriDe(ZenvozoIO.connUte)
 
         ZenvozoIO.SpostaDb(Path.Combine(nuova, "zenvozoU.db"))
@@ -44,8 +51,7 @@ Public Class PercorsoTest
         Dim home As String = NuovoUtente()
         ' A ';' in the folder name breaks the connection string, so the first Open fails and
         ' ApriConnTelsatixUte takes the database over into Temp.
-        Dim condivisa As String = Path.Combine(home, "server;dati")
-        Directory.CreateDirectory(condivisa)
+        Dim condivisa As String = CartellaVuota(home, "server;dati")
         File.Copy(Path.Combine(home, "TelsatixGroup", "telsatixU.db"), Path.Combine(condivisa, "telsatixU.db"))
         ZenvozoIO.connUte.Close()
         ZenvozoIO.percorsoDb = condivisa
