@@ -846,8 +846,12 @@ Public Class FrmMainEcho
 
     Private Sub FrmMainEcho_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         If FrmSplashEcho IsNot Nothing Then FrmSplashEcho.Hide()
-        ' The menu of calculations on single elements is hidden in the designer and shown here.
+        ' The menus of the jobs that the designer hides (calculations on single elements, import,
+        ' archive path, methods manual) are shown here.
         RapMenu.Visible = True
+        ImportaDaDatabaseEsterniToolStripMenuItem.Visible = True
+        ModificaPercorsoArchivioToolStripMenuItem.Visible = True
+        MetodiStripMenuItem2.Visible = True
 
         If Command() <> "" Then
             If Command.Trim(""""c).EndsWith(".eg", StringComparison.Ordinal) Then
