@@ -89,7 +89,8 @@ Public Class FrmApriElem
     Private Sub btnAnn_Click(sender As Object, e As EventArgs) Handles btnAnn.Click
         ' IDcalc 0 means no element was chosen.
         IDcalc = 0
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub grdElem_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grdElem.CellClick
@@ -102,7 +103,8 @@ Public Class FrmApriElem
 
     Private Sub btnApri_Click(sender As Object, e As EventArgs) Handles btnApri.Click
         ' Hide rather than Close keeps IDcalc and nr readable after the window returns.
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub btnElim_Click(sender As Object, e As EventArgs) Handles btnElim.Click

@@ -61,11 +61,13 @@ Public Class FrmDeltaLw
         acu = Nothing
         ' The form is hidden rather than closed, so the instance and acu stay readable after it
         ' returns.
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles btnOk.Click
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub FrmDeltaLw_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated

@@ -73,7 +73,8 @@ Public Class FrmDeltaRw
     End Sub
 
     Private Sub BtnOk_Click(sender As System.Object, e As System.EventArgs) Handles BtnOk.Click
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub Txt_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtRw.KeyPress, txtMs.KeyPress, TxtMsAdd.KeyPress
@@ -294,7 +295,8 @@ Public Class FrmDeltaRw
         ' Cancel leaves strAdd as Nothing, while OK only hides the dialog and keeps it set. This
         ' is the only difference between the two.
         strAdd = Nothing
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub GroupBox4_Enter(sender As Object, e As EventArgs) Handles GroupBox4.Enter

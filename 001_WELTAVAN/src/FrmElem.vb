@@ -133,7 +133,8 @@ Public Class FrmElem
     Private Sub BtnAnn_Click(sender As Object, e As EventArgs) Handles btnAnn.Click
         ' An empty cat marks cancellation. Hide keeps the form and elem undisposed.
         elem.cat = ""
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.Cancel
     End Sub
     Private Sub BtnIns_Click(sender As Object, e As EventArgs) Handles btnIns.Click
         ' When the lateral-bridge reduction is checked, the internal-layer Rw must be nonzero.
@@ -142,7 +143,8 @@ Public Class FrmElem
             txtRwInt.Focus()
             Exit Sub
         End If
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.OK
     End Sub
     Sub New()
 

@@ -31,7 +31,8 @@ Public Class FrmTipoCalp
             MessageBox.Show("Selezionare la posizione degli ambienti")
         Else
             ' Hides rather than closes, so the caller can still read TipoCalp afterwards.
-            Me.Hide()
+            ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+            Me.DialogResult = DialogResult.OK
         End If
 
 
