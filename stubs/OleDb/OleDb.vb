@@ -153,7 +153,13 @@ Namespace Global.System.Data.OleDb
                 p.Value = valore
                 cmd.Parameters.Add(p)
             Next
-            Return New OleDbDataReader(cmd.ExecuteReader())
+            Try
+                Return New OleDbDataReader(cmd.ExecuteReader())
+            Catch ex As SQLiteException When ex.Message.Contains("no such table")
+                ' Jet's (Italian) text for a missing table, which the callers look for.
+                Throw New InvalidOperationException("Il motore di database Microsoft Jet non è in grado di trovare la tabella di input o la query '" &
+                    ex.Message.Substring(ex.Message.IndexOf("no such table") + 15).Trim & "'.", ex)
+            End Try
         End Function
 
         Public Sub Dispose() Implements IDisposable.Dispose
@@ -193,6 +199,12 @@ Namespace Global.System.Data.OleDb
         Default Public ReadOnly Property Item(ByVal name As String) As Object
             Get
                 Return mReader(name)
+            End Get
+        End Property
+
+        Default Public ReadOnly Property Item(ByVal ordinal As Integer) As Object
+            Get
+                Return mReader(ordinal)
             End Get
         End Property
 
