@@ -61,8 +61,28 @@ Public NotInheritable Class ZenvozoIO
         Return lista
     End Function
 
+    ''' <summary>
+    ''' Fills mat with material ID of the materiali table of an Access file (a company file or an
+    ''' old echo7ute.mdb): keyed by ind, named in nome, specific heat in kcal/(kg K) as in the
+    ''' Telsatix catalogue. With no such row mat stays as it is.
+    ''' </summary>
     Public Shared Sub ApriMaterialeMdb(ByVal mat As ClsMateriale, ByVal ID As Integer, ByVal cnn As DbConnection)
-        Throw New NotImplementedException("Access (.mdb) databases: the Jet stand-in, the Telsatix catalogue and the import")
+        Dim cmd As DbCommand = cnn.CreateCommand()
+        cmd.CommandText = "SELECT * FROM materiali WHERE ind=?"
+        Dim p As DbParameter = cmd.CreateParameter()
+        p.Value = ID
+        cmd.Parameters.Add(p)
+        Using dr As DbDataReader = cmd.ExecuteReader
+            If Not dr.Read Then Return
+            mat.cat = Campo(dr, "cat", mat.cat).ToString
+            mat.descr = Campo(dr, "nome", "").ToString
+            mat.Spess = CDbl(Campo(dr, "spess", 0))
+            mat.Rho = CDbl(Campo(dr, "rho", 0))
+            mat.Lambda = CDbl(Campo(dr, "lambda", 0))
+            mat.C = CDbl(Campo(dr, "C", 0)) * ZenvozoUtil.CalToJ
+            mat.Mu = CDbl(Campo(dr, "mu", 0))
+            mat.RigDin = CDbl(Campo(dr, "rigDin", 0))
+        End Using
     End Sub
 
     ''' <summary>
@@ -176,8 +196,66 @@ Public NotInheritable Class ZenvozoIO
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Fills par with element ID of the pareti table of an Access file, keyed by ID or (older
+    ''' files) by IDpar, its name in titolo or descr, its picture code in cod, and its layers from
+    ''' strati (keyed by the element's key, in nr order, density rebuilt from surface mass as
+    ''' modIO.ApriStratiMdb does). par takes the category cat the caller gives; azienda stands for a
+    ''' file without an azienda column (Nothing at the caller).
+    ''' </summary>
     Public Shared Sub ApriPareteMdb(ByVal par As ClsParete, ByVal ID As Integer, ByVal cnn As DbConnection, ByVal cat As String, ByVal azienda As String)
-        Throw New NotImplementedException("Access (.mdb) databases: the Jet stand-in, the Telsatix catalogue and the import")
+        Dim cmd As DbCommand = cnn.CreateCommand()
+        Dim p As DbParameter = cmd.CreateParameter()
+        p.Value = ID
+        cmd.Parameters.Add(p)
+        Dim dr As DbDataReader
+        cmd.CommandText = "SELECT * FROM pareti WHERE ID=?"
+        Try
+            dr = cmd.ExecuteReader
+        Catch ex As Exception
+            cmd.CommandText = "SELECT * FROM pareti WHERE IDpar=?"
+            dr = cmd.ExecuteReader
+        End Try
+        Using dr
+            If Not dr.Read Then Return
+            With par
+                .cat = cat
+                .descr = Campo(dr, "titolo", Campo(dr, "descr", "")).ToString
+                .descrDett = Campo(dr, "descrDett", "").ToString
+                .file = Campo(dr, "cod", "").ToString
+                .azienda = Campo(dr, "azienda", If(azienda, "")).ToString
+                .Orient = CInt(Campo(dr, "orient", 0))
+                .Spess = CDbl(Campo(dr, "spess", 0))
+                .MassaSup = CDbl(Campo(dr, "massaSup", 0))
+                .acu.Rw = CDbl(Campo(dr, "Rw", 0))
+                .acu.Lnw = CDbl(Campo(dr, "Lnw", 0))
+                .acu.DeltaRw = CDbl(Campo(dr, "DRw", 0))
+                .acu.DeltaLw = CDbl(Campo(dr, "DLw", 0))
+                .acu.RigDin = CDbl(Campo(dr, "datoAdd", 0))
+                .acu.SpessD(0) = .acu.RigDin
+            End With
+        End Using
+        par.materiali.Clear()
+        cmd.CommandText = "SELECT * FROM strati WHERE ID=? ORDER BY nr"
+        Try
+            Using drS As DbDataReader = cmd.ExecuteReader
+                Do While drS.Read
+                    Dim mat As New ClsMateriale
+                    mat.cat = Campo(drS, "cat", "").ToString
+                    mat.descr = Campo(drS, "descr", "").ToString
+                    mat.Spess = CDbl(Campo(drS, "spess", 0))
+                    If mat.Spess > 0 Then mat.Rho = CDbl(Campo(drS, "massaSup", 0)) / mat.Spess
+                    mat.Lambda = CDbl(Campo(drS, "lambda", 0))
+                    mat.C = CDbl(Campo(drS, "C", 0)) * ZenvozoUtil.CalToJ
+                    mat.Mu = CDbl(Campo(drS, "mu", 0))
+                    mat.bUte = CByte(Campo(drS, "bUte", 0))
+                    mat.Orient = par.Orient
+                    par.materiali.Add(mat)
+                Loop
+            End Using
+        Catch ex As Exception
+            ' As in modIO.ApriStratiMdb: a file without layers leaves the element with none.
+        End Try
     End Sub
 
     ''' <summary>
