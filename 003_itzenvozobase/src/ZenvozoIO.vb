@@ -227,10 +227,16 @@ Public NotInheritable Class ZenvozoIO
                 .Orient = CInt(Campo(dr, "orient", 0))
                 .Spess = CDbl(Campo(dr, "spess", 0))
                 .MassaSup = CDbl(Campo(dr, "massaSup", 0))
-                .acu.Rw = CDbl(Campo(dr, "Rw", 0))
-                .acu.Lnw = CDbl(Campo(dr, "Lnw", 0))
-                .acu.DeltaRw = CDbl(Campo(dr, "DRw", 0))
-                .acu.DeltaLw = CDbl(Campo(dr, "DLw", 0))
+                ' As in the user archive, added layers (A*) keep DeltaRw and DeltaLw in Rw and Lnw.
+                If .cat Like "A*" Then
+                    .acu.DeltaRw = CDbl(Campo(dr, "Rw", 0))
+                    .acu.DeltaLw = CDbl(Campo(dr, "Lnw", 0))
+                Else
+                    .acu.Rw = CDbl(Campo(dr, "Rw", 0))
+                    .acu.Lnw = CDbl(Campo(dr, "Lnw", 0))
+                End If
+                .acu.TipoDeltaR = CByte(Campo(dr, "tipoDeltaR", 0))
+                .acu.TipoDeltaL = CByte(Campo(dr, "tipoDeltaL", 0))
                 .acu.RigDin = CDbl(Campo(dr, "datoAdd", 0))
                 .acu.SpessD(0) = .acu.RigDin
             End With
@@ -248,6 +254,8 @@ Public NotInheritable Class ZenvozoIO
                     mat.Lambda = CDbl(Campo(drS, "lambda", 0))
                     mat.C = CDbl(Campo(drS, "C", 0)) * ZenvozoUtil.CalToJ
                     mat.Mu = CDbl(Campo(drS, "mu", 0))
+                    mat.EpsEst = CDbl(Campo(drS, "epsEst", 0.9))
+                    mat.EpsInt = CDbl(Campo(drS, "epsInt", 0.9))
                     mat.bUte = CByte(Campo(drS, "bUte", 0))
                     mat.Orient = par.Orient
                     par.materiali.Add(mat)

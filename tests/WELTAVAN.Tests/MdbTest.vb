@@ -51,12 +51,15 @@ Public Class MdbTest
         End Try
     End Function
 
-    ''' <summary>Lists item kind voce (the index in cboImporta) and imports all its rows into the user db.</summary>
-    Private Shared Function Importa(ByVal frm As FrmImporta, ByVal voce As Integer) As List(Of String)
-        Return ConMessaggi(Sub()
-                               frm.cboImporta.SelectedIndex = voce
-                               frm.btnImporta.PerformClick()
-                           End Sub)
+    ''' <summary>
+    ''' Lists item kind voce (the index in cboImporta) and imports all its rows into the user db;
+    ''' returns the texts of the message boxes shown.
+    ''' </summary>
+    Private Shared Function Importa(ByVal frm As FrmImporta, ByVal voce As Integer) As String
+        Return String.Join("|", ConMessaggi(Sub()
+                                                frm.cboImporta.SelectedIndex = voce
+                                                frm.btnImporta.PerformClick()
+                                            End Sub))
     End Function
 
     <Fact>
@@ -171,7 +174,7 @@ Public Class MdbTest
             Assert.Contains("Importazione effettuata", Importa(frm, voce))
         Next
         ' An old user file holds no calculations.
-        Assert.Contains("Nessun dato da importare", Importa(frm, 3))
+        Assert.Contains("Nessun dato da importare", String.Join("|", ConMessaggi(Sub() frm.cboImporta.SelectedIndex = 3)))
         frm.Close()
         Dim cnn As SQLiteConnection = ZenvozoIO.connUte
 

@@ -27,8 +27,8 @@ CREATE TABLE assorb (ID INT, descr TEXT, tipo TINYINT, vol DOUBLE, indice DOUBLE
 INSERT INTO assorb VALUES (1,'Palestra',2,900,0,7,2);
 CREATE TABLE assElem (ID INT, nr INT, tipo TINYINT, descr TEXT, area DOUBLE, Hz125 DOUBLE, Hz250 DOUBLE, Hz500 DOUBLE, kHz1 DOUBLE, kHz2 DOUBLE, kHz4 DOUBLE);
 INSERT INTO assElem VALUES (1,1,0,'Parete in legno',300,0.15,0.11,0.1,0.07,0.06,0.07);
-CREATE TABLE pareti (IDpar INT, cat VARCHAR(10), descr TEXT, descrDett TEXT, file VARCHAR(255), azienda VARCHAR(255), spess DOUBLE, massaSup DOUBLE, areaTot DOUBLE, orient INT, Rw DOUBLE, Lnw DOUBLE, DRw DOUBLE, DLw DOUBLE, datoAdd DOUBLE, tipoDeltaR TINYINT, tipoDeltaL TINYINT);
-INSERT INTO pareti VALUES (5,'TPU','Parete in laterizio intonacata','','','',0.28,280,0,1,51,0,0,0,0,0,0);
+CREATE TABLE pareti (IDpar INT, cat VARCHAR(10), descr TEXT, descrDett TEXT, file VARCHAR(255), azienda VARCHAR(255), spess DOUBLE, massaSup DOUBLE, areaTot DOUBLE, orient INT, Rw DOUBLE, Lnw DOUBLE, datoAdd DOUBLE, tipoDeltaR TINYINT, tipoDeltaL TINYINT);
+INSERT INTO pareti VALUES (5,'TPU','Parete in laterizio intonacata','','','',0.28,280,0,1,51,0,0,0,0);
 CREATE TABLE paretiMat (IDpar INT, nr INT, ID INT, cat VARCHAR(5), descr TEXT, spess DOUBLE, rho DOUBLE, lambda DOUBLE, C DOUBLE, mu DOUBLE, rigDin DOUBLE, vent TINYINT, epsEst DOUBLE, epsInt DOUBLE, bUte TINYINT);
 INSERT INTO paretiMat VALUES (5,1,1,'INT','Intonaco di calce',0.015,1800,0.9,0.24,20,0,0,0.9,0.9,0),
  (5,2,2,'MUR','Laterizio porizzato',0.25,1000,0.2,0.24,10,0,0,0.9,0.9,0);
