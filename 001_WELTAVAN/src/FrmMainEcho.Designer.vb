@@ -215,6 +215,7 @@ Me.ArchMenu.Text = "&Archivi"
 Me.ImportaDaDatabaseEsterniToolStripMenuItem.Name = "ImportaDaDatabaseEsterniToolStripMenuItem"
 Me.ImportaDaDatabaseEsterniToolStripMenuItem.Size = New System.Drawing.Size(252, 22)
 Me.ImportaDaDatabaseEsterniToolStripMenuItem.Text = "Importa da database esterni"
+Me.ImportaDaDatabaseEsterniToolStripMenuItem.Visible = False
 '
 'ModificaPercorsoArchivioToolStripMenuItem
 '
