@@ -141,6 +141,30 @@ Public Class ArchiviTest
     End Sub
 
     <Fact>
+    Public Sub Fonoassorbente_SalvatoEdElencato()
+        NuovoUtente()
+        Dim f As frmAssUte = WELTAVAN.My.MyProject.Forms.frmAssUte
+        f.Show()
+        ' Its activation lists the archive, creating the missing alpha table.
+        Evento(f, "FrmAssUte_Activated", EventArgs.Empty)
+        f.txtDescr.Text = "Pannello in fibra di poliestere 40 mm"
+        f.rbtDatoCoeff.Checked = True
+        Dim alfa As String() = {"0,15", "0,45", "0,85", "0,95", "0,9", "1,2"}
+        For i As Integer = 0 To 5
+            f.grdAlpha.Rows(i).Cells(0).Value = alfa(i)
+        Next
+        Assert.Equal("1", f.grdAlpha.Rows(5).Cells(0).Value)  ' a coefficient above 1 is held at 1
+        f.btnSalva.PerformClick()
+        With f.grdElem.Rows(0)
+            Assert.Equal("Pannello in fibra di poliestere 40 mm", .Cells(0).Value)
+            Assert.Equal(0.85, CDbl(.Cells(3).Value))
+            Assert.Equal(1.0, CDbl(.Cells(6).Value))
+        End With
+        f.Close()
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub TabellaMancante_CreataAlPrimoUso()
         NuovoUtente()
         Call New SQLiteCommand("DROP TABLE pareti", ZenvozoIO.connUte).ExecuteNonQuery()
