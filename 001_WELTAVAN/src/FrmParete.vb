@@ -772,11 +772,13 @@ Public Class FrmParete
         ' This differs from OK only in zeroing MassaSup. Both hide rather than close, so parete
         ' stays readable on this instance.
         parete.MassaSup = 0
-        Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Private Sub TxtDescr_TextChanged(sender As Object, e As EventArgs) Handles txtDescr.TextChanged

@@ -102,7 +102,8 @@ Public Class frmApriPar
     End Sub
 
     Private Sub BtnAnnulla_Click(sender As Object, e As EventArgs) Handles btnAnnulla.Click
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub BtnElim_Click(sender As Object, e As EventArgs) Handles btnElim.Click
@@ -135,7 +136,8 @@ Public Class frmApriPar
 
     Private Sub BtnApri_Click(sender As Object, e As EventArgs) Handles btnApri.Click
         ApriParete(FrmParete.parete, IDpar, connUte, "", "pareti", Nothing)
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.OK
     End Sub
 
     Sub New()
