@@ -52,17 +52,17 @@ Public Class ClsAssorb
     End Property
 
     ''' <summary>
-    ''' Optimum T60 (UNI 11367 appendix, after DIN 18041): speech 0.37 lg V - 0.14 for 30..5000 m3,
-    ''' sport 1.27 lg V - 2.49 for 200..10000 m3; 0 = not defined.
+    ''' Optimum T60 of the furnished, unoccupied room, 500 Hz .. 1 kHz (UNI 11367 appendix): speech
+    ''' 0.32 lg V + 0.03 for 50..2000 m3, sport 1.27 lg V - 2.49 for 2000..10000 m3; 0 = not defined.
     ''' </summary>
     Public ReadOnly Property Tott As Double
         Get
-            If Tipo = 1 And Vol >= 30 And Vol <= 5000 Then Return 0.37 * Math.Log10(Vol) - 0.14
-            If Tipo = 2 And Vol >= 200 And Vol <= 10000 Then Return 1.27 * Math.Log10(Vol) - 2.49
+            If Tipo = 1 And Vol >= 50 And Vol <= 2000 Then Return 0.32 * Math.Log10(Vol) + 0.03
+            If Tipo = 2 And Vol >= 2000 And Vol <= 10000 Then Return 1.27 * Math.Log10(Vol) - 2.49
             Return 0
         End Get
     End Property
-    ''' <summary>Upper end of the +/-20 % band around the optimum, 250 Hz .. 2 kHz.</summary>
+    ''' <summary>Maximum T60, 1.2 times the optimum.</summary>
     Public ReadOnly Property Tmax As Double
         Get
             Return 1.2 * Tott

@@ -5,7 +5,7 @@
 Public Class ClsImpianto
 
     Private mDescr As String
-    Private mMui As Integer
+    Private mMui As Integer = 1
     Private mLi As Double
 
     Public Property descr As String

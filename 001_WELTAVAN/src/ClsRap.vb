@@ -8,7 +8,7 @@ Imports it.zenvozo.base
 Public Class ClsRap
 
     Private mDescr As String
-    Private mMui As Integer
+    Private mMui As Integer = 1
     Private mElementi As New List(Of ClsParete)
     Protected mDestUso As Byte
     Protected mIndice As Double

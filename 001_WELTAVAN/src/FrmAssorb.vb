@@ -428,6 +428,13 @@ Public Class FrmAssorb
         assorb.descr = Trim(txtDescr.Text)
     End Sub
 
+    ''' <summary>
+    ''' Mono raises no Activated when an MDI child that was hidden (PulisciForm, a detail form's OK)
+    ''' is shown again, so showing it reloads it as activating does.
+    ''' </summary>
+    Private Sub FrmAssorb_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then FrmT60_Activated(sender, e)
+    End Sub
     Private Sub FrmT60_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Dim oCmd As New SQLiteCommand("SELECT DISTINCT azienda FROM alpha", ZenvozoIO.connUte)
         Dim oReader As SQLiteDataReader
@@ -562,7 +569,8 @@ Public Class FrmAssorb
             s.Nr = grdStrutt.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
         End If
 
-        Aggiorna()
+        ' After the grid has ended the edit: Aggiorna clears its rows.
+        BeginInvoke(New MethodInvoker(AddressOf Aggiorna))
 
     End Sub
 

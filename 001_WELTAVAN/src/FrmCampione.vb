@@ -6,6 +6,13 @@ Public Class FrmCampione
     Private campione As ClsCampione
     Public ID As Integer
     Public TipoRap As Byte
+    ''' <summary>
+    ''' Mono raises no Activated when an MDI child that was hidden (PulisciForm, a detail form's OK)
+    ''' is shown again, so showing it reloads it as activating does.
+    ''' </summary>
+    Private Sub FrmCampione_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then FrmCampione_Activated(sender, e)
+    End Sub
     Private Sub FrmCampione_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         campione = prog.calcoli(TipoRap)(ID)
         txtDescr.Text = campione.descr

@@ -4,6 +4,13 @@ Public Class FrmClassificazione
 
     Public IDelem As Int32
 
+    ''' <summary>
+    ''' Mono raises no Activated when an MDI child that was hidden (PulisciForm, a detail form's OK)
+    ''' is shown again, so showing it reloads it as activating does.
+    ''' </summary>
+    Private Sub FrmClassificazione_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then FrmClass_Activated(sender, e)
+    End Sub
     Private Sub FrmClass_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' Runs on every activation, so the grid follows project changes made in other forms.
         CaricaTot()

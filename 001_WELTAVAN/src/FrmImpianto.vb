@@ -74,6 +74,13 @@ Public Class FrmImpianto
         bLoading = False
     End Sub
 
+    ''' <summary>
+    ''' Mono raises no Activated when an MDI child that was hidden (PulisciForm, a detail form's OK)
+    ''' is shown again, so showing it reloads it as activating does.
+    ''' </summary>
+    Private Sub FrmImpianto_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then FrmImpianto_Activated(sender, e)
+    End Sub
     Private Sub FrmImpianto_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' ID 0 keeps the form's own new ClsImpianto instead of loading one from Prog.calcoli.
         If ID = 0 Then

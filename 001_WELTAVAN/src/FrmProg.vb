@@ -145,6 +145,13 @@ Public Class FrmProg
     End Sub
 
     ''' <summary>
+    ''' Mono raises no Activated when an MDI child that was hidden (PulisciForm, a detail form's OK)
+    ''' is shown again, so showing it reloads it as activating does.
+    ''' </summary>
+    Private Sub FrmProg_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then FrmProg_Activated(sender, e)
+    End Sub
+    ''' <summary>
     ''' This reloads from Prog on every activation. Setting each Text fires its TextChanged handler,
     ''' which writes the same value back.
     ''' </summary>

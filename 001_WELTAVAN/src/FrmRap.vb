@@ -89,15 +89,15 @@ Public Class FrmRap
                             ' Numero di misure
                             If .Mui <> CInt(GrdRap.Rows(e.RowIndex).Cells(2).Value) Then
                                 .Mui = CInt(GrdRap.Rows(e.RowIndex).Cells(2).Value)
-                                ' Rebuilt so that the pass/fail colouring of column 3 follows the
-                                ' new value.
-                                Carica()
+                                ' Rebuilt, after the grid has ended the edit (clearing its rows inside CellEndEdit
+                                ' breaks the grid's move to the next cell), so the colouring of column 3 follows.
+                                BeginInvoke(New MethodInvoker(AddressOf Carica))
                             End If
                         Case 3
                             ' Livello acustico
                             If .Li <> Val(ZenvozoUtil.VirgPunto(GrdRap.Rows(e.RowIndex).Cells(3).Value.ToString)) Then
                                 .Li = Val(ZenvozoUtil.VirgPunto(GrdRap.Rows(e.RowIndex).Cells(3).Value.ToString))
-                                Carica()
+                                BeginInvoke(New MethodInvoker(AddressOf Carica))
                             End If
                     End Select
                 End With
@@ -110,7 +110,7 @@ Public Class FrmRap
                             ' Numero di misure
                             If .Mui <> CInt(GrdRap.Rows(e.RowIndex).Cells(2).Value) Then
                                 .Mui = CInt(GrdRap.Rows(e.RowIndex).Cells(2).Value)
-                                Carica()
+                                BeginInvoke(New MethodInvoker(AddressOf Carica))
                             End If
                     End Select
                 End With
@@ -131,6 +131,13 @@ Public Class FrmRap
             Case Else
                 LblRap.Text = Format(Prog.Req(TipoRap), "0.0")
         End Select
+    End Sub
+    ''' <summary>
+    ''' Mono raises no Activated when an MDI child that was hidden (PulisciForm, a detail form's OK)
+    ''' is shown again, so showing it reloads it as activating does.
+    ''' </summary>
+    Private Sub FrmRap_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then FrmRap_Activated(sender, e)
     End Sub
     ''' <summary>
     ''' Runs on every activation, including the return from a detail form that hid this one.

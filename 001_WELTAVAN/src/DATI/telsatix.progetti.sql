@@ -9,10 +9,10 @@ INSERT INTO alpha VALUES (4,'SOF',0,'Intonaco su laterocemento','',0.01,0.02,0.0
 INSERT INTO alpha VALUES (5,'SOF',0,'Controsoffitto in pannelli di fibra minerale','',0.30,0.55,0.80,0.90,0.90,0.85);
 INSERT INTO alpha VALUES (6,'PAR',0,'Muratura intonacata','',0.01,0.02,0.02,0.02,0.03,0.04);
 INSERT INTO alpha VALUES (7,'PAR',0,'Calcestruzzo a vista','',0.01,0.01,0.02,0.02,0.02,0.03);
-INSERT INTO alpha VALUES (8,'BUF',0,'Vetro di finestra','',0.35,0.25,0.18,0.12,0.07,0.04);
-INSERT INTO alpha VALUES (9,'BUF',0,'Porta in legno','',0.14,0.10,0.06,0.08,0.10,0.10);
-INSERT INTO alpha VALUES (10,'RIS',0,'Tendaggio pesante drappeggiato','',0.14,0.35,0.55,0.72,0.70,0.65);
-INSERT INTO alpha VALUES (11,'RIS',0,'Pannelli di legno su intercapedine','',0.28,0.22,0.17,0.09,0.10,0.11);
+INSERT INTO alpha VALUES (8,'BUF',1,'Baffle sospeso in fibra minerale 120x60 cm','',0.10,0.30,0.60,0.90,1.00,1.00);
+INSERT INTO alpha VALUES (9,'VAR',0,'Vetro di finestra','',0.35,0.25,0.18,0.12,0.07,0.04);
+INSERT INTO alpha VALUES (10,'RIS',0,'Pannello forato risonante su intercapedine','',0.40,0.70,0.50,0.30,0.20,0.15);
+INSERT INTO alpha VALUES (11,'RIS',0,'Pannelli di legno su intercapedine (risonatore a membrana)','',0.28,0.22,0.17,0.09,0.10,0.11);
 INSERT INTO alpha VALUES (12,'UMA',1,'Persona seduta','',0.25,0.35,0.42,0.46,0.50,0.50);
 INSERT INTO alpha VALUES (13,'UMA',1,'Alunno seduto al banco','',0.15,0.25,0.30,0.35,0.38,0.38);
 INSERT INTO alpha VALUES (14,'ARR',1,'Sedia imbottita','',0.15,0.30,0.30,0.30,0.30,0.30);
