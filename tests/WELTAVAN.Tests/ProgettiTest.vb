@@ -74,7 +74,8 @@ Public Class ProgettiTest
         Assert.Equal(31.5, CType(letto.calcoli(4)(1), ClsImpianto).Li)
         Assert.Equal("Ascensore", CType(letto.calcoli(5)(1), ClsImpianto).descr)
         Dim amb = CType(letto.calcoli(9)(1), ClsAssorb)
-        Assert.Equal({"Aula", "100", "1", "5", "1"}, {amb.descr, CStr(amb.Vol), CStr(amb.Tipo), CStr(amb.DestUso), CStr(amb.TipoScuola)})
+        ' FrmProg, shown by the opening, hands the project's destination of use to the calculations.
+        Assert.Equal({"Aula", "100", "1", "2", "1"}, {amb.descr, CStr(amb.Vol), CStr(amb.Tipo), CStr(amb.DestUso), CStr(amb.TipoScuola)})
         Assert.Equal(2, amb.elemAss.Count)
         Assert.Equal(4, amb.elemAss(1).Nr)
         Assert.Equal(0.4, amb.elemAss(0).alpha(2))
