@@ -964,8 +964,9 @@ Public Class FrmRTFrep
         pdfren.Document = view.Document
         pdfren.RenderDocument()
         pdfren.PdfDocument.Save(titolo)
-        ' The saved file is opened with the program Windows associates with .pdf.
-        System.Diagnostics.Process.Start(titolo)
+        ' The saved file is opened with the program the desktop associates with .pdf (xdg-open: Mono
+        ' cannot shell-open a document itself).
+        System.Diagnostics.Process.Start("xdg-open", """" & titolo & """")
 
     End Sub
 
