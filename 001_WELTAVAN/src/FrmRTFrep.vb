@@ -2385,7 +2385,7 @@ Public Class FrmRTFrep
             ' If the joint description cannot be read, the cell is left empty and the row is still
             ' completed with its value.
             Try
-                riga.Cells(2).AddParagraph(div.giunto(i - 1).Descr)
+                riga.Cells(2).AddParagraph(div.giunto(i).Descr)
             Catch ex As Exception
 
             End Try
@@ -2406,7 +2406,7 @@ Public Class FrmRTFrep
             End If
 
             Try
-                riga.Cells(2).AddParagraph(div.giunto(i - 1).Descr)
+                riga.Cells(2).AddParagraph(div.giunto(i).Descr)
             Catch ex As Exception
 
             End Try
@@ -2427,7 +2427,7 @@ Public Class FrmRTFrep
             End If
 
             Try
-                riga.Cells(2).AddParagraph(div.giunto(i - 1).Descr)
+                riga.Cells(2).AddParagraph(div.giunto(i).Descr)
             Catch ex As Exception
 
             End Try
