@@ -155,7 +155,7 @@ Public Class RelazioniTest
         calp.CalcIndice()
         Prog.calcoli(3).Add(calp)
         Prog.calcoli(4).Add(New ClsImpianto With {.descr = "Caldaia", .Li = 31.5, .Mui = 1})
-        Dim amb As New ClsAssorb With {.descr = "Aula", .Vol = 100, .Tipo = 1, .DestUso = 5, .TipoScuola = 1}
+        Dim amb As New ClsAssorb With {.descr = "Aula", .Mui = 1, .Vol = 100, .Tipo = 1, .DestUso = 5, .TipoScuola = 1}
         Dim sup As New ClsElemAssorb With {.descr = "Pareti", .Area = 40}
         For i As Integer = 0 To 5
             sup.Aass(i) = 0.2
@@ -185,7 +185,7 @@ Public Class RelazioniTest
         Assert.Matches("Parete tra gli alloggi\s+1\s+48.3", t(0)(0))
         Assert.Matches("Solaio camere\s+1\s+78.0", t(0)(0))
         Assert.Matches("Caldaia\s+1\s+31.5", t(0)(0))
-        Assert.Matches("Aula\s+0\s+2.0", t(0)(0))
+        Assert.Matches("Aula\s+1\s+2.0", t(0)(0))
         Assert.Matches("T60 medio \(250 Hz - 2000 Hz\)\s+2.00 s", t(1)(0))
     End Sub
 
