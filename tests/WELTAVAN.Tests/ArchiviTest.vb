@@ -141,6 +141,22 @@ Public Class ArchiviTest
     End Sub
 
     <Fact>
+    Public Sub ElementoPredefinito_SceltoDallArchivio()
+        NuovoUtente()
+        Dim f As New FrmElem With {.tipoCalc = 1}
+        f.Show()
+        Evento(f, "FrmElem_Activated", EventArgs.Empty)   ' shows the tree of the façade elements
+        f.trvElemFacc.SelectedNode = f.trvElemFacc.Nodes.Find("SE", True)(0)
+        Assert.Equal(2, f.GrdElem.Rows.Count)            ' the catalogue's windows
+        Evento(f, "GrdElem_RowEnter", New DataGridViewCellEventArgs(0, 1))
+        Assert.Equal("Porta-finestra in legno con vetro stratificato", f.txtDescrPar.Text)
+        Assert.Equal("38.0", f.lblRw.Text)
+        Assert.Equal(2.6, f.elem.Area(0))
+        Assert.True(f.btnIns.Enabled)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Fonoassorbente_SalvatoEdElencato()
         NuovoUtente()
         Dim f As frmAssUte = WELTAVAN.My.MyProject.Forms.frmAssUte
