@@ -520,6 +520,7 @@ Public Class FrmRap
         ' New items take the project's current intended use.
         nuovo.DestUso = Prog.DestUso
         If Prog.TipoCalc = 2 Then
+            nuovocamp.Tipo = TipoRap
             Prog.calcoli(TipoRap).Add(nuovocamp)
         Else
             If TipoRap = 4 Or TipoRap = 5 Then

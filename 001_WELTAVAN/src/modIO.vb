@@ -1140,6 +1140,7 @@ Module modIO
     ''' </summary>
     Public Function ApriCamp(ByVal tipo As Integer, ByVal ID As Integer, ByRef cnn As SQLite.SQLiteConnection) As ClsCampione
         Dim camp As New ClsCampione(Prog.Bfiducia)
+        camp.Tipo = tipo
         Dim cmd As New SQLite.SQLiteCommand("SELECT * FROM calc WHERE ID = " + CStr(ID) + " AND tipo=" + CStr(tipo), cnn)
         Dim dr As SQLite.SQLiteDataReader
         dr = cmd.ExecuteReader

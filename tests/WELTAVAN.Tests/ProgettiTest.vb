@@ -150,7 +150,8 @@ Public Class ProgettiTest
     End Sub
 
     ''' <summary>
-    ''' Walls (correction -1), 10 units, 3 tested: 50, 52, 54 → Xc 49, 51, 53, Xe 51.0,
+    ''' A sample added by FrmRap's Aggiungi nuovo to the walls (correction -1), 10 units, 3 tested:
+    ''' 50, 52, 54 → Xc 49, 51, 53, Xe 51.0,
     ''' Ss = √(8·7/(2·9)) = 1.76. At 95 %: K = t(0.975; 2)/√3 = 2.48, Us 4.4, Xh 46.6;
     ''' at 55 %: K = t(0.775; 2)/√3 = 0.54, Us 1.0, Xh 50.0.
     ''' </summary>
@@ -161,15 +162,21 @@ Public Class ProgettiTest
         NuovoUtente()
         Principale()
         Prog = New ClsUnitaImm(2) With {.Bfiducia = bf}
-        Dim camp As New ClsCampione(bf) With {.descr = "Pareti alloggi", .Tipo = 2, .Mh = 10}
-        camp.X(1) = 50 : camp.X(2) = 52 : camp.X(3) = 54
-        Prog.calcoli(2).Add(camp)
+        Forms.FrmRap = Nothing
+        Forms.FrmRap.TipoRap = 2
+        Forms.FrmRap.Show()
+        Forms.FrmRap.BtnNuovo.PerformClick()
         Forms.FrmCampione = Nothing
         Dim frm = Forms.FrmCampione
         frm.TipoRap = 2
         frm.ID = 1
         frm.Show()
         Application.DoEvents()
+        frm.txtDescr.Text = "Pareti alloggi"
+        frm.txtMh.Text = "10"
+        For i As Integer = 0 To 2
+            frm.grdX.Rows(i).Cells(0).Value = CStr(50 + 2 * i)
+        Next
         Assert.Equal("51.0", frm.lblXe.Text)
         Assert.Equal("1.76", frm.lblSs.Text)
         Assert.Equal(us, frm.lblUs.Text)
