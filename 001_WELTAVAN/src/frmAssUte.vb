@@ -5,6 +5,14 @@ Public Class frmAssUte
     Private IDel As Integer
     Private elem As New ClsElemAssorb
 
+    ''' <summary>
+    ''' Mono raises no Activated for this dialog when no window manager hands it the focus, so
+    ''' showing it loads the list as activating does.
+    ''' </summary>
+    Private Sub FrmAssUte_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then FrmAssUte_Activated(sender, e)
+    End Sub
+
     Private Sub FrmAssUte_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Every activation reloads all elements, whatever cboCat shows.
         CaricaMat(2)
