@@ -70,7 +70,8 @@ Public Class FrmDeltaLw
         Me.DialogResult = DialogResult.OK
     End Sub
 
-    Private Sub FrmDeltaLw_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+    ''' <summary>Shown too: Mono raises no Activated when no window manager hands the dialog the focus.</summary>
+    Private Sub FrmDeltaLw_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated, MyBase.Shown
         TxtMassaSup.Text = acu.MassaSup.ToString
         ' If TipoDeltaL is neither 1 nor 2, the previous radio selection stays.
         If acu.TipoDeltaL = 1 Then rbtTipoMassCls.Checked = True

@@ -57,9 +57,10 @@ Public Class FrmDeltaRw
     ''' <summary>
     ''' Runs on every activation, not just the first. It reloads all fields from par and strAdd.
     ''' Setting each Text or Checked fires its change handler, which writes the value back and calls
-    ''' Aggiorna again.
+    ''' Aggiorna again. Shown too: Mono raises no Activated when no window manager hands the
+    ''' dialog the focus.
     ''' </summary>
-    Private Sub FrmDeltaRw_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub FrmDeltaRw_Activated(sender As Object, e As EventArgs) Handles Me.Activated, Me.Shown
         Carica()
     End Sub
 

@@ -55,9 +55,10 @@ Public Class frmFormaFacc
 
     ''' <summary>
     ''' Runs on every activation and pushes facc back into the controls; the handlers this triggers
-    ''' write the same values back.
+    ''' write the same values back. Shown too: Mono raises no Activated when no window manager
+    ''' hands the dialog the focus.
     ''' </summary>
-    Private Sub frmFormaFacc_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmFormaFacc_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated, Me.Shown
         lvwFacc.SelectedIndices.Clear()
         lvwFacc.SelectedIndices.Add(facc.IndForma)
         Select Case facc.IndH
