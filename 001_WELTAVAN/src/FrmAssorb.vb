@@ -14,6 +14,8 @@ Public Class FrmAssorb
 
         ' This call is required by the designer.
         InitializeComponent()
+        ' The report button, which the designer hides, is shown.
+        btnRel.Visible = True
 
         ' Add any initialization after the InitializeComponent() call.
 

@@ -13,6 +13,8 @@ Partial Public Class FrmDivInt
 
         'Chiamata richiesta da Progettazione Windows Form.
         InitializeComponent()
+        ' The report button, which the designer hides, is shown.
+        btnRelC.Visible = True
         ColForm(Me, My.Resources.dalsanix, ApplCol)
         MdiParent = FrmMainEcho
         Size = FrmMainEcho.MisuraInt

@@ -6,6 +6,8 @@ Public Class FrmFacciata
     Dim IDelem As Integer
     Public Sub New()
         Me.InitializeComponent()
+        ' The report button, which the designer hides, is shown.
+        btnRel.Visible = True
         Call ZenvozoForm.ColForm(Me, My.Resources.dalsanix, ApplCol)
 
         Me.MdiParent = FrmMainEcho

@@ -576,6 +576,8 @@ Public Class FrmMainEcho
     End Sub
     Public Sub CaricaAlbero()
         pnlLeft.Visible = True
+        ' The Relazione menu, which the designer hides, is shown once a project is open.
+        RelazioneToolStripMenuItem.Visible = True
         If Prog.Bclass = 1 Then
 
             TvwEcho.Nodes(0).Nodes(4).Text = "Lic - Impianti a funzionamento continuo"

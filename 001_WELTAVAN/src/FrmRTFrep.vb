@@ -23,8 +23,8 @@ Public Class FrmRTFrep
     Public Sub New()
         InitializeComponent()
 
-        ' The form opens as a child of FrmMainEcho.
-        Me.MdiParent = FrmMainEcho
+        ' The form opens as a window of its own: most callers show it with ShowDialog, which an MDI
+        ' child of FrmMainEcho refuses (InvalidOperationException).
         Call it.zenvozo.base.ZenvozoForm.ColForm(Me, My.Resources.dalsanix, ApplCol)
 
         btnBack.BackColor = System.Drawing.Color.White
