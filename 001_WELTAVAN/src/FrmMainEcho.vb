@@ -802,12 +802,12 @@ Public Class FrmMainEcho
 
     Private Sub ManualeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManualeToolStripMenuItem.Click
         Dim path As String = My.Application.Info.DirectoryPath + "/MANUALE/ManualeEcho8.pdf"
-        Process.Start(path)
+        Process.Start("xdg-open", """" & path & """")
     End Sub
 
     Private Sub MetodiStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MetodiStripMenuItem2.Click
         Dim path As String = My.Application.Info.DirectoryPath + "/MANUALE/MetodiCalcoloEcho71.pdf"
-        Process.Start(path)
+        Process.Start("xdg-open", """" & path & """")
     End Sub
 
     Private Sub ImportaDaVersioniPrecedentiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
