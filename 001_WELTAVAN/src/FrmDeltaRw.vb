@@ -254,6 +254,8 @@ Public Class FrmDeltaRw
 
     Private Sub TxtMsAdd_TextChanged(sender As Object, e As EventArgs) Handles TxtMsAdd.TextChanged
         strAdd.MassaSup = Val(ZenvozoUtil.VirgPunto(TxtMsAdd.Text))
+        ' ClsAcu.CalcDeltaRw reads the lining's own mass from acu.
+        strAdd.acu.MassaSup = strAdd.MassaSup
         Aggiorna()
     End Sub
 

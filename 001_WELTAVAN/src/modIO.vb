@@ -1243,6 +1243,8 @@ Module modIO
                     .descr = drC("descr").ToString
                     .descrDett = drC("descrDett").ToString
                     .MassaSup = drC("massaSup")
+                    ' ClsAcu.CalcDeltaRw reads the lining's own mass from acu.
+                    .acu.MassaSup = .MassaSup
                     .acu.RigDin = drC("datoAdd")
                     .acu.SpessD(0) = drC("datoAdd")
                     .acu.DeltaRw = drC("DRw")
@@ -1368,6 +1370,8 @@ Module modIO
                 .descr = dr("descr").ToString
                 .descrDett = dr("descrDett").ToString
                 .MassaSup = dr("massaSup")
+                ' ClsAcu.CalcDeltaRw reads the lining's own mass from acu.
+                .acu.MassaSup = .MassaSup
                 .acu.RigDin = dr("datoAdd")
                 .acu.SpessD(0) = dr("datoAdd")
 
