@@ -160,8 +160,9 @@ Module modGraf
     ''' </summary>
     Public Function RidImg(fImg As String, w As Double, maxH As Double) As String
 
-        ' Now.ToBinary gives each call its own temp file name.
-        Dim myImg As String = My.Computer.FileSystem.SpecialDirectories.Temp & "\fImg" & Now.ToBinary & "Rid.png"
+        ' Now.ToBinary gives each call its own temp file name. Path.Combine: under Mono, Bitmap.Save
+        ' takes a backslash as part of the file name.
+        Dim myImg As String = System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "fImg" & Now.ToBinary & "Rid.png")
 
         Dim ImgOr As Image
         Try

@@ -24,6 +24,8 @@ Public Class RelazioniTest
         Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim testo As String = p.StandardOutput.ReadToEnd
         p.WaitForExit()
+        ' MigraDoc writes "Image '...' not found" where a picture it adds is missing.
+        Assert.DoesNotContain("not found", testo)
         Return {testo, File.ReadAllText(rtf)}
     End Function
 
@@ -103,6 +105,9 @@ Public Class RelazioniTest
         Assert.Matches("Massa superficiale\s+270.0\s+kg/m²", t(0))
         ' The layer drawing, saved to the temp folder, is in the PDF.
         Assert.True(File.Exists(Path.Combine(My.Computer.FileSystem.SpecialDirectories.Temp, "WELTAVAN 7", "graf0-0.png")))
+        ' A catalogue element's picture comes from the resources, reduced to 5 cm (modGraf.RidImg).
+        Forms.FrmRTFrep.CreaDocPar(New ClsParete("TPS") With {.descr = "Laterizio forato", .file = "AME1"})
+        Assert.Contains("Struttura: Laterizio forato", Esporta(Forms.FrmRTFrep, "catalogo")(0))
     End Sub
 
     ''' <summary>A partition (CalcoliTest's junctions) whose separating wall is Muro, flanked by eight walls.</summary>
