@@ -980,7 +980,9 @@ Public Class FrmRTFrep
 
         Dim pd As New MigraDoc.Rendering.Printing.MigraDocPrintDocument
         Dim pr As New PrintDialog
-        If pr.ShowDialog() <> DialogResult.OK Then Exit Sub
+        ' Mono's dialog also returns OK where no printer is installed (Windows' dialog then refuses):
+        ' nothing is printed, as there.
+        If pr.ShowDialog() <> DialogResult.OK OrElse Not pr.PrinterSettings.IsValid Then Exit Sub
         pd.PrinterSettings = pr.PrinterSettings
         ' Choosing "Selection" in the print dialog prints only the page shown in the preview.
         If pr.PrinterSettings.PrintRange = System.Drawing.Printing.PrintRange.Selection Then pd.SelectedPage = view.Page
