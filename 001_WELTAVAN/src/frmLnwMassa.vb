@@ -53,7 +53,7 @@ Public Class FrmLnwMassa
                             ' Unchecking raises CheckedChanged again, but that call does nothing
                             ' because Checked is now False.
                             rb.Checked = False
-                            .FormRw = 0
+                            .FormLnw = 0
                             lblLnw.Text = ""
 
                         End If
