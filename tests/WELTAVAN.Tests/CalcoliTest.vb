@@ -101,6 +101,30 @@ Public Class CalcoliTest
     End Sub
 
     ''' <summary>
+    ''' An external lining (TipoDeltaR 11, bonded on 40 % of the area) placed on flanking wall 1 as
+    ''' FrmDivInt places it: 20 kg/m² on s' 10 MN/m³ gives f0 = 160·√(10·0.4·(1/300 + 1/20)) = 74 Hz,
+    ''' so DeltaRw = 35 - 53/2 = 8.5 dB (EN ISO 12354-1 table D.1), added in full to the paths 1-5
+    ''' and 1-S of junction 1 (62.41 to 70.91, 63.40 to 71.90) and not to S-5.
+    ''' </summary>
+    <Fact>
+    Public Sub Divisorio_RivestimentoEsternoSuUnaLaterale_EntraNeiSuoiPercorsi()
+        NuovoUtente()
+        Dim div As ClsDivisorio = Divisorio()
+        Dim cappotto As New ClsParete(Nothing) With {.cat = "APE", .MassaSup = 20}
+        cappotto.acu.MassaSup = 20
+        cappotto.acu.RigDin = 10
+        cappotto.acu.S0 = 40
+        cappotto.acu.TipoDeltaR = 11
+        div.strAdd(1) = cappotto.Clone()
+        div.strAdd(1).acu.CalcDeltaRw(div.par(1).MassaSup, div.par(1).acu.Rw, 0)
+        div.CalcIndice()
+        Assert.Equal(8.5, div.strAdd(1).acu.DeltaRw, 2)
+        Assert.Equal(70.91, div.Rij(1, 1), 2)
+        Assert.Equal(71.9, div.Rij(1, 2), 2)
+        Assert.Equal(63.4, div.Rij(1, 3), 2)
+    End Sub
+
+    ''' <summary>
     ''' Floor 400 kg/m², 20 m², Ln,w 78, Rw 55 with a floating screed of DeltaLw 25 (handed back by
     ''' FrmDeltaLw as a clone of its ClsAcu); four walls below, 250 kg/m², Rw 50, on rigid cross
     ''' junctions 4 and 5 m long. Kij = 8.7 + 5.7·lg(250/400)² = 8.94, Lij = 53 + 2.5 - 8.94 -
@@ -161,7 +185,7 @@ Public Class CalcoliTest
     ''' <summary>
     ''' The three calculations go into a copy of the project template with SalvaFacc, SalvaDiv and
     ''' SalvaCalp (as modIO.SalvaProg calls them) and come back whole with ApriFacc, ApriDiv and
-    ''' ApriCalp (as FrmMainEcho.ApriProg does), index included.
+    ''' ApriCalp (as FrmMainEcho.ApriProg does), index and a calculated lining included.
     ''' </summary>
     <Fact>
     Public Sub SalvaEApri_RestituisconoICalcoli()
@@ -177,6 +201,11 @@ Public Class CalcoliTest
         div.DestUso = 1
         div.Vol = 45
         div.strAdd(9).acu.DeltaRw = 8
+        div.strAdd(0).MassaSup = 20
+        div.strAdd(0).acu.MassaSup = 20
+        div.strAdd(0).acu.RigDin = 10
+        div.strAdd(0).acu.TipoDeltaR = 1
+        div.strAdd(0).acu.CalcDeltaRw(200, 50, 0)
         div.CalcIndice()
         Dim calp As New ClsCalpestio(0) With {.descr = "Solaio"}
         calp.par(0) = Elemento("TSL", 20, 55, 400)
@@ -199,6 +228,9 @@ Public Class CalcoliTest
             Dim d As ClsDivisorio = ApriDiv(1, cnn)
             Assert.Equal(2, d.Tipo)
             Assert.Equal(8, d.strAdd(9).acu.DeltaRw)
+            ' FrmDivInt.AggElem recomputes a calculated lining as it shows it.
+            d.strAdd(0).acu.CalcDeltaRw(d.par(0).MassaSup, d.par(0).acu.Rw, 0)
+            Assert.Equal(div.strAdd(0).acu.DeltaRw, d.strAdd(0).acu.DeltaRw, 6)
             Assert.Equal(4, d.giunto(2).Lungh)
             Assert.Equal(1, d.giunto(2).Tipo)
             Assert.Equal(div.Rw, d.Rw, 6)
