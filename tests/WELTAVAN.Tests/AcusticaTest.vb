@@ -1,0 +1,208 @@
+Imports System.Reflection
+Imports it.zenvozo.base
+Imports WELTAVAN
+
+''' <summary>
+''' Jobs 6, 7 and 15 (issue 4): the formulas of ClsAcu against hand computations, the mass ranges
+''' of the formula dialogs, and each dialog's result reaching the element it was opened for.
+''' </summary>
+Public Class AcusticaTest
+
+    ''' <summary>Rw from mass for each code of FRMRwMassa's radio-button tags.</summary>
+    <Theory>
+    <InlineData(1, 120, 41.58)> <InlineData(1, 300, 49.54)>
+    <InlineData(2, 120, 39.58)> <InlineData(2, 300, 47.54)>
+    <InlineData(3, 120, 35.97)> <InlineData(3, 300, 50.89)>
+    <InlineData(4, 120, 33.97)> <InlineData(4, 300, 48.89)>
+    <InlineData(5, 120, 38.24)> <InlineData(5, 300, 51.02)>
+    <InlineData(6, 120, 41.37)> <InlineData(6, 300, 54.26)>
+    <InlineData(7, 120, 37.17)> <InlineData(7, 300, 53.08)>
+    <InlineData(8, 120, 39.35)> <InlineData(8, 300, 46.11)>
+    <InlineData(9, 120, 42.71)> <InlineData(9, 300, 51.33)>
+    <InlineData(10, 120, 43.24)> <InlineData(10, 300, 49.96)>
+    <InlineData(11, 120, 40.69)> <InlineData(11, 300, 49.21)>
+    <InlineData(12, 120, 40.69)> <InlineData(12, 300, 50.68)>
+    <InlineData(13, 120, 45.87)> <InlineData(13, 300, 56.25)>
+    <InlineData(15, 120, 45.58)> <InlineData(15, 300, 53.54)>
+    <InlineData(16, 120, 43.69)> <InlineData(16, 300, 53.68)>
+    <InlineData(17, 120, 45.28)> <InlineData(17, 300, 58.25)>
+    <InlineData(20, 120, 39.82)> <InlineData(20, 300, 48.97)>
+    <InlineData(21, 120, 41.37)> <InlineData(21, 300, 54.26)>
+    <InlineData(22, 120, 42.71)> <InlineData(22, 300, 51.33)>
+    <InlineData(23, 120, 42.05)> <InlineData(23, 300, 54.34)>
+    Public Sub Rw_DallaMassa(ByVal form As Integer, ByVal m As Double, ByVal atteso As Double)
+        Dim acu As New ClsAcu With {.MassaSup = m, .FormRw = form}
+        Assert.Equal(atteso, acu.Rw, 2)
+    End Sub
+
+    ''' <summary>Formulas that also read thicknesses (cm): fibrous layer d (14), board walls d and e (18, 19).</summary>
+    <Fact>
+    Public Sub Rw_DallaMassaEDaiSpessori()
+        Dim acu As New ClsAcu With {.MassaSup = 200, .FormRw = 14}
+        acu.SpessD(1) = 5
+        Assert.Equal(53.01, acu.Rw, 2)  ' 20 lg 200 + 10 lg 5
+        acu.MassaSup = 300 : acu.SpessD(1) = 8
+        Assert.Equal(58.57, acu.Rw, 2)
+        acu = New ClsAcu With {.MassaSup = 22, .FormRw = 18, .SpessE = 5}
+        acu.SpessD(1) = 7.5
+        Assert.Equal(41.68, acu.Rw, 2)  ' 20 lg(22 * 7.5) - 6 + 5 * 5/7.5
+        acu = New ClsAcu With {.MassaSup = 44, .FormRw = 19, .SpessE = 15}
+        acu.SpessD(1) = 15
+        Assert.Equal(59.39, acu.Rw, 2)  ' 20 lg(44 * 15) - 2 + 5
+        acu.Rw = 0                       ' a value set (cancel) drops the formula
+        Assert.Equal(0, acu.Rw)
+    End Sub
+
+    <Theory>
+    <InlineData(1, 120, 91.23)> <InlineData(1, 300, 77.3)>
+    <InlineData(2, 120, 87.23)> <InlineData(2, 300, 73.3)>
+    <InlineData(3, 120, 91.02)> <InlineData(3, 300, 81.07)>
+    Public Sub Lnw_DallaMassa(ByVal form As Integer, ByVal m As Double, ByVal atteso As Double)
+        Dim acu As New ClsAcu With {.MassaSup = m, .FormLnw = form}
+        Assert.Equal(atteso, acu.Lnw, 2)
+    End Sub
+
+    ''' <summary>EN 12354-2 Annex C: f0 = 160 sqrt(s'/m'); 30 lg(500/f0) + 3 or 40 lg(500/f0) - 2.</summary>
+    <Theory>
+    <InlineData(1, 100, 20, 28.33)> <InlineData(1, 80, 10, 31.39)>
+    <InlineData(2, 40, 30, 20.29)> <InlineData(2, 60, 15, 29.84)>
+    <InlineData(0, 60, 15, 7.5)>
+    Public Sub DeltaLw_DalMassettoEDallaRigidita(ByVal tipo As Byte, ByVal m As Double, ByVal s As Double, ByVal atteso As Double)
+        Dim acu As New ClsAcu With {.DeltaLw = 7.5, .TipoDeltaL = tipo, .MassaSup = m, .RigDin = s}
+        Assert.Equal(atteso, acu.DeltaLw, 2)
+    End Sub
+
+    ''' <summary>EN ISO 12354-1 Annex D: f0 and Table D.1 (interpolated on lg f), lab value, -2 dB.</summary>
+    <Fact>
+    Public Sub CalcDeltaRw_DallaFrequenzaDiRisonanza()
+        ' bonded: f0 = 160 sqrt(10 (1/200 + 1/25)) = 107.3 Hz, between 9 (100 Hz) and 7 (125 Hz) for Rw 46
+        Dim acu As New ClsAcu With {.TipoDeltaR = 1, .MassaSup = 25, .RigDin = 10}
+        acu.CalcDeltaRw(200, 46, 0)
+        Assert.Equal(107.33, acu.F0, 2)
+        Assert.Equal(8.37, acu.DeltaRw, 2)
+        ' s' 100 on 250 kg/m2: f0 = 371.8 Hz, between -5 (315) and -7 (400)
+        acu.RigDin = 100 : acu.MassaSup = 20
+        acu.CalcDeltaRw(250, 50)
+        Assert.Equal(-6.39, acu.DeltaRw, 2)
+        ' on a frame, d 5 cm: f0 = 160 sqrt(0.111/0.05 (1/200 + 1/20)) = 55.9 Hz: 35 - 50/2
+        acu = New ClsAcu With {.TipoDeltaR = 2, .MassaSup = 20}
+        acu.SpessD(0) = 0.05
+        acu.CalcDeltaRw(200, 50, 0)
+        Assert.Equal(10, acu.DeltaRw, 2)
+        ' external bonded lining glued on 40 %, anchors in mineral wool: f0 from 0.4 s'; X -2; then -2 dB
+        acu = New ClsAcu With {.TipoDeltaR = 11, .MassaSup = 15, .RigDin = 30, .S0 = 40, .Bancor = 1, .TipoIso = 1, .BdeltaRwCorr = 1}
+        acu.CalcDeltaRw(300, 52, 0)
+        Assert.Equal(0.4, acu.A, 2)
+        Assert.Equal(146.64, acu.F0, 2)
+        Assert.Equal(2.71, acu.DeltaRwRif, 2)
+        Assert.Equal(-1.29, acu.DeltaRw, 2)
+        ' laboratory value; typed by hand (TipoDeltaR 0) stays
+        acu.BdeltaRwlab = 1 : acu.DeltaRwLab = 9 : acu.BdeltaRwCorr = 0
+        acu.CalcDeltaRw(300, 52, 0)
+        Assert.Equal(9, acu.DeltaRw)
+        acu.TipoDeltaR = 0 : acu.DeltaRw = 4
+        acu.CalcDeltaRw(300, 52, 0)
+        Assert.Equal(4, acu.DeltaRw)
+    End Sub
+
+    ''' <summary>frmRwSerr: Rw of the catalogue type plus the corrections ticked.</summary>
+    <Fact>
+    Public Sub RwSerramento_DalTipoEDagliAggiustamenti()
+        NuovoUtente()
+        Dim frm As New frmRwSerr
+        frm.Show()
+        Application.DoEvents()
+        ' row 4: Rw 35, Kra -2, Kf15 +2; single pane >= 3 m2 -2; door -2
+        Invoca(frm, "grdRw_CellClick", frm.grdRw, New DataGridViewCellEventArgs(0, 3))
+        Assert.Equal(35, frm.elem.acu.Rw)
+        frm.chkKra.Checked = True
+        frm.chkKf15.Checked = True
+        Assert.Equal(35, frm.elem.acu.Rw)
+        frm.chkKf3.Checked = True
+        frm.rbtKpPorta.Checked = True
+        Assert.Equal(31, frm.elem.acu.Rw)
+        Assert.Equal("31", frm.lblRw.Text)
+        frm.btnAnn.PerformClick()
+        Assert.Equal(0, frm.elem.acu.Rw)
+        frm.Close()
+    End Sub
+
+    ''' <summary>
+    ''' FRMRwMassa: a mass out of the chosen formula's range asks; "No" drops the formula and the
+    ''' previous Rw stays; an upper bound alone warns at the bound itself.
+    ''' </summary>
+    <Fact>
+    Public Sub RwMassa_FuoriDalCampo_ChiedeERifiuta()
+        Dim frm As New FrmRwMassa
+        frm.acu.MassaSup = 120
+        frm.acu.Rw = 44
+        frm.Show()
+        Application.DoEvents()
+        frm.rbtFormAltre.Checked = True
+        frm.rbtAltreMono.Checked = True
+        Dim msg As List(Of String) = RispondiNo(Sub() frm.rbtMono2.Checked = True)   ' France, m' > 150
+        Assert.Contains(msg, Function(m) m.Contains("Formula valida per m' > 150"))
+        Assert.False(frm.rbtMono2.Checked)
+        Assert.Equal(44, frm.acu.Rw)
+        msg = RispondiNo(Sub() frm.rbtMono3.Checked = True)                          ' France, m' < 150
+        Assert.Empty(msg)
+        Assert.Equal("39.3", frm.lblRw.Text.Replace(",", "."))
+        frm.TxtMassa.Text = "150"
+        frm.rbtMono3.Checked = False
+        msg = RispondiNo(Sub() frm.rbtMono3.Checked = True)
+        Assert.Contains(msg, Function(m) m.Contains("Formula valida per m' < 150"))
+        frm.rbtFormUNI.Checked = True
+        msg = RispondiNo(Sub() frm.rbtUNI150.Checked = True)                          ' m' 150: inside
+        Assert.Empty(msg)
+        frm.chkUNI.Checked = True                                                     ' -2 dB
+        Assert.Equal(37.5 * Math.Log10(150) - 44, frm.acu.Rw, 6)
+        frm.btnOk.PerformClick()
+        Assert.False(frm.Visible)
+        frm.Close()
+    End Sub
+
+    ''' <summary>frmLnwMassa: "No" to a formula out of its range drops it, so OK hands back the previous Lnw.</summary>
+    <Fact>
+    Public Sub LnwMassa_FuoriDalCampo_NoRestituisceIlValorePrecedente()
+        Dim frm As New FrmLnwMassa
+        frm.acu.MassaSup = 700
+        frm.acu.Lnw = 70
+        frm.Show()
+        Application.DoEvents()
+        Dim msg As List(Of String) = RispondiNo(Sub() frm.RbtFormUni.Checked = True)
+        Assert.Contains(msg, Function(m) m.Contains("100 < m'< 600"))
+        Assert.Equal(70, frm.acu.Lnw)
+        frm.acu.MassaSup = 300
+        frm.RbtFormUni.Checked = True
+        Assert.Equal(77.3, frm.acu.Lnw, 2)
+        frm.Close()
+    End Sub
+
+    ''' <summary>Calls a form's private handler as its control's event would.</summary>
+    Private Shared Sub Invoca(ByVal oggetto As Object, ByVal nome As String, ParamArray argomenti As Object())
+        oggetto.GetType.GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(oggetto, argomenti)
+    End Sub
+
+    ''' <summary>Runs azione answering "No" to every message box it opens; returns their texts.</summary>
+    Private Shared Function RispondiNo(ByVal azione As Action) As List(Of String)
+        Dim testi As New List(Of String)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If f.GetType.Name.Contains("MessageBox") Then
+                                       testi.Add(String.Join(" ", f.GetType.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
+                                                 Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) c.GetValue(f))))
+                                       f.DialogResult = DialogResult.No
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            azione()
+        Finally
+            t.Stop()
+        End Try
+        Return testi
+    End Function
+
+End Class
