@@ -10,7 +10,7 @@ Public Class FrmRwMassa
     ''' </summary>
     Private bLoading As Boolean = True
     Public acu As New ClsAcu
-    Private Sub FrmRw_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub FrmRw_Activated(sender As Object, e As EventArgs) Handles Me.Activated, Me.Shown
         ' Activated fires on every activation, including when a message box closes, so these
         ' fields are rewritten from acu each time. When this text changes, TxtMassa_TextChanged
         ' parses the one-decimal text back into MassaSup: 212.46 is shown, and parsed, as 212.5.
@@ -320,14 +320,16 @@ Public Class FrmRwMassa
         If acu.Rw = 0 Then
             MessageBox.Show("Selezionare la formula di calcolo")
         Else
-            Me.Hide()
+            ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+            Me.DialogResult = DialogResult.OK
         End If
     End Sub
 
     Private Sub BtnAnn_Click(sender As Object, e As EventArgs) Handles btnAnn.Click
         ' Zero marks the dialog as cancelled; BtnOk rejects the same value.
         acu.Rw = 0
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub TxtMassa_TextChanged(sender As Object, e As EventArgs) Handles TxtMassa.TextChanged

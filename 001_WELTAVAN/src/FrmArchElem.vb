@@ -385,9 +385,12 @@ Public Class FrmArchElem
             'Altri elementi
             With FrmRwMassa
                 .acu = elem.acu.Clone
+                ' The formulas read the mass from acu; the one the user gives there comes back to elem.
+                .acu.MassaSup = elem.MassaSup
                 .ShowDialog()
                 If .acu.Rw > 0 Then
                     elem.acu = .acu.Clone
+                    elem.MassaSup = .acu.MassaSup
                     txtMassaSup.Text = elem.MassaSup.ToString
                     txtRw.Text = elem.acu.Rw.ToString("0.0")
                 End If
@@ -436,6 +439,7 @@ Public Class FrmArchElem
     Private Sub BtnLnw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLnw.Click
         With FrmLnwMassa
             .acu = elem.acu.Clone
+            .acu.MassaSup = elem.MassaSup
             .ShowDialog()
             If .acu.Lnw > 0 Then
                 elem.acu = .acu.Clone
@@ -447,6 +451,7 @@ Public Class FrmArchElem
 
         With FrmDeltaLw
             .acu = elem.acu.Clone
+            .acu.MassaSup = elem.MassaSup
             .ShowDialog()
             If Not .acu Is Nothing Then
                 elem.acu = .acu.Clone

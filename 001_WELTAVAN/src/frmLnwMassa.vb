@@ -16,7 +16,7 @@ Public Class FrmLnwMassa
     ''' This runs on every activation, so the labels show whatever acu holds when the form is shown
     ''' again.
     ''' </summary>
-    Private Sub FrmLnwMassa_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub FrmLnwMassa_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated, MyBase.Shown
 
         lblMassa.Text = acu.MassaSup.ToString
         lblLnw.Text = Format(acu.Lnw, "0.0")
@@ -72,13 +72,15 @@ Public Class FrmLnwMassa
 
         ' A zero Lnw tells the caller no value was chosen.
         acu.Lnw = 0
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.Cancel
 
     End Sub
 
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles btnOk.Click
 
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 End Class

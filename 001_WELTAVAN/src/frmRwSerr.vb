@@ -156,13 +156,15 @@ Public Class frmRwSerr
             MessageBox.Show("Selezionare il tipo di serramento")
         Else
             ' Hide keeps the form and elem alive for the caller to read.
-            Me.Hide()
+            ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+            Me.DialogResult = DialogResult.OK
         End If
     End Sub
 
     Private Sub btnAnn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAnn.Click
         elem.acu.Rw = 0
-        Me.Hide()
+        ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
+        Me.DialogResult = DialogResult.Cancel
     End Sub
 
     Private Sub frmRwSerr_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load

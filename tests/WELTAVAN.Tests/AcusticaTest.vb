@@ -157,7 +157,7 @@ Public Class AcusticaTest
         frm.chkUNI.Checked = True                                                     ' -2 dB
         Assert.Equal(37.5 * Math.Log10(150) - 44, frm.acu.Rw, 6)
         frm.btnOk.PerformClick()
-        Assert.False(frm.Visible)
+        Assert.Equal(DialogResult.OK, frm.DialogResult)
         frm.Close()
     End Sub
 
@@ -167,9 +167,11 @@ Public Class AcusticaTest
         Dim frm As New FrmLnwMassa
         frm.acu.MassaSup = 700
         frm.acu.Lnw = 70
-        frm.Show()
-        Application.DoEvents()
-        Dim msg As List(Of String) = RispondiNo(Sub() frm.RbtFormUni.Checked = True)
+        Dim msg As List(Of String) = RispondiNo(Sub()
+                                                    frm.Show()
+                                                    Application.DoEvents()
+                                                    frm.RbtFormUni.Checked = True
+                                                End Sub)
         Assert.Contains(msg, Function(m) m.Contains("100 < m'< 600"))
         Assert.Equal(70, frm.acu.Lnw)
         frm.acu.MassaSup = 300
