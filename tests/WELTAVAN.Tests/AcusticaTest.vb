@@ -180,6 +180,60 @@ Public Class AcusticaTest
         frm.Close()
     End Sub
 
+    ''' <summary>
+    ''' Archive of elements: Rw and Lnw from the mass of a user floor, through FrmRwMassa and
+    ''' frmLnwMassa opened by its buttons, reach the element.
+    ''' </summary>
+    <Fact>
+    Public Sub ArchivioElementi_RwELnwDallaMassa_TornanoAllElemento()
+        NuovoUtente()
+        Dim m As FrmMainEcho = WELTAVAN.My.MyProject.Forms.FrmMainEcho
+        ConMessaggi(Sub()
+                        m.Show()
+                        Application.DoEvents()
+                    End Sub)
+        m.ArchivioElementiToolStripMenuItem.PerformClick()
+        Dim f As FrmArchElem = WELTAVAN.My.MyProject.Forms.FrmArchElem
+        f.trvElem.SelectedNode = f.trvElem.Nodes.Find("TSU", True)(0)
+        f.txtMassaSup.Text = "300"
+        Invoca(f, "TxtMassaSup_KeyUp", f.txtMassaSup, Nothing)
+        Guida(Of FrmRwMassa)(Sub() Invoca(f, "BtnRw_Click", f.btnRw, EventArgs.Empty),
+                             Sub(d)
+                                 d.rbtFormUNI.Checked = True
+                                 d.rbtUNI80.Checked = True       ' 20 lg 300
+                                 d.btnOk.PerformClick()
+                             End Sub)
+        Assert.Equal("49.5", f.txtRw.Text)
+        Guida(Of FrmLnwMassa)(Sub() Invoca(f, "BtnLnw_Click", f.btnLnw, EventArgs.Empty),
+                              Sub(d)
+                                  d.RbtFormUni.Checked = True    ' 164 - 35 lg 300
+                                  d.btnOk.PerformClick()
+                              End Sub)
+        Assert.Equal("77.3", f.txtLnw.Text)
+        f.Close()
+        m.Hide()
+    End Sub
+
+    ''' <summary>Runs azione, which opens a dialog of type T, and lets guida fill and close it once.</summary>
+    Private Shared Sub Guida(Of T As Form)(ByVal azione As Action, ByVal guida As Action(Of T))
+        Dim fatto As Boolean = False
+        Dim tm As New Timer With {.Interval = 300}
+        AddHandler tm.Tick, Sub()
+                                For Each d As Form In Application.OpenForms.Cast(Of Form).ToList
+                                    If Not fatto AndAlso TypeOf d Is T AndAlso d.Visible Then
+                                        fatto = True
+                                        guida(CType(d, T))
+                                    End If
+                                Next
+                            End Sub
+        tm.Start()
+        Try
+            ConMessaggi(azione)
+        Finally
+            tm.Stop()
+        End Try
+    End Sub
+
     ''' <summary>Calls a form's private handler as its control's event would.</summary>
     Private Shared Sub Invoca(ByVal oggetto As Object, ByVal nome As String, ParamArray argomenti As Object())
         oggetto.GetType.GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(oggetto, argomenti)
