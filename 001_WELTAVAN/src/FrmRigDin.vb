@@ -45,7 +45,8 @@ Public Class FrmRigDin
     End Sub
 
     Private Sub GrdRigDin_RowsRemoved(sender As Object, e As DataGridViewRowsRemovedEventArgs) Handles GrdRigDin.RowsRemoved
-        s1.RemoveAt(e.RowIndex)
+        ' Mono removes the grid's new row while the designer adds the columns, before any RowsAdded.
+        If e.RowIndex < s1.Count Then s1.RemoveAt(e.RowIndex)
     End Sub
 
     Private Sub GrdRigDin_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles GrdRigDin.CellEndEdit

@@ -234,6 +234,28 @@ Public Class AcusticaTest
         End Try
     End Sub
 
+    ''' <summary>FrmRigDin: resilient layers act in series (20 and 30 MN/m3 give 12); frmInfoRw opens.</summary>
+    <Fact>
+    Public Sub RigiditaDinamica_StratiInSerie_EInfoRwSiApre()
+        Dim frm As New FrmRigDin
+        frm.Show()
+        Application.DoEvents()
+        frm.GrdRigDin.Rows.Add()
+        frm.GrdRigDin.Rows.Add()
+        frm.GrdRigDin.Rows(0).Cells(0).Value = "20"
+        Invoca(frm, "GrdRigDin_CellEndEdit", frm.GrdRigDin, New DataGridViewCellEventArgs(0, 0))
+        frm.GrdRigDin.Rows(1).Cells(0).Value = "30"
+        Invoca(frm, "GrdRigDin_CellEndEdit", frm.GrdRigDin, New DataGridViewCellEventArgs(0, 1))
+        Assert.Equal(12, frm.S1tot, 6)
+        Assert.Equal("12.0", frm.LblRigDin.Text.Replace(",", "."))
+        frm.Close()
+        Dim info As New frmInfoRw
+        info.Show()
+        Application.DoEvents()
+        Assert.True(info.Visible)
+        info.Close()
+    End Sub
+
     ''' <summary>Calls a form's private handler as its control's event would.</summary>
     Private Shared Sub Invoca(ByVal oggetto As Object, ByVal nome As String, ParamArray argomenti As Object())
         oggetto.GetType.GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(oggetto, argomenti)
