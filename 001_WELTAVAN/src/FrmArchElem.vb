@@ -78,11 +78,11 @@ Public Class FrmArchElem
                 pnlRw.Visible = True
             End If
         End If
-        ' G categories already showed pnlRw above, relabelled as Rs. Windows show Rw without the
-        ' calculation button.
+        ' G categories already showed pnlRw above, relabelled as Rs. Predefined windows show Rw without
+        ' the calculation button; user windows get it (frmRwSerr).
         If Not (elem.Cat Like "A*" Or elem.Cat Like "P*" Or elem.Cat Like "G*") Then
             pnlRw.Visible = True
-            If Not elem.Cat Like "S*" Then btnRw.Visible = True
+            If elem.Cat <> "SE" Then btnRw.Visible = True
         End If
         If elem.Cat Like "TS*" Then
             pnlLnw.Visible = True

@@ -214,6 +214,32 @@ Public Class AcusticaTest
         m.Hide()
     End Sub
 
+    ''' <summary>Archivio elementi: a user window gets its Rw from frmRwSerr (type of row 4, Rw 35, door -2).</summary>
+    <Fact>
+    Public Sub ArchivioElementi_SerramentoUtente_RwDalTipo()
+        NuovoUtente()
+        Dim m As FrmMainEcho = WELTAVAN.My.MyProject.Forms.FrmMainEcho
+        ConMessaggi(Sub()
+                        m.Show()
+                        Application.DoEvents()
+                    End Sub)
+        m.ArchivioElementiToolStripMenuItem.PerformClick()
+        Dim f As FrmArchElem = WELTAVAN.My.MyProject.Forms.FrmArchElem
+        f.trvElem.SelectedNode = f.trvElem.Nodes.Find("SU", True)(0)
+        Assert.True(f.btnRw.Visible)
+        Guida(Of frmRwSerr)(Sub() f.btnRw.PerformClick(),
+                            Sub(d)
+                                Invoca(d, "grdRw_CellClick", d.grdRw, New DataGridViewCellEventArgs(0, 3))
+                                d.rbtKpPorta.Checked = True
+                                d.btnOk.PerformClick()
+                            End Sub)
+        Assert.Equal("33.0", f.txtRw.Text.Replace(",", "."))
+        f.trvElem.SelectedNode = f.trvElem.Nodes.Find("SE", True)(0)
+        Assert.False(f.btnRw.Visible)
+        f.Close()
+        m.Hide()
+    End Sub
+
     ''' <summary>Runs azione, which opens a dialog of type T, and lets guida fill and close it once.</summary>
     Private Shared Sub Guida(Of T As Form)(ByVal azione As Action, ByVal guida As Action(Of T))
         Dim fatto As Boolean = False
