@@ -44,12 +44,7 @@ Public NotInheritable Class ZenvozoIO
                 mat.ID = CInt(Campo(dr, "ID", 0))
                 mat.cat = Campo(dr, "cat", cat).ToString
                 mat.descr = Campo(dr, "descr", "").ToString
-                mat.Spess = CDbl(Campo(dr, "spess", 0))
-                mat.Rho = CDbl(Campo(dr, "rho", 0))
-                mat.Lambda = CDbl(Campo(dr, "lambda", 0))
-                mat.C = CDbl(Campo(dr, "C", 0)) * ZenvozoUtil.CalToJ
-                mat.Mu = CDbl(Campo(dr, "mu", 0))
-                mat.RigDin = CDbl(Campo(dr, "rigDin", 0))
+                LeggiDati(mat, dr)
                 mat.mVent = CInt(Campo(dr, "vent", 0))
                 If mat.Spess > 0 Then
                     If mat.Rho = 0 Then mat.Rho = CDbl(Campo(dr, "massaSup", 0)) / mat.Spess
@@ -76,12 +71,7 @@ Public NotInheritable Class ZenvozoIO
             If Not dr.Read Then Return
             mat.cat = Campo(dr, "cat", mat.cat).ToString
             mat.descr = Campo(dr, "nome", "").ToString
-            mat.Spess = CDbl(Campo(dr, "spess", 0))
-            mat.Rho = CDbl(Campo(dr, "rho", 0))
-            mat.Lambda = CDbl(Campo(dr, "lambda", 0))
-            mat.C = CDbl(Campo(dr, "C", 0)) * ZenvozoUtil.CalToJ
-            mat.Mu = CDbl(Campo(dr, "mu", 0))
-            mat.RigDin = CDbl(Campo(dr, "rigDin", 0))
+            LeggiDati(mat, dr)
         End Using
     End Sub
 
@@ -115,6 +105,19 @@ Public NotInheritable Class ZenvozoIO
             "spess DOUBLE DEFAULT 0, rho DOUBLE DEFAULT 0, lambda DOUBLE DEFAULT 0, C DOUBLE DEFAULT 0, mu DOUBLE DEFAULT 0, " &
             "rigDin DOUBLE DEFAULT 0, azienda VARCHAR(255) DEFAULT 'UTE')", cnn)
         cmd.ExecuteNonQuery()
+    End Sub
+
+    ''' <summary>
+    ''' Thickness, density, conductivity, specific heat (kept in kcal/(kg K) in the archives),
+    ''' vapour resistance and dynamic stiffness of mat from the current row of dr.
+    ''' </summary>
+    Private Shared Sub LeggiDati(ByVal mat As ClsMateriale, ByVal dr As DbDataReader)
+        mat.Spess = CDbl(Campo(dr, "spess", 0))
+        mat.Rho = CDbl(Campo(dr, "rho", 0))
+        mat.Lambda = CDbl(Campo(dr, "lambda", 0))
+        mat.C = CDbl(Campo(dr, "C", 0)) * ZenvozoUtil.CalToJ
+        mat.Mu = CDbl(Campo(dr, "mu", 0))
+        mat.RigDin = CDbl(Campo(dr, "rigDin", 0))
     End Sub
 
     ''' <summary>The value of column nome of the current row, or predef when the column is missing or null.</summary>
@@ -177,12 +180,7 @@ Public NotInheritable Class ZenvozoIO
                     mat.ID = CInt(Campo(dr, "ID", 0))
                     mat.cat = Campo(dr, "cat", "").ToString
                     mat.descr = Campo(dr, "descr", "").ToString
-                    mat.Spess = CDbl(Campo(dr, "spess", 0))
-                    mat.Rho = CDbl(Campo(dr, "rho", 0))
-                    mat.Lambda = CDbl(Campo(dr, "lambda", 0))
-                    mat.C = CDbl(Campo(dr, "C", 0)) * ZenvozoUtil.CalToJ
-                    mat.Mu = CDbl(Campo(dr, "mu", 0))
-                    mat.RigDin = CDbl(Campo(dr, "rigDin", 0))
+                    LeggiDati(mat, dr)
                     mat.mVent = CInt(Campo(dr, "vent", 0))
                     mat.EpsEst = CDbl(Campo(dr, "epsEst", 0.9))
                     mat.EpsInt = CDbl(Campo(dr, "epsInt", 0.9))
@@ -249,11 +247,8 @@ Public NotInheritable Class ZenvozoIO
                     Dim mat As New ClsMateriale
                     mat.cat = Campo(drS, "cat", "").ToString
                     mat.descr = Campo(drS, "descr", "").ToString
-                    mat.Spess = CDbl(Campo(drS, "spess", 0))
+                    LeggiDati(mat, drS)
                     If mat.Spess > 0 Then mat.Rho = CDbl(Campo(drS, "massaSup", 0)) / mat.Spess
-                    mat.Lambda = CDbl(Campo(drS, "lambda", 0))
-                    mat.C = CDbl(Campo(drS, "C", 0)) * ZenvozoUtil.CalToJ
-                    mat.Mu = CDbl(Campo(drS, "mu", 0))
                     mat.EpsEst = CDbl(Campo(drS, "epsEst", 0.9))
                     mat.EpsInt = CDbl(Campo(drS, "epsInt", 0.9))
                     mat.bUte = CByte(Campo(drS, "bUte", 0))
