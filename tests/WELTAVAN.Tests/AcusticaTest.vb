@@ -140,19 +140,19 @@ Public Class AcusticaTest
         Application.DoEvents()
         frm.rbtFormAltre.Checked = True
         frm.rbtAltreMono.Checked = True
-        Dim msg As List(Of String) = RispondiNo(Sub() frm.rbtMono2.Checked = True)   ' France, m' > 150
+        Dim msg As List(Of String) = ConMessaggi(Sub() frm.rbtMono2.Checked = True, DialogResult.No)   ' France, m' > 150
         Assert.Contains(msg, Function(m) m.Contains("Formula valida per m' > 150"))
         Assert.False(frm.rbtMono2.Checked)
         Assert.Equal(44, frm.acu.Rw)
-        msg = RispondiNo(Sub() frm.rbtMono3.Checked = True)                          ' France, m' < 150
+        msg = ConMessaggi(Sub() frm.rbtMono3.Checked = True, DialogResult.No)                          ' France, m' < 150
         Assert.Empty(msg)
         Assert.Equal("39.3", frm.lblRw.Text.Replace(",", "."))
         frm.TxtMassa.Text = "150"
         frm.rbtMono3.Checked = False
-        msg = RispondiNo(Sub() frm.rbtMono3.Checked = True)
+        msg = ConMessaggi(Sub() frm.rbtMono3.Checked = True, DialogResult.No)
         Assert.Contains(msg, Function(m) m.Contains("Formula valida per m' < 150"))
         frm.rbtFormUNI.Checked = True
-        msg = RispondiNo(Sub() frm.rbtUNI150.Checked = True)                          ' m' 150: inside
+        msg = ConMessaggi(Sub() frm.rbtUNI150.Checked = True, DialogResult.No)                          ' m' 150: inside
         Assert.Empty(msg)
         frm.chkUNI.Checked = True                                                     ' -2 dB
         Assert.Equal(37.5 * Math.Log10(150) - 44, frm.acu.Rw, 6)
@@ -167,11 +167,11 @@ Public Class AcusticaTest
         Dim frm As New FrmLnwMassa
         frm.acu.MassaSup = 700
         frm.acu.Lnw = 70
-        Dim msg As List(Of String) = RispondiNo(Sub()
+        Dim msg As List(Of String) = ConMessaggi(Sub()
                                                     frm.Show()
                                                     Application.DoEvents()
                                                     frm.RbtFormUni.Checked = True
-                                                End Sub)
+                                                End Sub, DialogResult.No)
         Assert.Contains(msg, Function(m) m.Contains("100 < m'< 600"))
         Assert.Equal(70, frm.acu.Lnw)
         frm.acu.MassaSup = 300
@@ -286,27 +286,5 @@ Public Class AcusticaTest
     Private Shared Sub Invoca(ByVal oggetto As Object, ByVal nome As String, ParamArray argomenti As Object())
         oggetto.GetType.GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(oggetto, argomenti)
     End Sub
-
-    ''' <summary>Runs azione answering "No" to every message box it opens; returns their texts.</summary>
-    Private Shared Function RispondiNo(ByVal azione As Action) As List(Of String)
-        Dim testi As New List(Of String)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If f.GetType.Name.Contains("MessageBox") Then
-                                       testi.Add(String.Join(" ", f.GetType.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
-                                                 Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) c.GetValue(f))))
-                                       f.DialogResult = DialogResult.No
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            azione()
-        Finally
-            t.Stop()
-        End Try
-        Return testi
-    End Function
 
 End Class

@@ -21,9 +21,10 @@ Public Module Ambiente
     End Function
 
     ''' <summary>
-    ''' Runs azione while a timer closes every message box it opens; returns their texts.
+    ''' Runs azione while a timer closes every message box it opens (with the answer risposta, if
+    ''' given); returns their texts.
     ''' </summary>
-    Public Function ConMessaggi(ByVal azione As Action) As List(Of String)
+    Public Function ConMessaggi(ByVal azione As Action, Optional ByVal risposta As DialogResult = DialogResult.None) As List(Of String)
         Dim testi As New List(Of String)
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
@@ -31,7 +32,7 @@ Public Module Ambiente
                                    If f.GetType.Name.Contains("MessageBox") Then
                                        testi.Add(String.Join(" ", f.GetType.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).
                                                  Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) c.GetValue(f))))
-                                       f.Close()
+                                       If risposta = DialogResult.None Then f.Close() Else f.DialogResult = risposta
                                    End If
                                Next
                            End Sub
