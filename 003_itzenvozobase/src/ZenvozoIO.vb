@@ -120,6 +120,28 @@ Public NotInheritable Class ZenvozoIO
         mat.RigDin = CDbl(Campo(dr, "rigDin", 0))
     End Sub
 
+    ''' <summary>
+    ''' Reads the acoustic columns of an element's row into par.acu (par.cat already set). Added
+    ''' layers (A*) keep DeltaRw and DeltaLw in the Rw and Lnw columns, as modEcho.CaricaElementi
+    ''' lists them; small elements (P*) keep Dnew in Lnw. datoAdd holds the dynamic stiffness or
+    ''' the cavity thickness, as in the project files.
+    ''' </summary>
+    Private Shared Sub LeggiAcu(ByVal par As ClsParete, ByVal dr As DbDataReader)
+        With par.acu
+            If par.cat Like "A*" Then
+                .DeltaRw = CDbl(Campo(dr, "Rw", 0))
+                .DeltaLw = CDbl(Campo(dr, "Lnw", 0))
+            Else
+                .Rw = CDbl(Campo(dr, "Rw", 0))
+                .Lnw = CDbl(Campo(dr, "Lnw", 0))
+            End If
+            .TipoDeltaR = CByte(Campo(dr, "tipoDeltaR", 0))
+            .TipoDeltaL = CByte(Campo(dr, "tipoDeltaL", 0))
+            .RigDin = CDbl(Campo(dr, "datoAdd", 0))
+            .SpessD(0) = .RigDin
+        End With
+    End Sub
+
     ''' <summary>The value of column nome of the current row, or predef when the column is missing or null.</summary>
     Private Shared Function Campo(ByVal dr As DbDataReader, ByVal nome As String, ByVal predef As Object) As Object
         For i As Integer = 0 To dr.FieldCount - 1
@@ -155,20 +177,7 @@ Public NotInheritable Class ZenvozoIO
                 .MassaSup = CDbl(Campo(dr, "massaSup", 0))
                 .Area(0) = CDbl(Campo(dr, "areaTot", 0))
                 .Orient = CInt(Campo(dr, "orient", 0))
-                ' Added layers (A*) keep DeltaRw and DeltaLw in the Rw and Lnw columns, as
-                ' modEcho.CaricaElementi lists them; small elements (P*) keep Dnew in Lnw.
-                If .cat Like "A*" Then
-                    .acu.DeltaRw = CDbl(Campo(dr, "Rw", 0))
-                    .acu.DeltaLw = CDbl(Campo(dr, "Lnw", 0))
-                Else
-                    .acu.Rw = CDbl(Campo(dr, "Rw", 0))
-                    .acu.Lnw = CDbl(Campo(dr, "Lnw", 0))
-                End If
-                .acu.TipoDeltaR = CByte(Campo(dr, "tipoDeltaR", 0))
-                .acu.TipoDeltaL = CByte(Campo(dr, "tipoDeltaL", 0))
-                ' datoAdd holds the dynamic stiffness or the cavity thickness, as in the project files.
-                .acu.RigDin = CDbl(Campo(dr, "datoAdd", 0))
-                .acu.SpessD(0) = .acu.RigDin
+                LeggiAcu(par, dr)
             End With
         End Using
         par.materiali.Clear()
@@ -225,18 +234,7 @@ Public NotInheritable Class ZenvozoIO
                 .Orient = CInt(Campo(dr, "orient", 0))
                 .Spess = CDbl(Campo(dr, "spess", 0))
                 .MassaSup = CDbl(Campo(dr, "massaSup", 0))
-                ' As in the user archive, added layers (A*) keep DeltaRw and DeltaLw in Rw and Lnw.
-                If .cat Like "A*" Then
-                    .acu.DeltaRw = CDbl(Campo(dr, "Rw", 0))
-                    .acu.DeltaLw = CDbl(Campo(dr, "Lnw", 0))
-                Else
-                    .acu.Rw = CDbl(Campo(dr, "Rw", 0))
-                    .acu.Lnw = CDbl(Campo(dr, "Lnw", 0))
-                End If
-                .acu.TipoDeltaR = CByte(Campo(dr, "tipoDeltaR", 0))
-                .acu.TipoDeltaL = CByte(Campo(dr, "tipoDeltaL", 0))
-                .acu.RigDin = CDbl(Campo(dr, "datoAdd", 0))
-                .acu.SpessD(0) = .acu.RigDin
+                LeggiAcu(par, dr)
             End With
         End Using
         par.materiali.Clear()

@@ -186,14 +186,8 @@ Public Class AcusticaTest
     ''' </summary>
     <Fact>
     Public Sub ArchivioElementi_RwELnwDallaMassa_TornanoAllElemento()
-        NuovoUtente()
-        Dim m As FrmMainEcho = WELTAVAN.My.MyProject.Forms.FrmMainEcho
-        ConMessaggi(Sub()
-                        m.Show()
-                        Application.DoEvents()
-                    End Sub)
-        m.ArchivioElementiToolStripMenuItem.PerformClick()
-        Dim f As FrmArchElem = WELTAVAN.My.MyProject.Forms.FrmArchElem
+        Dim m As FrmMainEcho = Nothing
+        Dim f As FrmArchElem = ArchivioElementi(m)
         f.trvElem.SelectedNode = f.trvElem.Nodes.Find("TSU", True)(0)
         f.txtMassaSup.Text = "300"
         Invoca(f, "TxtMassaSup_KeyUp", f.txtMassaSup, Nothing)
@@ -217,14 +211,8 @@ Public Class AcusticaTest
     ''' <summary>Archivio elementi: a user window gets its Rw from frmRwSerr (type of row 4, Rw 35, door -2).</summary>
     <Fact>
     Public Sub ArchivioElementi_SerramentoUtente_RwDalTipo()
-        NuovoUtente()
-        Dim m As FrmMainEcho = WELTAVAN.My.MyProject.Forms.FrmMainEcho
-        ConMessaggi(Sub()
-                        m.Show()
-                        Application.DoEvents()
-                    End Sub)
-        m.ArchivioElementiToolStripMenuItem.PerformClick()
-        Dim f As FrmArchElem = WELTAVAN.My.MyProject.Forms.FrmArchElem
+        Dim m As FrmMainEcho = Nothing
+        Dim f As FrmArchElem = ArchivioElementi(m)
         f.trvElem.SelectedNode = f.trvElem.Nodes.Find("SU", True)(0)
         Assert.True(f.btnRw.Visible)
         Guida(Of frmRwSerr)(Sub() f.btnRw.PerformClick(),

@@ -21,6 +21,22 @@ Public Module Ambiente
     End Function
 
     ''' <summary>
+    ''' Starts a new user, shows the main window and opens the archive of elements from its menu,
+    ''' as the user reaches it; returns the archive and, in principale, the main window.
+    ''' </summary>
+    Public Function ArchivioElementi(ByRef principale As FrmMainEcho) As FrmArchElem
+        NuovoUtente()
+        Dim m As FrmMainEcho = WELTAVAN.My.MyProject.Forms.FrmMainEcho
+        ConMessaggi(Sub()
+                        m.Show()
+                        Application.DoEvents()
+                    End Sub)
+        m.ArchivioElementiToolStripMenuItem.PerformClick()
+        principale = m
+        Return WELTAVAN.My.MyProject.Forms.FrmArchElem
+    End Function
+
+    ''' <summary>
     ''' Runs azione while a timer closes every message box it opens (with the answer risposta, if
     ''' given); returns their texts.
     ''' </summary>

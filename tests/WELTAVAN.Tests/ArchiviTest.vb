@@ -108,15 +108,8 @@ Public Class ArchiviTest
 
     <Fact>
     Public Sub ElementoUtente_SalvatoEdElencatoDaCaricaElementi()
-        NuovoUtente()
-        ' From the menu of the main window, as the user reaches it.
-        Dim m As FrmMainEcho = WELTAVAN.My.MyProject.Forms.FrmMainEcho
-        ConMessaggi(Sub()
-                        m.Show()
-                        Application.DoEvents()
-                    End Sub)
-        m.ArchivioElementiToolStripMenuItem.PerformClick()
-        Dim f As FrmArchElem = WELTAVAN.My.MyProject.Forms.FrmArchElem
+        Dim m As FrmMainEcho = Nothing
+        Dim f As FrmArchElem = ArchivioElementi(m)
         f.trvElem.SelectedNode = f.trvElem.Nodes.Find("TPS", True)(0)
         Assert.Equal(3, f.GrdElem.Rows.Count)            ' the catalogue's single walls, with pictures
         Assert.IsAssignableFrom(Of Drawing.Image)(f.GrdElem.Rows(2).Cells(0).Value)
