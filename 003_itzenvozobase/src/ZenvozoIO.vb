@@ -124,10 +124,12 @@ Public NotInheritable Class ZenvozoIO
     ''' Reads the acoustic columns of an element's row into par.acu (par.cat already set). Added
     ''' layers (A*) keep DeltaRw and DeltaLw in the Rw and Lnw columns, as modEcho.CaricaElementi
     ''' lists them; small elements (P*) keep Dnew in Lnw. datoAdd holds the dynamic stiffness or
-    ''' the cavity thickness, as in the project files.
+    ''' the cavity thickness, and the formulas of DeltaLw and CalcDeltaRw read the element's own
+    ''' mass (par.MassaSup already set), as modIO reads the project files.
     ''' </summary>
     Private Shared Sub LeggiAcu(ByVal par As ClsParete, ByVal dr As DbDataReader)
         With par.acu
+            .MassaSup = par.MassaSup
             If par.cat Like "A*" Then
                 .DeltaRw = CDbl(Campo(dr, "Rw", 0))
                 .DeltaLw = CDbl(Campo(dr, "Lnw", 0))

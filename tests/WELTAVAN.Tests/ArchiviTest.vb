@@ -189,6 +189,24 @@ Public Class ArchiviTest
         Assert.Equal(0.05, q.acu.SpessD(0))
     End Sub
 
+    ''' <summary>
+    ''' A user screed whose DeltaLw comes from its formula keeps it when the archive opens it again,
+    ''' and as a lining it still gets its resonance frequency: both read the element's mass.
+    ''' </summary>
+    <Fact>
+    Public Sub Massetto_RiapertoDallArchivio_TieneDeltaLw()
+        NuovoUtente()
+        Dim p As New ClsParete(Nothing)
+        p.cat = "AMU" : p.descr = "Massetto" : p.MassaSup = 100
+        p.acu.MassaSup = 100 : p.acu.RigDin = 40 : p.acu.TipoDeltaL = 1 : p.acu.TipoDeltaR = 1
+        ZenvozoIO.SalvaParete(ZenvozoIO.connUte, p, 8)
+        Dim q As New ClsParete(Nothing)
+        ZenvozoIO.ApriParete(q, 8, ZenvozoIO.connUte, "", "pareti", Nothing)
+        Assert.Equal(p.acu.DeltaLw, q.acu.DeltaLw, 6)
+        q.acu.CalcDeltaRw(300, 50)
+        Assert.True(q.acu.F0 > 0)
+    End Sub
+
     <Fact>
     Public Sub FiltriKeyPress_LascianoSoloNumeri()
         Dim f As New FrmArchMat
