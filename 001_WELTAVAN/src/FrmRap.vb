@@ -502,7 +502,7 @@ Public Class FrmRap
             Case 0, 2, 6, 8
                 nuovo = New ClsDivisorio(TipoRap)
                 nuovo.descr = "Nuovo potere fonoisolante dei divisori"
-            Case 3
+            Case 3, 7
                 ' The impact-noise subtype is chosen in a modal dialog. It is read before the
                 ' dialog is closed.
                 FrmTipoCalp.ShowDialog()

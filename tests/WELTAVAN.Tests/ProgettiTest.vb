@@ -291,4 +291,39 @@ Public Class ProgettiTest
         Assert.StartsWith("WELTAVAN 7 - Classificazione acustica - Collaudo - " & sFile, Forms.FrmMainEcho.Text)
     End Sub
 
+    ''' <summary>
+    ''' A hotel's L'nw between rooms of the same unit (TipoRap 7): FrmRap's Aggiungi nuovo makes an
+    ''' impact-noise calculation of the type chosen in FrmTipoCalp, Duplica copies it, Modifica opens it
+    ''' in FrmCalpestio, and both come back from the project file.
+    ''' </summary>
+    <Fact>
+    Public Sub LnwStessaUI_AggiuntoCopiatoApertoERiletto()
+        NuovoUtente()
+        Principale()
+        Prog = New ClsUnitaImm(1) With {.DestUso = 2}
+        Forms.FrmRap = Nothing
+        Dim frm = Forms.FrmRap
+        frm.TipoRap = 7
+        frm.Show()
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each d As FrmTipoCalp In Application.OpenForms.OfType(Of FrmTipoCalp).Where(Function(x) x.Visible).ToList
+                                   d.RbtTipoCalp1.Checked = True
+                                   d.BtnOK.PerformClick()
+                               Next
+                           End Sub
+        t.Start()
+        frm.BtnNuovo.PerformClick()
+        t.Stop()
+        Dim clic = Sub(col As Integer) GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).
+                       Invoke(frm.GrdRap, {New DataGridViewCellEventArgs(col, 0)})
+        clic(5)                                          ' Duplica
+        Forms.FrmCalpestio = Nothing
+        ConMessaggi(Sub() clic(4))                       ' Modifica
+        Assert.True(Forms.FrmCalpestio.Visible)
+        Forms.FrmCalpestio.Hide()
+        Dim letto As ClsUnitaImm = SalvaERiapri("albergo.eg")
+        Assert.Equal({1, 1}, letto.calcoli(7).Cast(Of ClsCalpestio).Select(Function(c) CInt(c.Tipo)).ToArray)
+    End Sub
+
 End Class
