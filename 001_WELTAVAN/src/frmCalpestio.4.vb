@@ -257,7 +257,11 @@ Partial Public Class FrmCalpestio
             rij = e.RowIndex + 1
             colj = 3
         End If
-        calp.Lnfw(rij, colj) = Val(ZenvozoUtil.VirgPunto(GrdLnfw.Rows(e.RowIndex).Cells(1).Value.ToString))
+        If calp.BKijLab = 3 Then
+            calp.Lnfw(rij, colj) = Val(ZenvozoUtil.VirgPunto(GrdLnfw.Rows(e.RowIndex).Cells(1).Value.ToString))
+        Else
+            calp.Kij(rij, colj) = Val(ZenvozoUtil.VirgPunto(GrdLnfw.Rows(e.RowIndex).Cells(1).Value.ToString))
+        End If
     End Sub
 
     ''' <summary>
