@@ -123,13 +123,14 @@ Partial Public Class FrmCalpestio
 
     Private Sub TxtArea_TextChanged(sender As Object, e As EventArgs) Handles txtArea.TextChanged
         ' The area goes to the base floor slot: 2 when Tipo is 1, otherwise 0. Text that does not
-        ' parse as a number stores 0.
+        ' parse as a number stores 0. The slot's row is refilled too, so that its hidden area cell,
+        ' read back by GrdElem_CellEndEdit, holds the area typed here.
         If calp.Tipo = 1 Then
             calp.par(2).Area(0) = Val(ZenvozoUtil.VirgPunto(txtArea.Text))
-
+            AggElem(2)
         Else
             calp.par(0).Area(0) = Val(ZenvozoUtil.VirgPunto(txtArea.Text))
-
+            AggElem(0)
         End If
 
     End Sub
