@@ -465,6 +465,8 @@ Partial Public Class FrmCalpestio
                         End If
                         Try
                             .acu.DeltaLw = Val(ZenvozoUtil.VirgPunto(GrdElem.Rows(e.RowIndex).Cells(8).Value.ToString()))
+                            ' A typed DeltaLw replaces the one of FrmDeltaLw's formula (TipoDeltaL 1 or 2).
+                            If e.ColumnIndex = 8 Then .acu.TipoDeltaL = 0
                         Catch ex As Exception
                         End Try
                         Try

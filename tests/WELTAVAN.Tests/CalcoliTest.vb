@@ -241,4 +241,54 @@ Public Class CalcoliTest
         End Using
     End Sub
 
+    ''' <summary>
+    ''' FrmCalpestio with the values typed as the user types them: the floor's area (20 m²) in its box,
+    ''' then 330 kg/m², Ln,eq 78, Rw 52 in the grid; walls below Rw 46/50/46/50 on junctions 5/4/5/4 m;
+    ''' a concrete screed of 100 kg/m² on s' 40 MN/m³ (DeltaLw 23.8 by FrmDeltaLw's formula); laboratory
+    ''' Kij 9/7.5/9/7.5. Lij = 54.2 + (52 - Rw)/2 - Kij - 10 lg(20/l) = 42.18 / 40.71, so L'nw =
+    ''' 10 lg(10^5.42 + 2·10^4.218 + 2·10^4.071) = 55.0; a DeltaLw of 28 typed over the formula's gives
+    ''' 50 / 37.98 / 36.51, L'nw 50.8.
+    ''' </summary>
+    <Fact>
+    Public Sub Calpestio_ValoriScrittiInFrmCalpestio_Contano()
+        NuovoUtente()
+        ConMessaggi(Sub() WELTAVAN.My.MyProject.Forms.FrmMainEcho.Show())
+        Prog = New ClsUnitaImm(1) With {.DestUso = 1}
+        Dim calp As New ClsCalpestio(0)
+        calp.strAdd(0).acu = New ClsAcu With {.TipoDeltaL = 1, .MassaSup = 100, .RigDin = 40}
+        Prog.calcoli(3).Add(calp)
+        WELTAVAN.My.MyProject.Forms.FrmCalpestio = Nothing
+        Dim f As FrmCalpestio = WELTAVAN.My.MyProject.Forms.FrmCalpestio
+        f.ID = 1
+        f.TipoRap = 3
+        ConMessaggi(Sub() f.Show())
+        f.txtArea.Text = "20"
+        Scrivi(f.GrdElem, 0, 3, "330")
+        Scrivi(f.GrdElem, 0, 5, "78")
+        Scrivi(f.GrdElem, 0, 6, "52")
+        f.RbtGiuntiMis.Checked = True
+        f.RbtLabKij.Checked = True
+        For i As Integer = 0 To 3
+            Scrivi(f.GrdElem, i + 2, 6, If(i Mod 2 = 0, "46", "50"))
+            Scrivi(f.GrdLati, i, 3, If(i Mod 2 = 0, "5", "4"))
+            Scrivi(f.GrdLnfw, i, 1, If(i Mod 2 = 0, "9", "7.5"))
+        Next
+        Assert.Empty(ConMessaggi(Sub() f.tabCalp.SelectedIndex = 2))
+        Assert.Equal("55.0", f.LblLnw.Text)
+        f.tabCalp.SelectedIndex = 0
+        Scrivi(f.GrdElem, 0, 8, "28")
+        ConMessaggi(Sub() f.tabCalp.SelectedIndex = 2)
+        Assert.Equal("50.8", f.LblLnw.Text)
+        f.Hide()
+    End Sub
+
+    '''<summary>Types testo into a cell of the grid as the user does: the edit ends with CellEndEdit.</summary>
+    Private Shared Sub Scrivi(g As DataGridView, riga As Integer, colonna As Integer, testo As String)
+        g.CurrentCell = g(colonna, riga)
+        g.BeginEdit(True)
+        g.EditingControl.Text = testo
+        g.NotifyCurrentCellDirty(True)
+        g.EndEdit()
+    End Sub
+
 End Class
