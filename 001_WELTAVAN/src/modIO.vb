@@ -336,7 +336,7 @@ Module modIO
                         ZenvozoUtil.VirgPunto(.par(i).MassaSup.ToString) + "," + ZenvozoUtil.VirgPunto(.par(i).area.ToString) + "," + ZenvozoUtil.VirgPunto(.par(i).acu.Rw.ToString) + "," +
                         ZenvozoUtil.VirgPunto(.par(i).acu.Lnw.ToString) + "," + CStr(.par(i).Orient) + ")"
                     cmd.ExecuteNonQuery()
-                    SalvaElemMat(.par(i), cnn, IDcalp, .Tipo, i)
+                    SalvaElemMat(.par(i), cnn, IDcalp, .Tipo + 20, i)
                 End With
             End If
 
@@ -363,9 +363,10 @@ Module modIO
                           " AND nr=" + CStr(i)
                     End If
                     cmd.ExecuteNonQuery()
-                    ' Material rows of added layers use Tipo + 10, so in elemMat they stay apart
-                    ' from the main element with the same ID and slot number.
-                    SalvaElemMat(.strAdd(i), cnn, IDcalp, .Tipo + 10, i)
+                    ' Material rows use Tipo + 20 for the elements and Tipo + 30 for the added
+                    ' layers, so in elemMat they stay apart from each other and from the partitions
+                    ' (tipo 0-18) and façades (tipo 1) numbered from the same ID.
+                    SalvaElemMat(.strAdd(i), cnn, IDcalp, .Tipo + 30, i)
                 End With
             End If
         Next
@@ -1210,7 +1211,7 @@ Module modIO
                     .acu.Rw = drC("Rw")
                     .acu.Lnw = drC("Lnw")
                 End With
-                ApriElemMat(calp.par(drC("nr")), cnn, ID, calp.Tipo, drC("nr"))
+                ApriElemMat(calp.par(drC("nr")), cnn, ID, calp.Tipo + 20, drC("nr"))
             Loop
             drC.Close()
         Catch ex As Exception
@@ -1250,7 +1251,7 @@ Module modIO
                     .acu.DeltaRw = drC("DRw")
                     .acu.DeltaLw = drC("DLw")
                 End With
-                ApriElemMat(calp.strAdd(drC("nr")), cnn, ID, calp.Tipo + 10, drC("nr"))
+                ApriElemMat(calp.strAdd(drC("nr")), cnn, ID, calp.Tipo + 30, drC("nr"))
 
             Loop
             drC.Close()

@@ -326,4 +326,28 @@ Public Class ProgettiTest
         Assert.Equal({1, 1}, letto.calcoli(7).Cast(Of ClsCalpestio).Select(Function(c) CInt(c.Tipo)).ToArray)
     End Sub
 
+    ''' <summary>
+    ''' A floor partition whose floor has two layers (and its screed one) and an impact-noise calculation
+    ''' whose floor has one, each the first of its kind in the file: each comes back with its own layers.
+    ''' </summary>
+    <Fact>
+    Public Sub SolaioECalpestio_StratiRilettiInteri()
+        NuovoUtente()
+        Principale()
+        Prog = New ClsUnitaImm(1) With {.DestUso = 1}
+        Dim div As New ClsDivisorio(0) With {.descr = "Solaio tra alloggi", .Mui = 1}
+        div.par(0).materiali.Add(New ClsMateriale With {.descr = "Intonaco", .Spess = 0.015, .Rho = 1400})
+        div.par(0).materiali.Add(New ClsMateriale With {.descr = "Laterocemento", .Spess = 0.24, .Rho = 1290})
+        div.strAdd(0).materiali.Add(New ClsMateriale With {.descr = "Massetto", .Spess = 0.05, .Rho = 2000})
+        Prog.calcoli(0).Add(div)
+        Dim calp As New ClsCalpestio(0) With {.descr = "Solaio", .Mui = 1}
+        calp.par(0).materiali.Add(New ClsMateriale With {.descr = "Soletta piena", .Spess = 0.2, .Rho = 2000})
+        Prog.calcoli(3).Add(calp)
+        Dim letto As ClsUnitaImm = SalvaERiapri("strati.eg")
+        Dim d = CType(letto.calcoli(0)(1), ClsDivisorio)
+        Assert.Equal({"Intonaco", "Laterocemento"}, d.par(0).materiali.Select(Function(m) m.descr).ToArray)
+        Assert.Equal({"Massetto"}, d.strAdd(0).materiali.Select(Function(m) m.descr).ToArray)
+        Assert.Equal({"Soletta piena"}, CType(letto.calcoli(3)(1), ClsCalpestio).par(0).materiali.Select(Function(m) m.descr).ToArray)
+    End Sub
+
 End Class
