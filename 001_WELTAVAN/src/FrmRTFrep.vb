@@ -1488,7 +1488,7 @@ Public Class FrmRTFrep
             testo.Subscript = True
             par1.AddText(" minimo")
             cella = riga(1)
-            cella.AddParagraph(Format(facc.RwMinFin, "0.0") & " m²")
+            cella.AddParagraph(Format(facc.RwMinFin, "0.0") & " dB")
 
         End If
 

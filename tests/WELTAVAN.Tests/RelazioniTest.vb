@@ -194,4 +194,19 @@ Public Class RelazioniTest
         Assert.Matches("T60 medio \(250 Hz - 2000 Hz\)\s+2.00 s", t(1)(0))
     End Sub
 
+    ''' <summary>
+    ''' A school's façade (limit 48) of a 10 m² wall, Rw 55, with a 2 m² window to come (FrmFacciata's
+    ''' area of the window): its minimum Rw, -10 lg(12·(10^-4.378 - 10·10^-5.5/12)/2) = 36.3, is in dB.
+    ''' </summary>
+    <Fact>
+    Public Sub CreaDocFacc_RwMinimoDelSerramentoInDecibel()
+        NuovoUtente()
+        Dim facc As New ClsFacciata With {.descr = "Fronte nord", .Mui = 1, .Vol = 60, .IndForma = 3, .IndH = 2, .IndAlpha = 1, .DestUso = 5}
+        facc.elementi.Add(Muro("Muro di facciata", 55))
+        facc.CalcIndice()
+        facc.AreaF = 2
+        Forms.FrmRTFrep.CreaDocFacc(facc, 0)
+        Assert.Matches("Rw minimo\s+36.3 dB", Esporta(Forms.FrmRTFrep, "facciata")(0))
+    End Sub
+
 End Class
