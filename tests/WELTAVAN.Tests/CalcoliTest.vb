@@ -291,4 +291,26 @@ Public Class CalcoliTest
         g.EndEdit()
     End Sub
 
+    ''' <summary>
+    ''' Junction types 16-25 on side 1 of Divisorio's partition (FrmDivInt's CLT and dry-building lists), M =
+    ''' lg(200/300) = -0.176, rows of DATI/telsatix.calcoli.sql at 500 Hz: CLT cross (A) 10 + 10 M = 8.24 / 18 / 18,
+    ''' (B) 23 / 18 / 18, T (A) 22 / 15 / 15, (B) 15 / 22 / 15; lightweight cross and T (A) 10 + 20 M = 6.48 /
+    ''' 10 + 10 |M| = 11.76 / 11.76, T (B) 10 / 10 (M = lg(300/300)) / 11.76. CLT (A): Rij = 53 + 8.24 + 6.02.
+    ''' </summary>
+    <Fact>
+    Public Sub Divisorio_GiuntiCltEInLegno_KijDelleFormule()
+        NuovoUtente()
+        Dim div As ClsDivisorio = Divisorio()
+        Dim kij As Double(,) = {{8.24, 18, 18}, {23, 18, 18}, {22, 15, 15}, {15, 22, 15}, {6.48, 11.76, 11.76},
+                                {6.48, 11.76, 11.76}, {10, 10, 11.76}, {6.48, 11.76, 11.76}, {6.48, 11.76, 11.76}, {10, 10, 11.76}}
+        For tipo As Integer = 25 To 16 Step -1
+            div.giunto(1).Tipo = tipo
+            div.CalcIndice()
+            For j As Integer = 1 To 3
+                Assert.Equal(kij(tipo - 16, j - 1), div.Kij(1, j), 2)
+            Next
+        Next
+        Assert.Equal(67.26, div.Rij(1, 1), 2)
+    End Sub
+
 End Class

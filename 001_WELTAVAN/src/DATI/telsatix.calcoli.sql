@@ -90,3 +90,45 @@ INSERT INTO giunti (giunto, trasm, c0, c1, c2, cAbs, max, min, tipoM, bMassaMedi
 (15,1,-5,0,5,0,100,-100,0,0,0),
 (15,2,-5,0,5,0,100,-100,0,0,0),
 (15,3,-5,0,5,0,100,-100,1,0,0);
+-- Junction types 16-25 (CLT, timber and lightweight lists of FrmDivInt and FrmCalpestio), single-number
+-- values at f = fk = 500 Hz, where the standards' 3.3 lg(f/fk) terms vanish. T case A: the separating element
+-- meets the flanking elements i and i+4, which lie in line; T case B: the separating element lies in line with
+-- i and i+4 meets them at right angle (as for types 2 and 3).
+-- 16-19 from EN ISO 12354-1:2017 Annex E, junctions of CLT elements. Cross: K = 10 + 10 M along the continuous
+-- element, 23 across it, 18 at the corners; 16 (case A) has the flanking element continuous, 17 (case B) the
+-- separating element. T: K = 22 between the elements in line, 15 at the corners; 18 case A, 19 case B.
+-- 20-22 from EN ISO 12354-1:2017 Annex E, junctions of lightweight (timber-frame) double-leaf elements:
+-- K = 10 + 20 M in line, 10 + 10 |M| at the corners; 20 cross, 21 T case A, 22 T case B.
+-- 23-25 from UNI TR 11175, junctions between lightweight elements, same relations: 23 cross, 24 T case A,
+-- 25 T case B.
+INSERT INTO giunti (giunto, trasm, c0, c1, c2, cAbs, max, min, tipoM, bMassaMedia, nrDeltaL) VALUES
+(16,1,10,10,0,0,100,-100,0,0,0),
+(16,2,18,0,0,0,100,-100,0,0,0),
+(16,3,18,0,0,0,100,-100,1,0,0),
+(17,1,23,0,0,0,100,-100,0,0,0),
+(17,2,18,0,0,0,100,-100,0,0,0),
+(17,3,18,0,0,0,100,-100,1,0,0),
+(18,1,22,0,0,0,100,-100,0,0,0),
+(18,2,15,0,0,0,100,-100,0,0,0),
+(18,3,15,0,0,0,100,-100,1,0,0),
+(19,1,15,0,0,0,100,-100,3,0,0),
+(19,2,22,0,0,0,100,-100,3,0,0),
+(19,3,15,0,0,0,100,-100,1,0,0),
+(20,1,10,20,0,0,100,-100,0,0,0),
+(20,2,10,0,0,10,100,-100,0,0,0),
+(20,3,10,0,0,10,100,-100,1,0,0),
+(21,1,10,20,0,0,100,-100,0,0,0),
+(21,2,10,0,0,10,100,-100,0,0,0),
+(21,3,10,0,0,10,100,-100,1,0,0),
+(22,1,10,0,0,10,100,-100,3,0,0),
+(22,2,10,20,0,0,100,-100,3,0,0),
+(22,3,10,0,0,10,100,-100,1,0,0),
+(23,1,10,20,0,0,100,-100,0,0,0),
+(23,2,10,0,0,10,100,-100,0,0,0),
+(23,3,10,0,0,10,100,-100,1,0,0),
+(24,1,10,20,0,0,100,-100,0,0,0),
+(24,2,10,0,0,10,100,-100,0,0,0),
+(24,3,10,0,0,10,100,-100,1,0,0),
+(25,1,10,0,0,10,100,-100,3,0,0),
+(25,2,10,20,0,0,100,-100,3,0,0),
+(25,3,10,0,0,10,100,-100,1,0,0);
