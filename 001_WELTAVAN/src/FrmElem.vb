@@ -153,7 +153,8 @@ Public Class FrmElem
         ' Add any initialization after the InitializeComponent() call.
         ColForm(Me, My.Resources.dalsanix, ApplCol)
     End Sub
-    Private Sub FrmElem_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    ''' <summary>Shown too: Mono raises no Activated when no window manager hands the dialog the focus.</summary>
+    Private Sub FrmElem_Activated(sender As Object, e As EventArgs) Handles Me.Activated, Me.Shown
         Try
             ' aggiorna fonti trasmissione aeroportate
             Dim comm As New SQLite.SQLiteCommand("SELECT DISTINCT azienda FROM pareti WHERE cat = 'TPA' AND azienda <> ''", connUte)

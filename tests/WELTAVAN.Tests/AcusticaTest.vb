@@ -228,26 +228,6 @@ Public Class AcusticaTest
         m.Hide()
     End Sub
 
-    ''' <summary>Runs azione, which opens a dialog of type T, and lets guida fill and close it once.</summary>
-    Private Shared Sub Guida(Of T As Form)(ByVal azione As Action, ByVal guida As Action(Of T))
-        Dim fatto As Boolean = False
-        Dim tm As New Timer With {.Interval = 300}
-        AddHandler tm.Tick, Sub()
-                                For Each d As Form In Application.OpenForms.Cast(Of Form).ToList
-                                    If Not fatto AndAlso TypeOf d Is T AndAlso d.Visible Then
-                                        fatto = True
-                                        guida(CType(d, T))
-                                    End If
-                                Next
-                            End Sub
-        tm.Start()
-        Try
-            ConMessaggi(azione)
-        Finally
-            tm.Stop()
-        End Try
-    End Sub
-
     ''' <summary>FrmRigDin: resilient layers act in series (20 and 30 MN/m3 give 12); frmInfoRw opens.</summary>
     <Fact>
     Public Sub RigiditaDinamica_StratiInSerie_EInfoRwSiApre()

@@ -61,4 +61,24 @@ Public Module Ambiente
         Return testi
     End Function
 
+    ''' <summary>Runs azione, which opens a dialog of type T, and lets guida fill and close it once.</summary>
+    Public Sub Guida(Of T As Form)(ByVal azione As Action, ByVal guida As Action(Of T))
+        Dim fatto As Boolean = False
+        Dim tm As New Timer With {.Interval = 300}
+        AddHandler tm.Tick, Sub()
+                                For Each d As Form In Application.OpenForms.Cast(Of Form).ToList
+                                    If Not fatto AndAlso TypeOf d Is T AndAlso d.Visible Then
+                                        fatto = True
+                                        guida(CType(d, T))
+                                    End If
+                                Next
+                            End Sub
+        tm.Start()
+        Try
+            ConMessaggi(azione)
+        Finally
+            tm.Stop()
+        End Try
+    End Sub
+
 End Module

@@ -234,4 +234,41 @@ Public Class ArchiviTest
         v = "2,6" : ZenvozoForm.ValCella(v, 1) : Assert.Equal(3.0, Val(v))
     End Sub
 
+    ''' <summary>
+    ''' FrmDivInt's "Aggiungi da archivio" opens FrmElem with the tree of the partition's elements
+    ''' (Mono raises no Activated for the dialog); the user wall picked there, 280 kg/m², Rw 53, with
+    ''' its two layers, lands in the calculation.
+    ''' </summary>
+    <Fact>
+    Public Sub ElementoDallArchivio_EntraNelCalcoloConIsuoiStrati()
+        NuovoUtente()
+        Dim p As New ClsParete(Nothing) With {.cat = "TPU", .descr = "Parete doppia", .MassaSup = 280}
+        p.acu.Rw = 53
+        p.materiali.Add(New ClsMateriale With {.cat = "MUR", .descr = "Laterizio", .Spess = 0.25, .Rho = 1000})
+        p.materiali.Add(New ClsMateriale With {.cat = "INT", .descr = "Intonaco", .Spess = 0.02, .Rho = 1500})
+        ZenvozoIO.SalvaParete(ZenvozoIO.connUte, p, 1)
+        Dim m As FrmMainEcho = WELTAVAN.My.MyProject.Forms.FrmMainEcho
+        ConMessaggi(Sub()
+                        m.Show()
+                        m.RwParetiToolStripMenuItem.PerformClick()
+                        Application.DoEvents()
+                    End Sub)
+        Dim f As FrmDivInt = WELTAVAN.My.MyProject.Forms.FrmDivInt
+        Dim albero As Boolean
+        Guida(Of FrmElem)(Sub() f.btnSel.PerformClick(),
+                          Sub(d)
+                              albero = d.trvElemDiv.Visible
+                              If Not albero Then d.btnAnn.PerformClick() : Return
+                              d.trvElemDiv.SelectedNode = d.trvElemDiv.Nodes.Find("TPU", True)(0)
+                              d.GrdElem.CurrentCell = d.GrdElem(1, 0)
+                              d.btnIns.PerformClick()
+                          End Sub)
+        Assert.True(albero)
+        Assert.Equal({"Parete doppia", "53.0", "280.0"}, {f.txtTitolo.Text, f.lblRwElem.Text, f.lblMassaSup.Text})
+        Assert.Equal(2, f.elem.materiali.Count)
+        Assert.True(f.btnStrati.Enabled)
+        f.Hide()
+        m.Hide()
+    End Sub
+
 End Class
