@@ -205,14 +205,30 @@ Partial Public Class FrmCalpestio
         End If
     End Sub
 
+    Private bCaricato As Boolean
+    ''' <summary>The floor of the menu Calcoli su singoli elementi (ID 0), kept apart from the project's.</summary>
+    Private calpPropria As ClsCalpestio
+    ''' <summary>
+    ''' Mono raises no Activated when an MDI child that was hidden (PulisciForm, FrmRap's Modifica)
+    ''' is shown again, so showing it loads the calculation asked for as activating does. One show
+    ''' raises VisibleChanged twice under Mono, and Activated too at times: bCaricato, set from the
+    ''' load till the show is over, lets only the first of them load it.
+    ''' </summary>
+    Private Sub FrmCalpestio_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then FrmCalpestio_Activated(sender, e)
+    End Sub
     ''' <summary>
     ''' Runs on every activation, including switching back to this MDI child, so the grids are
     ''' cleared and rebuilt from the stored ClsCalpestio each time. With ID = 0 (menu Calcoli su
-    ''' singoli elementi) the form works on a floor of its own, of the type chosen in FrmTipoCalp.
+    ''' singoli elementi) the form works on a floor of its own, of the type chosen in FrmTipoCalp,
+    ''' never on the project's one shown last.
     ''' </summary>
     Private Sub FrmCalpestio_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        If bCaricato Then Return
+        bCaricato = True
         If ID = 0 Then
-            If calp Is Nothing OrElse calp.Tipo <> FrmTipoCalp.TipoCalp Then calp = New ClsCalpestio(FrmTipoCalp.TipoCalp)
+            If calpPropria Is Nothing OrElse calpPropria.Tipo <> FrmTipoCalp.TipoCalp Then calpPropria = New ClsCalpestio(FrmTipoCalp.TipoCalp)
+            calp = calpPropria
         Else
             ' The cast throws InvalidCastException if the entry stored under ID is not a ClsCalpestio.
             calp = CType(Prog.calcoli(TipoRap)(ID), ClsCalpestio)
@@ -228,6 +244,7 @@ Partial Public Class FrmCalpestio
         ' layout from calp.Tipo. Carica then fills the rows it creates.
         InitGrd()
         Carica()
+        BeginInvoke(New MethodInvoker(Sub() bCaricato = False))
 
     End Sub
     Private Sub Carica()

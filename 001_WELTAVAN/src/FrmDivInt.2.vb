@@ -94,6 +94,9 @@ Partial Public Class FrmDivInt
 #End Region
 
     Private bLoading As Boolean = True
+    Private bCaricato As Boolean
+    ''' <summary>The partition of the menu Calcoli su singoli elementi (ID 0), kept apart from the project's.</summary>
+    Private divProprio As ClsDivisorio
     Private Sub TabDivInt_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabDivInt.SelectedIndexChanged
         If div.Tipo = 0 Or div.Tipo = 8 Then
             picDivInt.Image = My.Resources.neutraGirata
@@ -105,12 +108,26 @@ Partial Public Class FrmDivInt
         End If
     End Sub
 
+    ''' <summary>
+    ''' Mono raises no Activated when an MDI child that was hidden (PulisciForm, FrmRap's Modifica)
+    ''' is shown again, so showing it loads the calculation asked for as activating does. One show
+    ''' raises VisibleChanged twice under Mono, and Activated too at times: bCaricato, set from the
+    ''' load till the show is over, lets only the first of them load it.
+    ''' </summary>
+    Private Sub FrmDivInt_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then FrmDivInt_Activated(sender, e)
+    End Sub
+
     Private Sub FrmDivInt_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+        If bCaricato Then Return
+        bCaricato = True
         ' An ID of 0 (menu Calcoli su singoli elementi) works on a partition of the form's own, of
-        ' type TipoRap. Otherwise the partition is fetched again and every grid is refilled on each
-        ' activation, so the form always shows the current state of div.
+        ' type TipoRap, never on the project's one shown last. Otherwise the partition is fetched
+        ' again and every grid is refilled on each activation, so the form always shows the current
+        ' state of div.
         If ID = 0 Then
-            If div Is Nothing OrElse div.Tipo <> TipoRap Then div = New ClsDivisorio(TipoRap)
+            If divProprio Is Nothing OrElse divProprio.Tipo <> TipoRap Then divProprio = New ClsDivisorio(TipoRap)
+            div = divProprio
         Else
             div = DirectCast(Prog.calcoli(TipoRap)(ID), ClsDivisorio)
         End If
@@ -185,6 +202,7 @@ Partial Public Class FrmDivInt
         End If
 
         Carica()
+        BeginInvoke(New MethodInvoker(Sub() bCaricato = False))
     End Sub
 
     Private Sub Carica()

@@ -3,6 +3,9 @@ Imports it.zenvozo.base
 Public Class FrmFacciata
     Public ID As Integer
     Dim facc As New ClsFacciata
+    ''' <summary>The façade of the menu Calcoli su singoli elementi (ID 0), kept apart from the project's.</summary>
+    Dim faccPropria As ClsFacciata = facc
+    Dim bCaricato As Boolean
     Dim IDelem As Integer
     Public Sub New()
         Me.InitializeComponent()
@@ -139,12 +142,24 @@ Public Class FrmFacciata
 
     End Sub
 
+    ''' <summary>
+    ''' Mono raises no Activated when an MDI child that was hidden (PulisciForm, FrmRap's Modifica)
+    ''' is shown again, so showing it loads the calculation asked for as activating does. One show
+    ''' raises VisibleChanged twice under Mono, and Activated too at times: bCaricato, set from the
+    ''' load till the show is over, lets only the first of them load it.
+    ''' </summary>
+    Private Sub FrmFacciata_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        If Visible Then FrmFacciata_Activated(sender, e)
+    End Sub
+
     Private Sub FrmFacciata_Activated(sender As System.Object, e As System.EventArgs) Handles MyBase.Activated
-        If ID = 0 Then Return
+        If bCaricato Then Return
+        bCaricato = True
         ' Each activation replaces facc with the stored calculation and reloads every control. An
-        ' ID of 0 keeps the form's own instance.
-        facc = prog.calcoli(1)(ID)
+        ' ID of 0 takes the form's own instance back, never the project's one shown last.
+        If ID = 0 Then facc = faccPropria Else facc = prog.calcoli(1)(ID)
         Call Carica()
+        BeginInvoke(New MethodInvoker(Sub() bCaricato = False))
     End Sub
 
     Private Sub ChkRwSerr_CheckedChanged(sender As Object, e As EventArgs) Handles chkRwSerr.CheckedChanged

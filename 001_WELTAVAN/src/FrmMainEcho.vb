@@ -483,6 +483,7 @@ Public Class FrmMainEcho
     Private Sub D2mnTwToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles D2mnTwToolStripMenuItem.Click
         PulisciForm()
         With FrmFacciata
+            .ID = 0
             .MdiParent = Me
             .Size = MisuraInt()
             .WindowState = FormWindowState.Maximized

@@ -81,4 +81,20 @@ Public Module Ambiente
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The user's way to a calculation of the project: a click on the tree node nodo (PulisciForm, the
+    ''' list FrmRap), then on Modifica of row riga of the list.
+    ''' </summary>
+    Public Sub Modifica(ByVal m As FrmMainEcho, ByVal nodo As String, ByVal riga As Integer)
+        Dim n As TreeNode = m.TvwEcho.Nodes.Find(nodo, True)(0)
+        Clic(m.TvwEcho, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(n, MouseButtons.Left, 1, 0, 0))
+        Clic(WELTAVAN.My.MyProject.Forms.FrmRap.GrdRap, "OnCellClick", New DataGridViewCellEventArgs(4, riga))
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Raises the control's own On... method, as a click of the user does.</summary>
+    Private Sub Clic(ByVal c As Control, ByVal metodo As String, ByVal e As EventArgs)
+        c.GetType.GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
+    End Sub
+
 End Module

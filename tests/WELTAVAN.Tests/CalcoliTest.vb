@@ -313,4 +313,42 @@ Public Class CalcoliTest
         Assert.Equal(67.26, div.Rij(1, 1), 2)
     End Sub
 
+    ''' <summary>
+    ''' FrmFacciata, FrmDivInt and FrmCalpestio hidden by PulisciForm and shown again (Mono raises no
+    ''' Activated then) show the calculation asked for: the list row's, and the menu's own of the
+    ''' right type, never the project's one shown last.
+    ''' </summary>
+    <Fact>
+    Public Sub MostrateDiNuovo_IlCalcoloRichiesto()
+        NuovoUtente()
+        Dim m As FrmMainEcho = WELTAVAN.My.MyProject.Forms.FrmMainEcho
+        Dim f = WELTAVAN.My.MyProject.Forms
+        Prog = New ClsUnitaImm(1)
+        Prog.calcoli(1).Add(New ClsFacciata With {.descr = "Facciata A"})
+        Prog.calcoli(1).Add(New ClsFacciata With {.descr = "Facciata B"})
+        Prog.calcoli(2).Add(New ClsDivisorio(2) With {.descr = "Parete"})
+        Prog.calcoli(3).Add(New ClsCalpestio(0) With {.descr = "Solaio A"})
+        Prog.calcoli(3).Add(New ClsCalpestio(1) With {.descr = "Solaio B"})
+        ConMessaggi(Sub()
+                        m.Show()
+                        m.CaricaAlbero()
+                        Modifica(m, "ndD2mn", 0)
+                        Modifica(m, "ndD2mn", 1)
+                        Assert.Equal("Facciata B", f.FrmFacciata.txtDescr.Text)
+                        m.D2mnTwToolStripMenuItem.PerformClick()
+                        Assert.Equal("", f.FrmFacciata.txtDescr.Text)
+                        Modifica(m, "ndRwPar", 0)
+                        Assert.Equal("Parete", f.FrmDivInt.txtDescr.Text)
+                        m.RwParetiToolStripMenuItem.PerformClick()
+                        Application.DoEvents()
+                        Assert.Equal("", f.FrmDivInt.txtDescr.Text)
+                        m.RwSolaiToolStripMenuItem.PerformClick()
+                        Assert.Equal("Inserisci lato superiore", f.FrmDivInt.GrdElem.Rows(0).Cells(8).Value)
+                        Modifica(m, "ndLnw", 0)
+                        Modifica(m, "ndLnw", 1)
+                        Assert.Equal("Solaio B", f.FrmCalpestio.txtDescr.Text)
+                    End Sub)
+        m.Hide()
+    End Sub
+
 End Class
