@@ -4,6 +4,8 @@ Imports it.zenvozo.base
 Public Class FrmAssorb
 
     Dim assorb As New ClsAssorb
+    ''' <summary>The room of the menu Calcoli su singoli elementi (ID 0), kept apart from the project's.</summary>
+    Dim assorbProprio As ClsAssorb = assorb
     Public ID As Integer
     Dim cat As String
     Dim azienda As String
@@ -474,11 +476,13 @@ Public Class FrmAssorb
 
         End Try
 
-        ' ID 0 means a new calculation. Otherwise the stored calculation replaces assorb on every
-        ' activation.
-        If ID = 0 Then Exit Sub
-
-        assorb = CType(modEcho.Prog.calcoli(9)(ID), ClsAssorb)
+        ' ID 0 means the form's own calculation, never the project's one shown last. Otherwise the
+        ' stored calculation replaces assorb on every activation.
+        If ID = 0 Then
+            assorb = assorbProprio
+        Else
+            assorb = CType(modEcho.Prog.calcoli(9)(ID), ClsAssorb)
+        End If
         Carica()
 
     End Sub

@@ -530,6 +530,7 @@ Public Class FrmMainEcho
     Private Sub T60ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T60ToolStripMenuItem.Click
         PulisciForm()
         With FrmAssorb
+            .ID = 0
             .MdiParent = Me
             .WindowState = FormWindowState.Maximized
             .Size = MisuraInt()

@@ -350,4 +350,26 @@ Public Class ProgettiTest
         Assert.Equal({"Soletta piena"}, CType(letto.calcoli(3)(1), ClsCalpestio).par(0).materiali.Select(Function(m) m.descr).ToArray)
     End Sub
 
+    ''' <summary>
+    ''' <summary>Calcoli › T60 opens a room of its own, kept between visits, never the project's one.</summary>
+    <Fact>
+    Public Sub T60_DalMenu_UnAmbienteProprio()
+        NuovoUtente()
+        Principale()
+        Prog = New ClsUnitaImm(1)
+        Prog.calcoli(9).Add(Aula())
+        Dim m As FrmMainEcho = Forms.FrmMainEcho
+        m.CaricaAlbero()
+        Modifica(m, "ndT60", 0)
+        Assert.Equal("Aula", Forms.FrmAssorb.txtDescr.Text)
+        m.T60ToolStripMenuItem.PerformClick()
+        Assert.Equal("", Forms.FrmAssorb.txtDescr.Text)
+        Forms.FrmAssorb.txtDescr.Text = "Sala"
+        Modifica(m, "ndT60", 0)
+        m.T60ToolStripMenuItem.PerformClick()
+        Assert.Equal("Sala", Forms.FrmAssorb.txtDescr.Text)
+        Assert.Equal("Aula", CType(Prog.calcoli(9)(1), ClsAssorb).descr)
+        Forms.FrmAssorb.Hide()
+    End Sub
+
 End Class
