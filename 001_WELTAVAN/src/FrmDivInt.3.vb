@@ -8,6 +8,8 @@ Partial Public Class FrmDivInt
     Private Sub BtnRel_Click(sender As Object, e As EventArgs) Handles btnRelC.Click
         Dim ris As DialogResult
         ris = MessageBox.Show("Inserire le stratigrafie in relazione?", "Relazione", MessageBoxButtons.YesNo)
+        ' Computed here as the Risultati tab does: the edits of the other tabs don't compute the index.
+        div.CalcIndice()
         If ris = DialogResult.Yes Then
             ' 2 adds the layer build-ups to the report and 0 leaves them out, following the answer
             ' to the prompt.

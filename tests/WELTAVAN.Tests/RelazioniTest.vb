@@ -209,4 +209,47 @@ Public Class RelazioniTest
         Assert.Matches("Rw minimo\s+36.3 dB", Esporta(Forms.FrmRTFrep, "facciata")(0))
     End Sub
 
+    ''' <summary>
+    ''' FrmDivInt's Relazione button, before the Risultati tab is opened, reports the index of the data
+    ''' typed in: wall 280 kg/m², Rw 53, 11 m²; flanking walls 300 kg/m² Rw 50 and floors 280 kg/m²
+    ''' Rw 48; junctions 2.7/4/2.7/4 m give R'w 43.8 dB, as the Risultati tab shows.
+    ''' </summary>
+    <Fact>
+    Public Sub RelazioneDelDivisorio_IndiceDeiDatiInseriti()
+        NuovoUtente()
+        Dim m As FrmMainEcho = Forms.FrmMainEcho
+        ConMessaggi(Sub()
+                        m.Show()
+                        m.RwParetiToolStripMenuItem.PerformClick()
+                    End Sub)
+        Dim f As FrmDivInt = Forms.FrmDivInt
+        f.txtArea.Text = "11"
+        For riga As Integer = 0 To 9
+            If riga = 1 Then Continue For
+            Scrivi(f.GrdElem, riga, 3, If(riga = 0, "280", If(riga Mod 2 = 0, "300", "280")))
+            Scrivi(f.GrdElem, riga, 5, If(riga = 0, "53", If(riga Mod 2 = 0, "50", "48")))
+        Next
+        f.tabDivInt.SelectedIndex = 1
+        For lato As Integer = 0 To 3
+            Scrivi(f.GrdLati, lato, 3, If(lato Mod 2 = 0, "2.7", "4"))
+        Next
+        Dim testo As String = ""
+        Guida(Of FrmRTFrep)(Sub() f.btnRelC.PerformClick(),
+                            Sub(d)
+                                testo = Esporta(d, "relazione-divisorio")(0)
+                                d.Close()
+                            End Sub)
+        Assert.Matches("R'w\s+43.8 dB", testo)
+        f.Close()             ' the next user of FrmDivInt starts on its first tab
+        m.Hide()
+    End Sub
+
+    ''' <summary>Types valore into a cell of the grid as the user does, ending the edit.</summary>
+    Private Shared Sub Scrivi(ByVal g As DataGridView, ByVal riga As Integer, ByVal col As Integer, ByVal valore As String)
+        g.CurrentCell = g(col, riga)
+        g.BeginEdit(True)
+        g.EditingControl.Text = valore
+        g.EndEdit()
+    End Sub
+
 End Class
