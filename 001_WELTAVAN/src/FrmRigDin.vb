@@ -50,9 +50,14 @@ Public Class FrmRigDin
     End Sub
 
     Private Sub GrdRigDin_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles GrdRigDin.CellEndEdit
+        ' Mono ends the edit of a typed new row while it is still the grid's new row (its cells read Nothing)
+        ' and makes it a row of its own just after: the row is read then.
+        If e.RowIndex = GrdRigDin.NewRowIndex Then BeginInvoke(New DataGridViewCellEventHandler(AddressOf GrdRigDin_CellEndEdit), sender, e) : Exit Sub
         With GrdRigDin.Rows(e.RowIndex).Cells(0)
             ValCella(.Value, 0, -1, 0)
         End With
+        ' Mono raises no RowsAdded for the rows the user adds: the edited row's value then starts here.
+        If e.RowIndex = s1.Count Then s1.Add(0)
         s1(e.RowIndex) = Val(VirgPunto(GrdRigDin.Rows(e.RowIndex).Cells(0).Value.ToString))
         CalcRigDin()
         LblRigDin.Text = S1tot.ToString("0.0")
@@ -67,6 +72,8 @@ Public Class FrmRigDin
     End Sub
 
     Private Sub BtnOK_Click(sender As Object, e As EventArgs) Handles BtnOK.Click
+        ' A row typed and left for OK without Enter is read first (see GrdRigDin_CellEndEdit).
+        Application.DoEvents()
         ' Ends ShowDialog hiding the form, as Hide did; under Mono a Hide leaves the other windows disabled.
         Me.DialogResult = DialogResult.OK
     End Sub

@@ -228,21 +228,42 @@ Public Class AcusticaTest
         m.Hide()
     End Sub
 
-    ''' <summary>FrmRigDin: resilient layers act in series (20 and 30 MN/m3 give 12); frmInfoRw opens.</summary>
+    ''' <summary>
+    ''' FrmRigDin, from a user screed of 100 kg/m2 through FrmDeltaLw: 20 and 30 MN/m3 typed in the grid's
+    ''' new row act in series (12), and OK hands 12.0 to FrmDeltaLw, whose dry-screed DeltaLw is
+    ''' 40 lg(500/(160 sqrt(12/100))) - 2 = 36.2; frmInfoRw opens.
+    ''' </summary>
     <Fact>
     Public Sub RigiditaDinamica_StratiInSerie_EInfoRwSiApre()
-        Dim frm As New FrmRigDin
-        frm.Show()
-        Application.DoEvents()
-        frm.GrdRigDin.Rows.Add()
-        frm.GrdRigDin.Rows.Add()
-        frm.GrdRigDin.Rows(0).Cells(0).Value = "20"
-        Invoca(frm, "GrdRigDin_CellEndEdit", frm.GrdRigDin, New DataGridViewCellEventArgs(0, 0))
-        frm.GrdRigDin.Rows(1).Cells(0).Value = "30"
-        Invoca(frm, "GrdRigDin_CellEndEdit", frm.GrdRigDin, New DataGridViewCellEventArgs(0, 1))
-        Assert.Equal(12, frm.S1tot, 6)
-        Assert.Equal("12.0", frm.LblRigDin.Text.Replace(",", "."))
-        frm.Close()
+        Dim m As FrmMainEcho = Nothing
+        Dim f As FrmArchElem = ArchivioElementi(m)
+        f.trvElem.SelectedNode = f.trvElem.Nodes.Find("AMU", True)(0)
+        f.txtMassaSup.Text = "100"
+        Invoca(f, "TxtMassaSup_KeyUp", f.txtMassaSup, Nothing)
+        Guida(Of FrmDeltaLw)(Sub() f.btnDeltaLw.PerformClick(),
+                             Sub(d)
+                                 d.rbtTipoMassSecco.Checked = True
+                                 d.rbtResUte.Checked = True
+                                 Guida(Of FrmRigDin)(Sub() d.BtnMulti.PerformClick(),
+                                                     Sub(r)
+                                                         For Each s As String In {"20", "30"}
+                                                             ' As the user: the new row's cell, typed, Enter.
+                                                             r.GrdRigDin.CurrentCell = r.GrdRigDin(0, r.GrdRigDin.NewRowIndex)
+                                                             r.GrdRigDin.BeginEdit(True)
+                                                             r.GrdRigDin.EditingControl.Text = s
+                                                             r.GrdRigDin.EndEdit()
+                                                         Next
+                                                         Application.DoEvents()
+                                                         Assert.Equal("12.0", r.LblRigDin.Text.Replace(",", "."))
+                                                         r.BtnOK.PerformClick()
+                                                     End Sub)
+                                 Assert.Equal("12.0", d.txtRigDin.Text.Replace(",", "."))
+                                 Assert.Equal("36.2", d.lblDeltaL.Text.Replace(",", "."))
+                                 d.btnOk.PerformClick()
+                             End Sub)
+        Assert.Equal("36.2", f.txtDeltaLw.Text.Replace(",", "."))
+        f.Close()
+        m.Hide()
         Dim info As New frmInfoRw
         info.Show()
         Application.DoEvents()
