@@ -123,7 +123,10 @@ Public Class frmAssUte
             If .Tipo = 1 Then rbtDatoArea.Checked = True Else rbtDatoCoeff.Checked = True
             txtDescr.Text = .descr
             For i = 0 To 5
-                grdAlpha.Rows(i).Cells(0).Value = .coeff(i)
+                ' As text, as a typed value is: under Mono a number in the cell makes GrdAlpha_CellValueChanged
+                ' raise itself without end (ValCella writes its ByRef cell back as a new boxed number), and text
+                ' typed over it is parsed as a number of the current culture ("0,15" refused outside Italian).
+                grdAlpha.Rows(i).Cells(0).Value = .coeff(i).ToString
             Next
         End With
         elem.Grafico(picAlpha, "", 0, 0)

@@ -268,6 +268,54 @@ Public Class ArchiviTest
         Assert.Equal(2, f.elem.materiali.Count)
         Assert.True(f.btnStrati.Enabled)
         f.Hide()
+    End Sub
+
+    ''' <summary>
+    ''' frmAssUte from its menu, with coefficients typed in its grid: Nuovo clears it, a saved absorber
+    ''' clicked shows its six coefficients and graph (Mono overflowed the stack on both), it is edited,
+    ''' saved again and deleted; a coefficient over 1 is held at 1.
+    ''' </summary>
+    <Fact>
+    Public Sub Fonoassorbente_NuovoScrittoRiapertoModificatoEliminato()
+        NuovoUtente()
+        Dim m As FrmMainEcho = WELTAVAN.My.MyProject.Forms.FrmMainEcho
+        ConMessaggi(Sub()
+                        m.Show()
+                        Application.DoEvents()
+                    End Sub)
+        m.ArchivioMaterialeFonoassorbentiToolStripMenuItem.PerformClick()
+        Dim f As frmAssUte = WELTAVAN.My.MyProject.Forms.frmAssUte
+        Dim digita = Sub(riga As Integer, testo As String)
+                         f.grdAlpha.CurrentCell = f.grdAlpha(0, riga)
+                         f.grdAlpha.BeginEdit(True)
+                         f.grdAlpha.EditingControl.Text = testo
+                         f.grdAlpha.EndEdit()                  ' as Enter does
+                     End Sub
+        f.btnNuovo.PerformClick()
+        f.rbtDatoCoeff.Checked = True
+        f.txtDescr.Text = "Pannello in poliestere 40 mm"
+        Dim alfa As String() = {"0,15", "0,45", "0,85", "0,95", "0,9", "1,2"}
+        For i As Integer = 0 To 5
+            digita(i, alfa(i))
+        Next
+        Assert.Equal("1", f.grdAlpha(0, 5).Value)
+        f.btnSalva.PerformClick()
+        f.btnNuovo.PerformClick()
+        Assert.Equal("", f.txtDescr.Text)
+        Assert.Equal("0", f.grdAlpha(0, 2).Value)
+        Dim clic = Sub() GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.grdElem, {New DataGridViewCellEventArgs(0, 0)})
+        clic()
+        Assert.Equal("Pannello in poliestere 40 mm", f.txtDescr.Text)
+        Assert.Equal({0.15, 0.45, 0.85, 0.95, 0.9, 1.0}, Enumerable.Range(0, 6).Select(Function(i) Val(ZenvozoUtil.VirgPunto(f.grdAlpha(0, i).Value.ToString))))
+        Assert.NotNull(f.picAlpha.Image)
+        digita(2, "0,8")
+        ConMessaggi(Sub() f.btnSalva.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0.8, CDbl(f.grdElem(3, 0).Value))
+        clic()
+        ConMessaggi(Sub() f.btnElimina.PerformClick(), DialogResult.Yes)
+        Assert.Equal(0, f.grdElem.Rows.Count)
+        f.Close()
+        f.Dispose()
         m.Hide()
     End Sub
 
