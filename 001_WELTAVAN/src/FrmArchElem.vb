@@ -19,6 +19,11 @@ Public Class FrmArchElem
         ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
         Call ColForm(Me, My.Resources.dalsanix, ApplCol)
         Me.MdiParent = FrmMainEcho
+        ' Mono moves only the visible anchored controls when the form takes its size: the value boxes, hidden
+        ' until a node is chosen, are shown till the form is, so that they move too.
+        Dim valori As Control() = {pnlMassaSpess, pnlRw, pnlArea, pnlLnw, pnlDeltaLw, PnlDeltaRw, pnlDne, btnDeltaRw}
+        Array.ForEach(valori, Sub(c) c.Show())
+        AddHandler Shown, Sub() Array.ForEach(valori, Sub(c) c.Hide())
         Me.Size = FrmMainEcho.MisuraInt
         Me.trvElem.ExpandAll()
     End Sub

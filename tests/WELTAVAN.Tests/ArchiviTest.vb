@@ -319,4 +319,31 @@ Public Class ArchiviTest
         m.Hide()
     End Sub
 
+    ''' <summary>
+    ''' Archivio elementi: for each kind the value boxes the tree shows lie in the visible pane beside the
+    ''' description (Mono left the ones hidden at the start where the designer's size put them), and a
+    ''' small element typed there is saved with its area and the Dnew calculated from it.
+    ''' </summary>
+    <Fact>
+    Public Sub ArchivioElementi_CaselleDeiValori_VisibiliEScritte()
+        Dim m As FrmMainEcho = Nothing
+        Dim f As FrmArchElem = ArchivioElementi(m)
+        Dim p As Control = f.SplitContainer1.Panel2
+        For Each n As String In {"TPU", "TSU", "APU", "ACU", "AMU", "SU", "GU", "PU"}
+            f.trvElem.SelectedNode = f.trvElem.Nodes.Find(n, True)(0)
+            Application.DoEvents()
+            For Each c As Control In {f.pnlMassaSpess, f.pnlRw, f.pnlArea, f.pnlLnw, f.pnlDeltaLw, f.PnlDeltaRw, f.pnlDne, f.btnDeltaRw}
+                If c.Visible Then Assert.True(p.DisplayRectangle.Contains(c.Bounds) AndAlso c.Bottom > f.lblCat.Top, n & " " & c.Name & " " & c.Bounds.ToString)
+            Next
+        Next
+        Scrivi(f, f.txtDescr, "Griglia di ventilazione", "TxtDescr_KeyUp")
+        Scrivi(f, f.txtArea, "0,02", "TxtArea_KeyUp")
+        f.btnDnew.PerformClick()
+        Assert.Equal("27.0", f.txtDnew.Text.Replace(",", "."))     ' -10 lg(0.02/10)
+        ConMessaggi(Sub() f.btnSalva.PerformClick())
+        Assert.Equal("0.02", f.GrdElem(3, 0).Value)
+        f.Close()
+        m.Hide()
+    End Sub
+
 End Class
