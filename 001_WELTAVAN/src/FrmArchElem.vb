@@ -460,6 +460,8 @@ Public Class FrmArchElem
             .ShowDialog()
             If Not .acu Is Nothing Then
                 elem.acu = .acu.Clone
+                elem.MassaSup = .acu.MassaSup
+                txtMassaSup.Text = elem.MassaSup.ToString
                 txtDeltaLw.Text = elem.acu.DeltaLw.ToString("0.0")
             End If
             .Close() : .Dispose()

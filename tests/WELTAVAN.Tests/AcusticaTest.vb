@@ -276,4 +276,32 @@ Public Class AcusticaTest
         oggetto.GetType.GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(oggetto, argomenti)
     End Sub
 
+    ''' <summary>
+    ''' Archive of elements: a user screed whose mass is typed in FrmDeltaLw (90, concrete, s' 40)
+    ''' keeps that mass, is listed with it and reopens with its DeltaLw 23.1.
+    ''' </summary>
+    <Fact>
+    Public Sub ArchivioElementi_MassettoConMassaNelDialogo_RiapertoConDeltaLw()
+        Dim m As FrmMainEcho = Nothing
+        Dim f As FrmArchElem = ArchivioElementi(m)
+        f.trvElem.SelectedNode = f.trvElem.Nodes.Find("AMU", True)(0)
+        f.txtDescr.Text = "Massetto in calcestruzzo"
+        Invoca(f, "TxtDescr_KeyUp", f.txtDescr, Nothing)
+        Guida(Of FrmDeltaLw)(Sub() f.btnDeltaLw.PerformClick(),
+                             Sub(d)
+                                 d.TxtMassaSup.Text = "90"
+                                 d.rbtTipoMassCls.Checked = True
+                                 d.txtRigDin.Text = "40"
+                                 d.btnOk.PerformClick()
+                             End Sub)
+        ConMessaggi(Sub() f.btnSalva.PerformClick())
+        Assert.Equal("90.0", f.GrdElem.Rows(0).Cells(4).Value)
+        f.trvElem.SelectedNode = f.trvElem.Nodes.Find("TSU", True)(0)
+        f.trvElem.SelectedNode = f.trvElem.Nodes.Find("AMU", True)(0)
+        Invoca(f, "GrdElem_RowEnter", f.GrdElem, New DataGridViewCellEventArgs(1, 0))
+        Assert.Equal("23.1", f.txtDeltaLw.Text.Replace(",", "."))
+        f.Close()
+        m.Hide()
+    End Sub
+
 End Class
