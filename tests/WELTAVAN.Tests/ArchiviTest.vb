@@ -342,6 +342,21 @@ Public Class ArchiviTest
         Assert.Equal("27.0", f.txtDnew.Text.Replace(",", "."))     ' -10 lg(0.02/10)
         ConMessaggi(Sub() f.btnSalva.PerformClick())
         Assert.Equal("0.02", f.GrdElem(3, 0).Value)
+    End Sub
+
+    ''' <summary>
+    ''' <summary>Archive of elements: each predefined screed opens with the DeltaLw its list shows (21.0, 28.0).</summary>
+    <Fact>
+    Public Sub MassettiPredefiniti_ApertiConIlDeltaLwElencato()
+        Dim m As FrmMainEcho = Nothing
+        Dim f As FrmArchElem = ArchivioElementi(m)
+        f.trvElem.SelectedNode = f.trvElem.Nodes.Find("AME", True)(0)
+        Assert.Equal(2, f.GrdElem.Rows.Count)
+        For i As Integer = 0 To 1
+            Evento(f, "GrdElem_RowEnter", New DataGridViewCellEventArgs(1, i))
+            Assert.Equal(f.GrdElem.Rows(i).Cells(6).Value, f.txtDeltaLw.Text.Replace(",", "."))
+        Next
+        Assert.Equal("28.0", f.txtDeltaLw.Text.Replace(",", "."))
         f.Close()
         m.Hide()
     End Sub

@@ -34,7 +34,8 @@ INSERT INTO materiali (ID,cat,norma,descr,spess,rho,lambda,massaSup,res,C,mu) VA
 -- Pareti: the predefined elements of each category, in the order of FrmImageList's pictures of that
 -- category (file = the My.Resources key). For windows and small elements spess holds the area, as
 -- modEcho.CaricaElementi shows it; linings and screeds keep DeltaRw in Rw, DeltaLw in Lnw and the
--- dynamic stiffness or cavity in datoAdd; small elements keep Dnew in Lnw.
+-- dynamic stiffness or cavity in datoAdd (tipoDeltaL 0: the screed's DeltaLw is the one listed, not
+-- recomputed from mass and stiffness); small elements keep Dnew in Lnw.
 CREATE TABLE Pareti (IDpar INT DEFAULT 0, cat VARCHAR(10), descr TEXT, descrDett TEXT, file VARCHAR(255), azienda VARCHAR(255),
   spess DOUBLE DEFAULT 0, massaSup DOUBLE DEFAULT 0, areaTot DOUBLE DEFAULT 0, orient INT DEFAULT 0, Rw DOUBLE DEFAULT 0,
   Lnw DOUBLE DEFAULT 0, datoAdd DOUBLE DEFAULT 0, tipoDeltaR TINYINT DEFAULT 0, tipoDeltaL TINYINT DEFAULT 0);
@@ -51,8 +52,8 @@ INSERT INTO Pareti (IDpar,cat,descr,descrDett,file,spess,massaSup,areaTot,orient
  (40,'TSL','Solaio in laterocemento 20+4 intonacato','Travetti e pignatte 20 cm, soletta 4 cm, intonaco 1,5 cm','TSL1',0.255,330,0,0,50,80,0,0),
  (41,'TSL','Solaio in laterocemento 16+4 intonacato','Travetti e pignatte 16 cm, soletta 4 cm, intonaco 1,5 cm','TSL2',0.215,280,0,0,48,82,0,0),
  (50,'TSP','Solaio a predalles 5+20+5','Lastra predalles 5 cm, alleggerimento 20 cm, getto 5 cm','TSP1',0.3,420,0,0,55,77,0,0),
- (60,'AME','Massetto 5 cm su polietilene espanso 5 mm','Massetto sabbia e cemento su strato resiliente in polietilene espanso reticolato','AME1',0.055,100,0,0,3,21,40,1),
- (61,'AME','Massetto 6 cm su feltro di poliestere 10 mm','Massetto sabbia e cemento su feltro in fibra di poliestere','AME2',0.07,120,0,0,4,28,15,1),
+ (60,'AME','Massetto 5 cm su polietilene espanso 5 mm','Massetto sabbia e cemento su strato resiliente in polietilene espanso reticolato','AME1',0.055,100,0,0,3,21,40,0),
+ (61,'AME','Massetto 6 cm su feltro di poliestere 10 mm','Massetto sabbia e cemento su feltro in fibra di poliestere','AME2',0.07,120,0,0,4,28,15,0),
  (70,'SE','Finestra in PVC con vetrocamera 4-16-4','Telaio in PVC, vetrocamera 4-16-4','',1.8,0,1.8,1,32,0,0,0),
  (71,'SE','Porta-finestra in legno con vetro stratificato','Telaio in legno, vetro 33.1-15-4','',2.6,0,2.6,1,38,0,0,0),
  (80,'PE','Presa d''aria di ventilazione d. 100 mm','Foro passante con griglia','',0.0079,0,0.0079,1,0,38,0,0);
