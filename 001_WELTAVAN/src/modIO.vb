@@ -1528,7 +1528,8 @@ Module modIO
                     .descrDett = drE("descr").ToString
                 End Try
                 .MassaSup = drE("massaSup")
-                .acu.Rw = drE("DRw")
+                .acu.MassaSup = .MassaSup
+                .acu.DeltaRw = drE("DRw")
                 .acu.RigDin = drE("datoAdd")
                 .acu.SpessD(0) = drE("datoAdd")
 

@@ -202,4 +202,26 @@ Public Class MdbTest
         frm.Close()
     End Sub
 
+    ''' <summary>
+    ''' A partition with a lining of DeltaRw 11 and eight flanking elements, imported from a company
+    ''' .mdb and from a user .db of the same rows: both keep the lining and give the same R'w.
+    ''' </summary>
+    <Fact>
+    Public Sub Importa_DivisorioConControparete_DaMdbEDaDb()
+        NuovoUtente()
+        Dim frm As New FrmImporta
+        frm.Show()
+        ScegliFile(frm, CreaFile("divisorio.sql", "divisorio.mdb", ""), 1)
+        Assert.Contains("Importazione effettuata", Importa(frm, 4))
+        ScegliFile(frm, CreaFile("divisorio.sql", "divisorio.db", ""), 2)
+        Assert.Contains("Importazione effettuata", Importa(frm, 4))
+        frm.Close()
+        Dim daMdb As ClsDivisorio = ApriDiv(1, ZenvozoIO.connUte)
+        Dim daDb As ClsDivisorio = ApriDiv(2, ZenvozoIO.connUte)
+        Assert.Equal(11, daMdb.strAdd(0).acu.DeltaRw)
+        Assert.Equal(22, daMdb.strAdd(0).MassaSup)
+        Assert.Equal(daDb.Indice, daMdb.Indice, 6)
+        Assert.Equal(53.7, daMdb.Indice, 1)
+    End Sub
+
 End Class
