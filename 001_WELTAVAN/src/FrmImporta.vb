@@ -719,7 +719,9 @@ Public Class FrmImporta
             If CBool(grdImp.Rows.Item(riga - 1).Cells(0).Value) Then
                 xx += 1
                 Dim ind As Integer = grdImp.Rows.Item(riga - 1).HeaderCell.Value
-                Dim cM As New ClsElemAssorb
+                ' Absorbers of a user's file join the user's group ('UTE', as frmAssUte saves one);
+                ' a company file's row names its own company.
+                Dim cM As New ClsElemAssorb With {.azienda = "UTE"}
                 If tDb = 2 Then
                     ApriMatAss(ind, cM, connImpSql)
                 Else

@@ -224,4 +224,30 @@ Public Class MdbTest
         Assert.Equal(53.7, daMdb.Indice, 1)
     End Sub
 
+    ''' <summary>
+    ''' Absorbers imported from another user's telsatixU.db and from an echo7ute.mdb are listed by
+    ''' Archivio materiale fonoassorbenti among the user's own, with their six coefficients.
+    ''' </summary>
+    <Fact>
+    Public Sub Importa_FonoassorbentiDiUtente_ElencatiNellArchivio()
+        NuovoUtente()
+        Dim frm As New FrmImporta
+        frm.Show()
+        ScegliFile(frm, CreaFile("zenvozoU.sql", "telsatixU.db", ""), 2)
+        Assert.Contains("Importazione effettuata", Importa(frm, 2))
+        ScegliFile(frm, CreaFile("echo7ute.sql", "echo7ute.mdb", psswdEcho), 3)
+        Assert.Contains("Importazione effettuata", Importa(frm, 2))
+        frm.Close()
+        Dim f As frmAssUte = WELTAVAN.My.MyProject.Forms.frmAssUte
+        f.Show()
+        Dim righe As DataGridViewRowCollection = f.grdElem.Rows
+        Assert.Equal(2, righe.Count)
+        Dim alfa = Function(r As Integer) Enumerable.Range(1, 6).Select(Function(c) CDbl(righe(r).Cells(c).Value)).ToArray
+        Assert.Equal({"Moquette su sottofondo", "Intonaco liscio"}, {righe(0).Cells(0).Value, righe(1).Cells(0).Value})
+        Assert.Equal({0.08, 0.24, 0.57, 0.69, 0.71, 0.73}, alfa(0))
+        Assert.Equal({0.01, 0.01, 0.02, 0.02, 0.02, 0.03}, alfa(1))
+        f.Close()
+        f.Dispose()
+    End Sub
+
 End Class
