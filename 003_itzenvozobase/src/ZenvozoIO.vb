@@ -16,8 +16,8 @@ Public NotInheritable Class ZenvozoIO
     Public Shared percorsoDb As String
     ''' <summary>The catalogue database (telsatix.db).</summary>
     Public Shared conn As SQLiteConnection
-    ''' <summary>The user database (telsatixU.db).</summary>
-    Public Shared connUte As SQLiteConnection
+    ''' <summary>The user database (telsatixU.db); closed until ApriConnTelsatixUte opens it.</summary>
+    Public Shared connUte As New SQLiteConnection
     ''' <summary>True once the shared user database has been taken over into the Temp folder.</summary>
     Public Shared bDatiServer As Boolean
 #End Region

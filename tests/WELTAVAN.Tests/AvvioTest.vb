@@ -50,4 +50,32 @@ Public Class AvvioTest
         splash.Hide()
     End Sub
 
+    ''' <summary>
+    ''' The start when another user holds the shared database: the splash's ImpostaTelsatixDB, run in
+    ''' a fresh application domain as at the program's start (no user connection made yet), shows the
+    ''' message and leaves the user connection closed, so the splash ends the program.
+    ''' </summary>
+    <Fact>
+    Public Sub Avvio_DatabaseInUsoDaAltroUtente_MessaggioESenzaConnessione()
+        Dim condivisa As String = Path.Combine(NuovoUtente(), "condivisa")
+        Directory.CreateDirectory(condivisa)
+        File.WriteAllText(Path.Combine(condivisa, "telsatixU.temp"), "")
+        File.WriteAllText(Path.Combine(ZenvozoIO.percorsoUte, "percorsoDb.txt"), condivisa)
+        Dim dominio As AppDomain = AppDomain.CreateDomain("avvio", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        dominio.DoCallBack(AddressOf AvvioInAltroDominio)
+        Assert.Equal("True|Closed", dominio.GetData("esito"))
+        AppDomain.Unload(dominio)
+    End Sub
+
+    Private Shared Sub AvvioInAltroDominio()
+        Dim esito As String
+        Try
+            Dim messaggi As List(Of String) = ConMessaggi(Sub() Database.ImpostaTelsatixDB())
+            esito = String.Join(" ", messaggi).Contains("in uso da altro utente") & "|" & ZenvozoIO.connUte.State.ToString
+        Catch ex As Exception
+            esito = ex.GetType.Name
+        End Try
+        AppDomain.CurrentDomain.SetData("esito", esito)
+    End Sub
+
 End Class
