@@ -97,4 +97,13 @@ Public Module Ambiente
         c.GetType.GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType}, Nothing).Invoke(c, {e})
     End Sub
 
+    ''' <summary>Types testo into a cell of the grid as the user does: the edit ends with CellEndEdit.</summary>
+    Public Sub Scrivi(g As DataGridView, riga As Integer, colonna As Integer, testo As String)
+        g.CurrentCell = g(colonna, riga)
+        g.BeginEdit(True)
+        g.EditingControl.Text = testo
+        g.NotifyCurrentCellDirty(True)
+        g.EndEdit()
+    End Sub
+
 End Module

@@ -285,18 +285,12 @@ Public Class ArchiviTest
                     End Sub)
         m.ArchivioMaterialeFonoassorbentiToolStripMenuItem.PerformClick()
         Dim f As frmAssUte = WELTAVAN.My.MyProject.Forms.frmAssUte
-        Dim digita = Sub(riga As Integer, testo As String)
-                         f.grdAlpha.CurrentCell = f.grdAlpha(0, riga)
-                         f.grdAlpha.BeginEdit(True)
-                         f.grdAlpha.EditingControl.Text = testo
-                         f.grdAlpha.EndEdit()                  ' as Enter does
-                     End Sub
         f.btnNuovo.PerformClick()
         f.rbtDatoCoeff.Checked = True
         f.txtDescr.Text = "Pannello in poliestere 40 mm"
         Dim alfa As String() = {"0,15", "0,45", "0,85", "0,95", "0,9", "1,2"}
         For i As Integer = 0 To 5
-            digita(i, alfa(i))
+            Ambiente.Scrivi(f.grdAlpha, i, 0, alfa(i))
         Next
         Assert.Equal("1", f.grdAlpha(0, 5).Value)
         f.btnSalva.PerformClick()
@@ -308,7 +302,7 @@ Public Class ArchiviTest
         Assert.Equal("Pannello in poliestere 40 mm", f.txtDescr.Text)
         Assert.Equal({0.15, 0.45, 0.85, 0.95, 0.9, 1.0}, Enumerable.Range(0, 6).Select(Function(i) Val(ZenvozoUtil.VirgPunto(f.grdAlpha(0, i).Value.ToString))))
         Assert.NotNull(f.picAlpha.Image)
-        digita(2, "0,8")
+        Ambiente.Scrivi(f.grdAlpha, 2, 0, "0,8")
         ConMessaggi(Sub() f.btnSalva.PerformClick(), DialogResult.Yes)
         Assert.Equal(0.8, CDbl(f.grdElem(3, 0).Value))
         clic()

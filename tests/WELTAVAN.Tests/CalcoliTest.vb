@@ -282,15 +282,6 @@ Public Class CalcoliTest
         f.Hide()
     End Sub
 
-    '''<summary>Types testo into a cell of the grid as the user does: the edit ends with CellEndEdit.</summary>
-    Private Shared Sub Scrivi(g As DataGridView, riga As Integer, colonna As Integer, testo As String)
-        g.CurrentCell = g(colonna, riga)
-        g.BeginEdit(True)
-        g.EditingControl.Text = testo
-        g.NotifyCurrentCellDirty(True)
-        g.EndEdit()
-    End Sub
-
     ''' <summary>
     ''' Junction types 16-25 on side 1 of Divisorio's partition (FrmDivInt's CLT and dry-building lists), M =
     ''' lg(200/300) = -0.176, rows of DATI/telsatix.calcoli.sql at 500 Hz: CLT cross (A) 10 + 10 M = 8.24 / 18 / 18,

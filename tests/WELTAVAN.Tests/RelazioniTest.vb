@@ -244,12 +244,4 @@ Public Class RelazioniTest
         m.Hide()
     End Sub
 
-    ''' <summary>Types valore into a cell of the grid as the user does, ending the edit.</summary>
-    Private Shared Sub Scrivi(ByVal g As DataGridView, ByVal riga As Integer, ByVal col As Integer, ByVal valore As String)
-        g.CurrentCell = g(col, riga)
-        g.BeginEdit(True)
-        g.EditingControl.Text = valore
-        g.EndEdit()
-    End Sub
-
 End Class
