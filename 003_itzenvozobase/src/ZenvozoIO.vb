@@ -357,7 +357,7 @@ Public NotInheritable Class ZenvozoIO
     Public Shared Sub SpostaDb(ByVal sFile As String)
         Dim sCartella As String = IO.Path.GetDirectoryName(sFile)
         ChiudiConnServer()
-        If connUte IsNot Nothing AndAlso connUte.State = ConnectionState.Open Then connUte.Close()
+        If connUte.State = ConnectionState.Open Then connUte.Close()
         Try
             If Not My.Computer.FileSystem.FileExists(sCartella & "\telsatixU.db") Then My.Computer.FileSystem.MoveFile(percorsoDb & "\telsatixU.db", sCartella & "\telsatixU.db")
             percorsoDb = sCartella
@@ -368,7 +368,6 @@ Public NotInheritable Class ZenvozoIO
             MessageBox.Show(ex.Message)
         End Try
 
-        If connUte Is Nothing Then connUte = New SQLiteConnection
         connUte.ConnectionString = "Data Source=" & percorsoDb & "\telsatixU.db;Version=3;"
         Try
             connUte.Open()
@@ -383,7 +382,7 @@ Public NotInheritable Class ZenvozoIO
     ''' </summary>
     Public Shared Sub ChiudiConnServer()
         If Not bDatiServer Then Return
-        If connUte IsNot Nothing AndAlso connUte.State = ConnectionState.Open Then connUte.Close()
+        If connUte.State = ConnectionState.Open Then connUte.Close()
         ' The takeover may have stopped before the move (bDatiServer is set first); the marker goes all the same.
         If My.Computer.FileSystem.FileExists(My.Computer.FileSystem.SpecialDirectories.Temp & "\telsatixU.db") Then My.Computer.FileSystem.MoveFile(My.Computer.FileSystem.SpecialDirectories.Temp & "\telsatixU.db", percorsoDb & "\telsatixU.db", True)
         If My.Computer.FileSystem.FileExists(percorsoDb & "\telsatixU.temp") Then My.Computer.FileSystem.DeleteFile(percorsoDb & "\telsatixU.temp")

@@ -247,11 +247,7 @@ Public Class AcusticaTest
                                  Guida(Of FrmRigDin)(Sub() d.BtnMulti.PerformClick(),
                                                      Sub(r)
                                                          For Each s As String In {"20", "30"}
-                                                             ' As the user: the new row's cell, typed, Enter.
-                                                             r.GrdRigDin.CurrentCell = r.GrdRigDin(0, r.GrdRigDin.NewRowIndex)
-                                                             r.GrdRigDin.BeginEdit(True)
-                                                             r.GrdRigDin.EditingControl.Text = s
-                                                             r.GrdRigDin.EndEdit()
+                                                             Scrivi(r.GrdRigDin, r.GrdRigDin.NewRowIndex, 0, s)
                                                          Next
                                                          Application.DoEvents()
                                                          Assert.Equal("12.0", r.LblRigDin.Text.Replace(",", "."))

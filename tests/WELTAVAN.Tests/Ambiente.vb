@@ -14,7 +14,7 @@ Public Module Ambiente
     ''' <summary>Empties the user's folder and opens the databases as the start does; returns HOME.</summary>
     Public Function NuovoUtente() As String
         Dim home As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments
-        If ZenvozoIO.connUte IsNot Nothing Then ZenvozoIO.connUte.Close()
+        ZenvozoIO.connUte.Close()
         If Directory.Exists(Path.Combine(home, "TelsatixGroup")) Then Directory.Delete(Path.Combine(home, "TelsatixGroup"), True)
         Database.ImpostaTelsatixDB()
         Return home
