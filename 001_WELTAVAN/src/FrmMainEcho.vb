@@ -17,7 +17,7 @@ Public Class FrmMainEcho
     Private m_ChildFormNumber As Integer
 
     Public Sub OpenFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
-        InitClass()
+        If Not InitClass() Then Exit Sub
         Dim OpenFileDialog As New OpenFileDialog
         OpenFileDialog.Filter = "File WELTAVAN 7 (*.eg)|*.eg|Tutti i file (*.*)|*.*"
 
@@ -539,7 +539,7 @@ Public Class FrmMainEcho
     End Sub
 
     Public Sub RapProgToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RapProgToolStripMenuItem.Click
-        InitClass()
+        If Not InitClass() Then Exit Sub
 
         Prog = New ClsUnitaImm(1)
         Prog.Bclass = 0 'progetto requisiti acustici passivi
@@ -552,7 +552,7 @@ Public Class FrmMainEcho
         CaricaAlbero()
     End Sub
     Public Sub ClassProgToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClassProgToolStripMenuItem.Click
-        InitClass()
+        If Not InitClass() Then Exit Sub
 
         Prog = New ClsUnitaImm(1)
         Prog.Bclass = 1
@@ -565,7 +565,7 @@ Public Class FrmMainEcho
         CaricaAlbero()
     End Sub
     Public Sub ClassCollToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClassCollToolStripMenuItem.Click
-        InitClass()
+        If Not InitClass() Then Exit Sub
 
         Prog = New ClsUnitaImm(2)
         PulisciForm()
@@ -768,11 +768,11 @@ Public Class FrmMainEcho
         End If
     End Sub
 
-    Private Sub InitClass()
+    Private Function InitClass() As Boolean
         If SaveToolStripMenuItem.Enabled = True Then
             Dim result As DialogResult = MessageBox.Show("Salvare il progetto attuale?", "Progetto", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
             If result = Windows.Forms.DialogResult.Cancel Then
-                Exit Sub
+                Return False
             Else
                 If result = Windows.Forms.DialogResult.Yes Then
                     SaveToolStripMenuItem_Click(Nothing, Nothing)
@@ -790,7 +790,8 @@ Public Class FrmMainEcho
         SaveAsToolStripMenuItem.Enabled = True
         SaveToolStripMenuItem.Enabled = True
         RelazioneToolStripMenuItem.Enabled = True
-    End Sub
+        Return True
+    End Function
 
     Private Sub TornaAProgettoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If Prog Is Nothing Then Exit Sub

@@ -351,6 +351,31 @@ Public Class ProgettiTest
     End Sub
 
     ''' <summary>
+    ''' Cancel on "Salvare il progetto attuale?" leaves the open project, its file and FrmProg as they
+    ''' were, for each entry that would replace them; Salva then writes the same project.
+    ''' </summary>
+    <Fact>
+    Public Sub Nuovo_AnnullaSulSalvataggio_ProgettoEFileRestano()
+        NuovoUtente()
+        Principale()
+        Dim m As FrmMainEcho = Forms.FrmMainEcho
+        ConMessaggi(Sub() m.RapProgToolStripMenuItem.PerformClick(), DialogResult.No)
+        Forms.FrmProg.TxtDescr.Text = "Albergo Sole"
+        Dim aperto As ClsUnitaImm = SalvaERiapri("sole.eg")
+        Dim file As String = sFile
+        For Each voce In {m.RapProgToolStripMenuItem, m.ClassProgToolStripMenuItem, m.ClassCollToolStripMenuItem, m.OpenToolStripMenuItem}
+            Assert.Contains("Salvare il progetto attuale?", String.Join(" ", ConMessaggi(Sub() voce.PerformClick(), DialogResult.Cancel)))
+            Assert.Same(aperto, Prog)
+            Assert.Equal(file, sFile)
+        Next
+        Assert.Equal("Albergo Sole", Forms.FrmProg.TxtDescr.Text)
+        ConMessaggi(Sub() m.SaveToolStripMenuItem.PerformClick())
+        Using cnn As New SQLiteConnection("Data Source=" & file & ";")
+            cnn.Open()
+            Assert.Equal("Albergo Sole", New SQLiteCommand("SELECT descr FROM UI", cnn).ExecuteScalar)
+        End Using
+    End Sub
+
     ''' <summary>Calcoli › T60 opens a room of its own, kept between visits, never the project's one.</summary>
     <Fact>
     Public Sub T60_DalMenu_UnAmbienteProprio()
