@@ -26,14 +26,20 @@ Public Module Ambiente
     ''' </summary>
     Public Function ArchivioElementi(ByRef principale As FrmMainEcho) As FrmArchElem
         NuovoUtente()
+        Dim m As FrmMainEcho = Ambiente.Principale()
+        m.ArchivioElementiToolStripMenuItem.PerformClick()
+        principale = m
+        Return WELTAVAN.My.MyProject.Forms.FrmArchElem
+    End Function
+
+    ''' <summary>The main window, shown as at start (the forms of the jobs are its MDI children); returns it.</summary>
+    Public Function Principale() As FrmMainEcho
         Dim m As FrmMainEcho = WELTAVAN.My.MyProject.Forms.FrmMainEcho
         ConMessaggi(Sub()
                         m.Show()
                         Application.DoEvents()
                     End Sub)
-        m.ArchivioElementiToolStripMenuItem.PerformClick()
-        principale = m
-        Return WELTAVAN.My.MyProject.Forms.FrmArchElem
+        Return m
     End Function
 
     ''' <summary>

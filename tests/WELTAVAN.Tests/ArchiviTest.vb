@@ -278,11 +278,7 @@ Public Class ArchiviTest
     <Fact>
     Public Sub Fonoassorbente_NuovoScrittoRiapertoModificatoEliminato()
         NuovoUtente()
-        Dim m As FrmMainEcho = WELTAVAN.My.MyProject.Forms.FrmMainEcho
-        ConMessaggi(Sub()
-                        m.Show()
-                        Application.DoEvents()
-                    End Sub)
+        Dim m As FrmMainEcho = Principale()
         m.ArchivioMaterialeFonoassorbentiToolStripMenuItem.PerformClick()
         Dim f As frmAssUte = WELTAVAN.My.MyProject.Forms.frmAssUte
         f.btnNuovo.PerformClick()

@@ -25,14 +25,6 @@ Public Class ProgettiTest
         Return Prog
     End Function
 
-    ''' <summary>The main window, shown as at start: the forms of the jobs are its MDI children.</summary>
-    Private Shared Sub Principale()
-        ConMessaggi(Sub()
-                        Forms.FrmMainEcho.Show()
-                        Application.DoEvents()
-                    End Sub)
-    End Sub
-
     Private Shared Function Impianto(descr As String, li As Double) As ClsImpianto
         Return New ClsImpianto With {.descr = descr, .Li = li, .Mui = 1}
     End Function
@@ -357,8 +349,7 @@ Public Class ProgettiTest
     <Fact>
     Public Sub Nuovo_AnnullaSulSalvataggio_ProgettoEFileRestano()
         NuovoUtente()
-        Principale()
-        Dim m As FrmMainEcho = Forms.FrmMainEcho
+        Dim m As FrmMainEcho = Principale()
         ConMessaggi(Sub() m.RapProgToolStripMenuItem.PerformClick(), DialogResult.No)
         Forms.FrmProg.TxtDescr.Text = "Albergo Sole"
         Dim aperto As ClsUnitaImm = SalvaERiapri("sole.eg")
@@ -380,10 +371,9 @@ Public Class ProgettiTest
     <Fact>
     Public Sub T60_DalMenu_UnAmbienteProprio()
         NuovoUtente()
-        Principale()
+        Dim m As FrmMainEcho = Principale()
         Prog = New ClsUnitaImm(1)
         Prog.calcoli(9).Add(Aula())
-        Dim m As FrmMainEcho = Forms.FrmMainEcho
         m.CaricaAlbero()
         Modifica(m, "ndT60", 0)
         Assert.Equal("Aula", Forms.FrmAssorb.txtDescr.Text)
