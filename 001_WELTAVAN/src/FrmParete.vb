@@ -585,9 +585,9 @@ Public Class FrmParete
         parete = New ClsParete(Nothing)
     End Sub
 
-    Private Sub FrmParete_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub FrmParete_Activated(sender As Object, e As EventArgs) Handles Me.Activated, Me.Shown
         ' This runs on every activation, including the return from a dialog, so the controls are
-        ' refilled from parete each time.
+        ' refilled from parete each time; and on Shown, as Mono raises no Activated for the dialog.
         Carica()
     End Sub
 

@@ -19,6 +19,7 @@ Public Class ArchiviTest
     <Fact>
     Public Sub Stratigrafia_DueMateriali_TotaliValoriTermiciSalvataERiaperta()
         NuovoUtente()
+        WELTAVAN.My.MyProject.Forms.FrmParete = Nothing
         Dim f As FrmParete = WELTAVAN.My.MyProject.Forms.FrmParete
         f.Show()
         Application.DoEvents()
@@ -237,7 +238,7 @@ Public Class ArchiviTest
     ''' <summary>
     ''' FrmDivInt's "Aggiungi da archivio" opens FrmElem with the tree of the partition's elements
     ''' (Mono raises no Activated for the dialog); the user wall picked there, 280 kg/m², Rw 53, with
-    ''' its two layers, lands in the calculation.
+    ''' its two layers, lands in the calculation, and its layers are edited from there.
     ''' </summary>
     <Fact>
     Public Sub ElementoDallArchivio_EntraNelCalcoloConIsuoiStrati()
@@ -267,6 +268,19 @@ Public Class ArchiviTest
         Assert.Equal({"Parete doppia", "53.0", "280.0"}, {f.txtTitolo.Text, f.lblRwElem.Text, f.lblMassaSup.Text})
         Assert.Equal(2, f.elem.materiali.Count)
         Assert.True(f.btnStrati.Enabled)
+        ' Visualizza stratigrafia: the dialog shows the two layers (Mono raises no Activated for it);
+        ' a thickness typed there and OK bring the new mass back, Annulla leaves it.
+        For Each passo As String In {"0,30", "0,40"}
+            Dim visto As String = ""
+            Guida(Of FrmParete)(Sub() f.btnStrati.PerformClick(),
+                                Sub(d)
+                                    visto = d.grdStrati.Rows.Count & " " & d.txtDescr.Text & " " & d.lblMassaSup.Text
+                                    If d.grdStrati.Rows.Count > 1 Then Ambiente.Scrivi(d.grdStrati, 1, 2, passo)
+                                    If passo = "0,30" Then d.btnOK.PerformClick() Else d.btnAnn.PerformClick()
+                                End Sub)
+            Assert.Equal(If(passo = "0,30", "4 Parete doppia 280.00", "4 Parete doppia 330.00"), visto)
+            Assert.Equal("330.0", f.lblMassaSup.Text)           ' 0.30*1000 + 0.02*1500 kg/m²
+        Next
         f.Hide()
     End Sub
 
