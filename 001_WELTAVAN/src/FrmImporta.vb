@@ -512,6 +512,7 @@ Public Class FrmImporta
                         CaricaFaccMdb()
                     Case Is = 3
                         MessageBox.Show("Nessun dato da importare")
+                        grdImp.Rows.Clear()
                 End Select
             Case 4
                 Select Case tipoDb
@@ -521,6 +522,7 @@ Public Class FrmImporta
                         CaricaDivMdb()
                     Case Is = 3
                         MessageBox.Show("Nessun dato da importare")
+                        grdImp.Rows.Clear()
                 End Select
             Case 5
                 Select Case tipoDb
@@ -530,6 +532,7 @@ Public Class FrmImporta
                         CaricaCalpMdb()
                     Case Is = 3
                         MessageBox.Show("Nessun dato da importare")
+                        grdImp.Rows.Clear()
                 End Select
             Case 6
                 Select Case tipoDb
@@ -539,6 +542,7 @@ Public Class FrmImporta
                         CaricaAssMdb()
                     Case Is = 3
                         MessageBox.Show("Nessun dato da importare")
+                        grdImp.Rows.Clear()
                 End Select
         End Select
         btnImporta.Enabled = True

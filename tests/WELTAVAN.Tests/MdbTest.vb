@@ -173,8 +173,13 @@ Public Class MdbTest
         For voce As Integer = 0 To 2
             Assert.Contains("Importazione effettuata", Importa(frm, voce))
         Next
-        ' An old user file holds no calculations.
-        Assert.Contains("Nessun dato da importare", String.Join("|", ConMessaggi(Sub() frm.cboImporta.SelectedIndex = 3)))
+        ' An old user file holds no calculations: each kind lists nothing, and Importa imports nothing.
+        For voce As Integer = 3 To 6
+            Dim messaggi As String = Importa(frm, voce)
+            Assert.Contains("Nessun dato da importare", messaggi)
+            Assert.Contains("Importazione effettuata", messaggi)
+            Assert.Equal(0, frm.grdImp.Rows.Count)
+        Next
         frm.Close()
         Dim cnn As SQLiteConnection = ZenvozoIO.connUte
 
