@@ -270,17 +270,20 @@ Public Class ArchiviTest
         Assert.True(f.btnStrati.Enabled)
         ' Visualizza stratigrafia: the dialog shows the two layers (Mono raises no Activated for it);
         ' a thickness typed there and OK bring the new mass back, Annulla leaves it.
-        For Each passo As String In {"0,30", "0,40"}
-            Dim visto As String = ""
-            Guida(Of FrmParete)(Sub() f.btnStrati.PerformClick(),
-                                Sub(d)
-                                    visto = d.grdStrati.Rows.Count & " " & d.txtDescr.Text & " " & d.lblMassaSup.Text
-                                    If d.grdStrati.Rows.Count > 1 Then Ambiente.Scrivi(d.grdStrati, 1, 2, passo)
-                                    If passo = "0,30" Then d.btnOK.PerformClick() Else d.btnAnn.PerformClick()
-                                End Sub)
-            Assert.Equal(If(passo = "0,30", "4 Parete doppia 280.00", "4 Parete doppia 330.00"), visto)
-            Assert.Equal("330.0", f.lblMassaSup.Text)           ' 0.30*1000 + 0.02*1500 kg/m²
-        Next
+        Dim strati = Function(spessore As String, chiudi As Func(Of FrmParete, Button)) As String
+                         Dim visto As String = ""
+                         Guida(Of FrmParete)(Sub() f.btnStrati.PerformClick(),
+                                             Sub(d)
+                                                 visto = d.grdStrati.Rows.Count & " " & d.txtDescr.Text & " " & d.lblMassaSup.Text
+                                                 If d.grdStrati.Rows.Count > 1 Then Ambiente.Scrivi(d.grdStrati, 1, 2, spessore)
+                                                 chiudi(d).PerformClick()
+                                             End Sub)
+                         Return visto
+                     End Function
+        Assert.Equal("4 Parete doppia 280.00", strati("0,30", Function(d) d.btnOK))
+        Assert.Equal("330.0", f.lblMassaSup.Text)               ' 0.30*1000 + 0.02*1500 kg/m²
+        Assert.Equal("4 Parete doppia 330.00", strati("0,40", Function(d) d.btnAnn))
+        Assert.Equal("330.0", f.lblMassaSup.Text)
         f.Hide()
     End Sub
 
