@@ -54,10 +54,10 @@ Public Class ClsCalpestio
         End If
 
         If mTipo = 1 Then
-            mC(3) = 0.5 * (Exp(mLij(2, 1) * Math.Log(10) / 10) + Exp(-mLij(2, 2) * Math.Log(10) / 10))
+            mC(3) = 0.5 * (Exp(mLij(2, 1) * Math.Log(10) / 10) + Exp(mLij(2, 2) * Math.Log(10) / 10))
             mC(3) = mC(3) / Rapp
             mC(4) = -0.5 * Exp(mLij(2, 1) * Math.Log(10) / 10) / Rapp
-            mC(5) = -0.5 * Exp(mLij(2, 1) * Math.Log(10) / 10) / Rapp
+            mC(5) = -0.5 * Exp(mLij(2, 2) * Math.Log(10) / 10) / Rapp
         Else
             For i = 1 To 4
                 mC(3) += 0.5 * Exp(mLij(i, 3) * Math.Log(10) / 10)
@@ -105,14 +105,15 @@ Public Class ClsCalpestio
         mULw = Math.Sqrt(mULw)
     End Sub
     ''' <summary>
-    ''' Kij, BKijLab and results are not copied, so the clone has BKijLab 0 and recomputes Kij
-    ''' on CalcIndice. Lnfw row and column 0 are not copied.
+    ''' Results are not copied; the clone recomputes them on CalcIndice. Lnfw row and column 0 are
+    ''' not copied.
     ''' </summary>
     Public Function Clone() As ClsCalpestio
         Dim cpl As New ClsCalpestio(mTipo)
         With cpl
             .descr = descr
             .Mui = Mui
+            .BKijLab = BKijLab
             For i = 0 To 8
                 .par(i) = par(i).Clone
             Next
@@ -125,6 +126,7 @@ Public Class ClsCalpestio
             For i = 1 To 4
                 For j = 1 To 3
                     .Lnfw(i, j) = Lnfw(i, j)
+                    .Kij(i, j) = mKij(i, j)
                 Next
             Next
             ' Set through the property so that mIndiceRif is recomputed.
