@@ -130,13 +130,17 @@ Public Class ClsCampione
             ' The tStud table has rows only up to 30 tests, so larger samples use row 30.
             If ncolonne > 30 Then ncolonne = 30
             cmd = New SQLite.SQLiteCommand("SELECT * FROM tStud WHERE prove=" & ncolonne, ZenvozoIO.conn)
-            reader = cmd.ExecuteReader()
-            If reader.IsClosed = False Then
-                reader.Read()
-                ' The column is picked by position, so Bfiducia is a column ordinal in tStud.
-                mK = Math.Round(CDbl(reader(mBfiducia)), 2)
-                reader.Close()
-            End If
+            Using cmd
+                reader = cmd.ExecuteReader()
+                Using reader
+                    If reader.IsClosed = False Then
+                        reader.Read()
+                        ' The column is picked by position, so Bfiducia is a column ordinal in tStud.
+                        mK = Math.Round(CDbl(reader(mBfiducia)), 2)
+                        reader.Close()
+                    End If
+                End Using
+            End Using
         End If
         CalcSs()
     End Sub
