@@ -24,6 +24,7 @@ Public Class ClsDivisorio
             .descr = descr
             .Mui = Mui
             .Vol = mVol
+            .BKijLab = BKijLab
 
             For k = 0 To 8
                 .par(k) = par(k).Clone()
@@ -39,6 +40,7 @@ Public Class ClsDivisorio
             For i = 1 To 4
                 For j = 1 To 3
                     .Dnfw(i, j) = Dnfw(i, j)
+                    .Kij(i, j) = mKij(i, j)
                 Next
             Next
             ' This goes through the property, so mIndiceRif is recomputed for the clone.
@@ -201,7 +203,7 @@ Public Class ClsDivisorio
         For i = 1 To 4
             For j = 1 To 3
                 ' Indices 19-30 hold one term per junction and path, laid out as 18 + 4·(j-1) + i.
-                mC(18 + 4 * (j - 1) + i) = Math.Exp(-mRij(i, 1) * Math.Log(10) / 10) / K
+                mC(18 + 4 * (j - 1) + i) = Math.Exp(-mRij(i, j) * Math.Log(10) / 10) / K
             Next
         Next
         'determina incertezza
@@ -310,7 +312,7 @@ Public Class ClsDivisorio
 
             Else 'il giunto non c'è
                 For j = 1 To 3
-                    mRij(i, j) = 0.0 'Nessun giunto: Rij=0
+                    mRij(i, j) = Double.PositiveInfinity 'Nessun giunto: nessuna trasmissione
                 Next
 
             End If
