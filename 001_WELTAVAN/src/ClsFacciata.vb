@@ -35,6 +35,8 @@ Public Class ClsFacciata
                 Dim p2 As it.zenvozo.base.ClsParete = par.Clone
                 .elementi.Add(p2)
             Next
+            .CalcIndice()
+            .AreaF = mAreaF
             .DestUso = mDestUso
         End With
         Return facciata
@@ -111,7 +113,7 @@ Public Class ClsFacciata
         If mArea = 0 Then Exit Sub
         sigma /= mArea
         If sigma = 0 Then Exit Sub
-        mRw = -10 * Math.Log(sigma) / Math.Log(10)
+        mRw = -10 * Math.Log(sigma) / Math.Log(10) - mCorrK
     End Sub
     Private Sub CalcDeltaLfs()
         ' A negative IndForma skips the lookup and keeps the previous DeltaLfs.
@@ -127,8 +129,6 @@ Public Class ClsFacciata
     End Sub
 
     Private Sub CalcD2mnTw()
-        ' CalcRw rebuilds mRw before each call, so CorrK is subtracted from a fresh value.
-        mRw -= mCorrK
         If mVol = 0 Then
             Exit Sub
         Else
