@@ -13,8 +13,10 @@ Public Class FrmRwMassa
     Private Sub FrmRw_Activated(sender As Object, e As EventArgs) Handles Me.Activated, Me.Shown
         ' Activated fires on every activation, including when a message box closes, so these
         ' fields are rewritten from acu each time. When this text changes, TxtMassa_TextChanged
-        ' parses the one-decimal text back into MassaSup: 212.46 is shown, and parsed, as 212.5.
+        ' parses the one-decimal text back into MassaSup, so the unrounded mass is put back after it.
+        Dim m As Double = acu.MassaSup
         Me.TxtMassa.Text = acu.MassaSup.ToString("0.0")
+        acu.MassaSup = m
         Me.lblRw.Text = acu.Rw.ToString("0.0")
     End Sub
 
@@ -49,12 +51,14 @@ Public Class FrmRwMassa
             Me.Grp12354.Visible = False
             ' Left blank until a formula is picked again.
             Me.lblRw.Text = ""
+            acu.FormRw = 0
 
             Select Case CInt(rbt.Tag)
                 Case 0
                     Me.grpUNI.Visible = True
                     ' A button that was already checked raises no CheckedChanged when its group is
-                    ' shown again, so its handler is run here to set FormRw and the result.
+                    ' shown again, so its handler is run here, as in the other groups, to set FormRw
+                    ' and the result.
                     For Each ctrl As Control In Me.grpUNI.Controls
                         ' Matches the exact type name, so chkUNI in the same group is skipped.
                         If ctrl.GetType.Name = "RadioButton" Then
@@ -65,8 +69,14 @@ Public Class FrmRwMassa
                     Next
                 Case 1
                     Me.grpAltre.Visible = True
+                    For Each ctrl As Control In Me.grpAltre.Controls
+                        If CType(ctrl, RadioButton).Checked Then RbtAltre_CheckedChanged((ctrl), Nothing)
+                    Next
                 Case 2
                     Me.Grp12354.Visible = True
+                    For Each ctrl As Control In Me.Grp12354.Controls
+                        If CType(ctrl, RadioButton).Checked Then RbtMono_CheckedChanged((ctrl), Nothing)
+                    Next
             End Select
 
         End If
@@ -107,12 +117,17 @@ Public Class FrmRwMassa
         If bLoading Then Return
 
         With acu
-            ' Moves whatever code FormRw holds by one. The checkbox can only be reached while the
-            ' UNI group is shown.
+            ' Sets the code from the checked UNI button, plus one for the -2 dB variant. The checkbox
+            ' can only be reached while the UNI group is shown.
+            If Me.rbtUNI80.Checked Then
+                .FormRw = Me.rbtUNI80.Tag
+            ElseIf Me.rbtUNI150.Checked Then
+                .FormRw = Me.rbtUNI150.Tag
+            Else
+                Return
+            End If
             If Me.chkUNI.Checked Then
                 .FormRw += 1
-            Else
-                .FormRw -= 1
             End If
             Me.lblRw.Text = .Rw.ToString("0.0")
         End With
@@ -234,7 +249,10 @@ Public Class FrmRwMassa
             With acu
                 .FormRw = rbt.Tag
                 ' Only code 14 uses the fibrous-layer thickness.
-                If .FormRw = 14 Then Me.pnlSpess.Visible = True
+                If .FormRw = 14 Then
+                    Me.pnlSpess.Visible = True
+                    .SpessD(1) = Val(ZenvozoUtil.VirgPunto(txtSpess.Text))
+                End If
 
                 If .MassaSup < .Mmin Or .MassaSup > .Mmax Then
                     Dim DlR As DialogResult
@@ -257,7 +275,7 @@ Public Class FrmRwMassa
     End Sub
 
     Private Sub TxtSpess_TextChanged(sender As Object, e As EventArgs) Handles txtSpess.TextChanged
-        ' txtSpess and txtD both write SpessD(1), so whichever was edited last sets it.
+        ' txtSpess and txtD both write SpessD(1); choosing a formula reloads it from that formula's box.
         acu.SpessD(1) = Val(ZenvozoUtil.VirgPunto(txtSpess.Text))
         Me.lblRw.Text = acu.Rw.ToString("0.0")
     End Sub
@@ -267,13 +285,14 @@ Public Class FrmRwMassa
         Dim rbt As RadioButton = sender
         If rbt.Checked = True Then
             ' Val gives 0 for empty text, so the option stays unchecked until d is entered.
-            If Val(txtD.Text) = 0 Then
+            If Val(ZenvozoUtil.VirgPunto(txtD.Text)) = 0 Then
                 MessageBox.Show("Inserire d")
                 txtD.Focus()
                 rbt.Checked = False
                 Return
             End If
             With acu
+                .SpessD(1) = Val(ZenvozoUtil.VirgPunto(txtD.Text))
                 .FormRw = rbt.Tag
                 Me.lblRw.Text = .Rw.ToString("0.0")
             End With
