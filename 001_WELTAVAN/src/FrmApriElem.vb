@@ -77,6 +77,7 @@ Public Class FrmApriElem
                 i += 1
             End While
         End With
+        rec.Close()
 
     End Sub
 
@@ -113,6 +114,10 @@ Public Class FrmApriElem
             btnElim.Enabled = False
         Else
             Dim cmd As New SQLite.SQLiteCommand("", Base.ZenvozoIO.connUte)
+            If Prog.TipoCalc = 2 Then
+                cmd.CommandText = "SELECT * FROM calc WHERE ID = @id"
+                cmd.Parameters.AddWithValue("@id", IDcalc)
+            Else
             Select Case tipoRap
                 Case 1
                     cmd.CommandText = "SELECT * FROM facciate WHERE ID = " & IDcalc
@@ -123,12 +128,19 @@ Public Class FrmApriElem
                 Case 9
                     cmd.CommandText = "SELECT * FROM assorb WHERE ID = " & IDcalc
             End Select
+            End If
             Dim rec As SQLite.SQLiteDataReader = cmd.ExecuteReader
             rec.Read()
             Dim descr As String = rec("descr").ToString
             rec.Close()
             Dim scelta As DialogResult = MessageBox.Show("Eliminare " & descr & "?", "Elimina", MessageBoxButtons.YesNo)
             If scelta = Windows.Forms.DialogResult.Yes Then
+                If Prog.TipoCalc = 2 Then
+                    ' The measures in mis share the ID of their calc row, as FrmRap saves them.
+                    cmd.CommandText = "DELETE FROM mis WHERE ID = @id"
+                    cmd.ExecuteNonQuery()
+                    cmd.CommandText = "DELETE FROM calc WHERE ID = @id"
+                Else
                 Select Case tipoRap
                     Case 1
                         cmd.CommandText = "DELETE FROM facciate WHERE ID = " & IDcalc
@@ -139,6 +151,7 @@ Public Class FrmApriElem
                     Case 9
                         cmd.CommandText = "DELETE FROM assorb WHERE ID = " & IDcalc
                 End Select
+                End If
                 cmd.ExecuteNonQuery()
                 Carica(txtFiltro.Text)
             End If
