@@ -396,6 +396,12 @@ Public Class FrmArchMat
             While dtr.Read()
                 'riempimento grid
                 If riga >= iIni Then
+                    ' The read stops once the page limit is reached, and "successivi" is enabled.
+                    ' Only this exit enables it; the check after the loop only disables it.
+                    If (riga >= iIni + nRec) Then
+                        btnSucc.Enabled = True
+                        Exit While
+                    End If
                     dgv.Rows.Add() 'nuova riga da riempire
 
                     ' The row header holds the database ID as text. CellClick and BtnElim read the
@@ -415,13 +421,6 @@ Public Class FrmArchMat
                     dgv.Rows(dgv.RowCount - 1).Cells(7).Value = CDbl(dtr("c")).ToString("0.00")
                     dgv.Rows(dgv.RowCount - 1).Cells(8).Value = dtr("mu")
                     dgv.Rows(dgv.RowCount - 1).Cells(9).Value = CDbl(dtr("rigDin"))
-
-                    ' The read stops once the page limit is reached, and "successivi" is enabled.
-                    ' Only this exit enables it; the check after the loop only disables it.
-                    If (riga >= iIni + nRec) Then
-                        btnSucc.Enabled = True
-                        Exit While
-                    End If
                 End If
                 riga += 1
             End While
@@ -454,6 +453,7 @@ Public Class FrmArchMat
                         .Items.Add(dtr("azienda"))
                     End If
                 End While
+                dtr.Close()
                 .Items.Add("Materiali utente")
                 If .Items.Count > 1 Then
                     pnlAziende.Visible = True
