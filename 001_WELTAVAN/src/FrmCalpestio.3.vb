@@ -272,9 +272,9 @@ Partial Public Class FrmCalpestio
                 With calp.strAdd(IDelem).acu
                     .CalcDeltaRw(calp.par(IDelem).MassaSup, calp.par(IDelem).acu.Rw)
                 End With
-                ' strAdd(5) also hangs on par(0), so replacing slot 0 must refresh it as well.
+                ' strAdd(9) also hangs on par(0), so replacing slot 0 must refresh it as well.
                 If IDelem = 0 Then
-                    With calp.strAdd(5).acu
+                    With calp.strAdd(9).acu
                         .CalcDeltaRw(calp.par(IDelem).MassaSup, calp.par(IDelem).acu.Rw)
                     End With
                 End If
