@@ -4,6 +4,9 @@ Imports it.zenvozo.base.ZenvozoUtil
 
 Public Class FrmCampione
     Private campione As ClsCampione
+    ' True while Activated loads a sample, so that the moves of numCh and numMui within the ranges
+    ' set from Mh are not written into it.
+    Private caricando As Boolean
     Public ID As Integer
     Public TipoRap As Byte
     ''' <summary>
@@ -17,10 +20,14 @@ Public Class FrmCampione
         campione = prog.calcoli(TipoRap)(ID)
         txtDescr.Text = campione.descr
         ' Setting Mh first lets TxtMh_TextChanged set the ranges of numCh and numMui before Ch and
-        ' Mui are assigned.
+        ' Mui are assigned within them.
+        caricando = True
         txtMh.Text = campione.Mh.ToString
-        numCh.Value = campione.Ch
-        numMui.Value = campione.Mui
+        numCh.Value = Math.Min(Math.Max(campione.Ch, numCh.Minimum), numCh.Maximum)
+        numMui.Value = Math.Min(Math.Max(campione.Mui, numMui.Minimum), numMui.Maximum)
+        caricando = False
+        campione.Ch = numCh.Value
+        campione.Mui = numMui.Value
         If prog.Bfiducia = 0 Then
             pnlCamp.Visible = False
         Else
@@ -54,11 +61,13 @@ Public Class FrmCampione
 
     Private Sub TxtMh_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMh.TextChanged
 
-        ' Val gives 0 for empty text or "0", so CInt never sees an empty box and Mh is never set
-        ' to zero.
+        ' Val gives 0 for empty text or "0", so Mh is never set to zero. Text that is no Integer,
+        ' pasted or past its range, is left out too.
         If Val(VirgPunto(txtMh.Text)) = 0 Then Exit Sub
+        Dim mh As Integer
+        If Not Integer.TryParse(txtMh.Text, mh) Then Exit Sub
         If Not campione Is Nothing Then
-            campione.Mh = CInt(txtMh.Text)
+            campione.Mh = mh
             With numCh
                 ' With no confidence level, or three elements or fewer, every element must be
                 ' tested, so Ch is locked to Mh.
@@ -103,7 +112,7 @@ Public Class FrmCampione
     End Sub
 
     Private Sub NumCh_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles numCh.ValueChanged
-        If Not campione Is Nothing Then
+        If Not campione Is Nothing And Not caricando Then
             campione.Ch = numCh.Value
 
             CarGrdX()
@@ -194,7 +203,7 @@ Public Class FrmCampione
     End Sub
 
     Private Sub NumMui_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles numMui.ValueChanged
-        If Not campione Is Nothing Then
+        If Not campione Is Nothing And Not caricando Then
             campione.Mui = numMui.Value
         End If
     End Sub
