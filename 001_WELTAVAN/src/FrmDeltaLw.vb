@@ -44,8 +44,8 @@ Public Class FrmDeltaLw
         If e.RowIndex < 0 Then Exit Sub
         Dim grd As DataGridView = sender
         ' The row header holds the database ID as text, converted back here. Both grids share this
-        ' handler, so IDmat refers to the grid clicked last.
-        IDmat = grd.Rows(e.RowIndex).HeaderCell.Value
+        ' handler, so IDmat is kept only for the user grid and cleared for the predefined one.
+        If grd Is grdRigUte Then IDmat = grd.Rows(e.RowIndex).HeaderCell.Value Else IDmat = 0
         ' Both acu and matRes take the stiffness, so the value shown is also the one saved.
         acu.RigDin = grd.Rows(e.RowIndex).Cells(1).Value
         acu.descrMatRes = grd.Rows(e.RowIndex).Cells(0).Value.ToString
