@@ -12,13 +12,13 @@ Public Class FrmDeltaRw
 
     Private Sub Carica()
         With par
-            txtMs.Text = .MassaSup.ToString("0.0")
-            txtRw.Text = .acu.Rw.ToString("0.0")
+            txtMs.Text = .MassaSup.ToString
+            txtRw.Text = .acu.Rw.ToString
         End With
 
         With strAdd
             ' aggiorno massa
-            TxtMsAdd.Text = .MassaSup.ToString("0.0")
+            TxtMsAdd.Text = .MassaSup.ToString
             ' aggiorno tipo di elemento incollato
             If strAdd.acu.TipoDeltaR = 2 Or strAdd.acu.TipoDeltaR = 12 Then
                 RbtTipoDeltaRw2.Checked = True
@@ -28,7 +28,7 @@ Public Class FrmDeltaRw
             Else  ' default 1
                 RbtTipoDeltaRw1.Checked = True
                 pnlRigDin.Visible = True
-                txtRigDin.Text = .acu.RigDin.ToString("0.0")
+                txtRigDin.Text = .acu.RigDin.ToString
             End If
             ' aggiorno se applicato a elemento esterno
             If strAdd.acu.TipoDeltaR >= 10 Then
@@ -50,6 +50,12 @@ Public Class FrmDeltaRw
             End If
             TxtS0.Text = .acu.S0.ToString
             TxtDeltaRwLab.Text = .acu.DeltaRwLab.ToString
+            If .acu.TipoIso = CByte(RbtTipoIsoLM.Tag) Then
+                RbtTipoIsoLM.Checked = True
+            ElseIf .acu.TipoIso = CByte(RbtTipoIsoPS.Tag) Then
+                RbtTipoIsoPS.Checked = True
+            End If
+            ChkCorr.Checked = (.acu.BdeltaRwCorr = 1)
         End With
         Aggiorna()
     End Sub
@@ -101,8 +107,8 @@ Public Class FrmDeltaRw
         If FrmElem.elem.cat <> "" Then
             par = FrmElem.elem.Clone()
             With par
-                txtMs.Text = .MassaSup.ToString("0.0")
-                txtRw.Text = .acu.Rw.ToString("0.0")
+                txtMs.Text = .MassaSup.ToString
+                txtRw.Text = .acu.Rw.ToString
             End With
         End If
         ' Disposing the default instance makes the next use of FrmElem start from a new form.
