@@ -442,7 +442,11 @@ Partial Public Class FrmDivInt
 
             .Rows(Rw).Cells(6).Value = div.strAdd(Index).descr                    'additivo associato
             If div.strAdd(Index).acu.TipoDeltaR > 0 Then
-                div.strAdd(Index).acu.CalcDeltaRw(div.par(Index).MassaSup, div.par(Index).acu.Rw, 0)
+                If Index = 9 Then
+                    div.strAdd(Index).acu.CalcDeltaRw(div.par(0).MassaSup, div.par(0).acu.Rw, 0)
+                Else
+                    div.strAdd(Index).acu.CalcDeltaRw(div.par(Index).MassaSup, div.par(Index).acu.Rw, 0)
+                End If
             End If
             .Rows(Rw).Cells(7).Value = div.strAdd(Index).acu.DeltaRw.ToString("0.0")
 
