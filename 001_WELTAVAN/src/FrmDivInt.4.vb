@@ -83,6 +83,9 @@ Partial Public Class FrmDivInt
     Private Sub CboDestUso_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboDestUso.SelectedIndexChanged
         ' The combo index is 0-based and DestUso is 1-based.
         div.DestUso = cboDestUso.SelectedIndex + 1
+        For riga As Integer = 0 To grdRij.RowCount - 1
+            grdRij.Rows(riga).Cells(2).Style.BackColor = Color.White
+        Next
         Confr()
         ' The panel is shown for uses 2 and 4 upward.
         If div.DestUso = 2 Or div.DestUso > 3 Then
@@ -138,8 +141,8 @@ Partial Public Class FrmDivInt
         End If
     End Sub
     Private Sub GrdLati_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles GrdLati.CellEndEdit
-        ' Only rows 3 to 5 are checked with ValCella.
-        If e.RowIndex > 2 And e.RowIndex < 6 Then
+        ' Only columns 3 to 5 are checked with ValCella.
+        If e.ColumnIndex > 2 And e.ColumnIndex < 6 Then
             ZenvozoForm.ValCella(GrdLati.Rows(e.RowIndex).Cells(e.ColumnIndex).Value, 0, -1, 0)
         End If
         Select Case e.ColumnIndex
