@@ -503,7 +503,7 @@ Public Class FrmArchElem
     End Sub
 
     Private Sub TxtCerca_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCerca.TextChanged
-        CaricaElementi(elem.Cat, GrdElem, 0, 0, 0, txtCerca.Text, "")
+        CaricaElementi(elem.Cat, GrdElem, 0, 0, 0, txtCerca.Text, elem.Azienda)
     End Sub
 
     Private Sub BtnRep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRep.Click

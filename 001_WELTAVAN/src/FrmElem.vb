@@ -9,6 +9,7 @@ Public Class FrmElem
         elem.cat = trvelem.SelectedNode.Name
         ' Company nodes are named as a three-letter category followed by the company name. For
         ' example, "TSAXyz" gives cat "TSA" and azienda "Xyz".
+        elem.azienda = ""
         If elem.cat.Length > 3 Then
             elem.azienda = elem.cat.Substring(3)
             elem.cat = elem.cat.Substring(0, 3)
@@ -272,9 +273,9 @@ Public Class FrmElem
 
     Private Sub TxtCerca_TextChanged(sender As Object, e As EventArgs) Handles txtCerca.TextChanged
         If tipoCalc = 3 Then
-            CaricaElementi(elem.cat, GrdElem, 0, 0, 0, txtCerca.Text, "")
+            CaricaElementi(elem.cat, GrdElem, 0, 0, 0, txtCerca.Text, elem.azienda)
         Else
-            CaricaElementi(elem.cat, GrdElem, 0, 0, 1, txtCerca.Text, "")
+            CaricaElementi(elem.cat, GrdElem, 0, 0, 1, txtCerca.Text, elem.azienda)
         End If
 
     End Sub
