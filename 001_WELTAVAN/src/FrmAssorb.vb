@@ -498,7 +498,8 @@ Public Class FrmAssorb
         If txtNr.Text = "" Then
             elem.Nr = 0
         Else
-            elem.Nr = CInt(txtNr.Text)
+            Dim n As Integer
+            If Integer.TryParse(txtNr.Text, n) Then elem.Nr = n Else elem.Nr = 0
         End If
         If elem.Nr > 0 Then btnAgg.Enabled = True Else btnAgg.Enabled = False
     End Sub

@@ -40,7 +40,8 @@ Public Class FrmImpianto
         If txtMui.Text = "" Then
             imp.Mui = 1
         Else
-            imp.Mui = CInt(txtMui.Text)
+            Dim n As Integer
+            If Integer.TryParse(txtMui.Text, n) Then imp.Mui = n Else imp.Mui = 1
         End If
         ' An empty box or a typed 0 both give one unit, never fewer.
         If imp.Mui < 1 Then imp.Mui = 1
