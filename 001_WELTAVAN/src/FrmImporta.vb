@@ -32,7 +32,7 @@ Public Class FrmImporta
             End If
             Try
                 ' Some schemas key pareti by IDpar instead of ID. If both queries fail, the grid
-                ' is left as it was.
+                ' stays empty.
                 cmdImpMdb.CommandText = "SELECT * FROM pareti ORDER BY IDpar"
                 lettore = cmdImpMdb.ExecuteReader
             Catch
@@ -221,11 +221,15 @@ Public Class FrmImporta
                                 End If
                         End Select
                     Catch ex As Exception
-                        If CInt(lettore("orient")) > 0 Then
+                        Try
+                            If CInt(lettore("orient")) > 0 Then
+                                .Cells(1).Value = "Parete"
+                            Else
+                                .Cells(1).Value = "Solaio"
+                            End If
+                        Catch ex2 As Exception
                             .Cells(1).Value = "Parete"
-                        Else
-                            .Cells(1).Value = "Solaio"
-                        End If
+                        End Try
                     End Try
 
                     Try
@@ -471,6 +475,8 @@ Public Class FrmImporta
     Private Sub CboImporta_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboImporta.SelectedIndexChanged
         ' Guards against the reset to -1 done when a new database is chosen.
         If cboImporta.SelectedIndex < 0 Then Exit Sub
+        ' The previous list goes first, so a loader that finds nothing leaves the grid empty.
+        grdImp.Rows.Clear()
         ' Only elements (0) and materials (1) fill the category column; the other lists leave it
         ' empty and hide it.
         If cboImporta.SelectedIndex < 2 Then
@@ -512,7 +518,6 @@ Public Class FrmImporta
                         CaricaFaccMdb()
                     Case Is = 3
                         MessageBox.Show("Nessun dato da importare")
-                        grdImp.Rows.Clear()
                 End Select
             Case 4
                 Select Case tipoDb
@@ -522,7 +527,6 @@ Public Class FrmImporta
                         CaricaDivMdb()
                     Case Is = 3
                         MessageBox.Show("Nessun dato da importare")
-                        grdImp.Rows.Clear()
                 End Select
             Case 5
                 Select Case tipoDb
@@ -532,7 +536,6 @@ Public Class FrmImporta
                         CaricaCalpMdb()
                     Case Is = 3
                         MessageBox.Show("Nessun dato da importare")
-                        grdImp.Rows.Clear()
                 End Select
             Case 6
                 Select Case tipoDb
@@ -542,7 +545,6 @@ Public Class FrmImporta
                         CaricaAssMdb()
                     Case Is = 3
                         MessageBox.Show("Nessun dato da importare")
-                        grdImp.Rows.Clear()
                 End Select
         End Select
         btnImporta.Enabled = True
@@ -568,22 +570,29 @@ Public Class FrmImporta
 
     Private Sub BtnImporta_Click(sender As Object, e As EventArgs) Handles btnImporta.Click
         ' Same index-to-category mapping as the loader switch in CboImporta_SelectedIndexChanged.
-        Select Case cboImporta.SelectedIndex
-            Case 0
-                ImportaPar(tipoDb)
-            Case 1
-                ImportaMat(tipoDb)
-            Case 2
-                ImportaMatAss(tipoDb)
-            Case 3
-                ImportaFacc(tipoDb)
-            Case 4
-                ImportaDiv(tipoDb)
-            Case 5
-                ImportaCalp(tipoDb)
-            Case 6
-                ImportaAss(tipoDb)
-        End Select
+        ' Import and the category list stay off while the loop runs, as it lets other clicks in.
+        btnImporta.Enabled = False
+        cboImporta.Enabled = False
+        Try
+            Select Case cboImporta.SelectedIndex
+                Case 0
+                    ImportaPar(tipoDb)
+                Case 1
+                    ImportaMat(tipoDb)
+                Case 2
+                    ImportaMatAss(tipoDb)
+                Case 3
+                    ImportaFacc(tipoDb)
+                Case 4
+                    ImportaDiv(tipoDb)
+                Case 5
+                    ImportaCalp(tipoDb)
+                Case 6
+                    ImportaAss(tipoDb)
+            End Select
+        Finally
+            cboImporta.Enabled = True
+        End Try
         MessageBox.Show("Importazione effettuata")
         btnImporta.Enabled = False
     End Sub
