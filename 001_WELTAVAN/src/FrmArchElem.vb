@@ -236,9 +236,9 @@ Public Class FrmArchElem
                 lblCat.Text = "Controsoffitti utente"
         End Select
 
-        ' SQLite LIKE matches case-insensitively for ASCII, so descriptions differing only in case
-        ' count as the same element within a category.
-        Dim cmd = New SQLite.SQLiteCommand("SELECT * FROM pareti WHERE descr LIKE @descr AND cat=@cat", connUte)
+        ' Descriptions differing only in ASCII case count as the same element within a category;
+        ' % and _ in a description are plain characters.
+        Dim cmd = New SQLite.SQLiteCommand("SELECT * FROM pareti WHERE descr = @descr COLLATE NOCASE AND cat=@cat", connUte)
         cmd.Parameters.AddWithValue("@descr", elem.descr)
         cmd.Parameters.AddWithValue("@cat", elem.cat)
         Dim rd As SQLite.SQLiteDataReader = cmd.ExecuteReader
@@ -411,8 +411,12 @@ Public Class FrmArchElem
         If elem.descr <> "" Then
             Dim ris As DialogResult = MessageBox.Show("Salvare l'elemento corrente?", "Nuovo elemento", MessageBoxButtons.YesNoCancel)
             If ris = DialogResult.Cancel Then Exit Sub
-            ' The save handler does not use its arguments, so it is called directly.
-            If ris = DialogResult.Yes Then Call BtnSalva_Click(Nothing, Nothing)
+            ' The save handler does not use its arguments, so it is called directly. If it stops for
+            ' a missing category, the element is kept.
+            If ris = DialogResult.Yes Then
+                Call BtnSalva_Click(Nothing, Nothing)
+                If Not elem.cat Like "*U" Then Exit Sub
+            End If
         End If
 
         ' Selecting the root runs TrvElem_AfterSelect, which hides every panel and exits before

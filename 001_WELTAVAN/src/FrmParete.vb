@@ -375,6 +375,8 @@ Public Class FrmParete
             Exit Sub
         End If
 
+        If Not rbtIns.Checked And Nr <= parete.materiali.Count Then parete.materiali.Item(Nr - 1) = mat
+
         If mat.descr Like "STIRODACH*" Then Nr = 1
 
         If rbtIns.Checked Then
@@ -391,9 +393,9 @@ Public Class FrmParete
             ' inserisce sottotegola
             Dim piano As New ClsMateriale
             piano.cat = "INA"
-            ' After this call mat holds the record read here, not the layer added above. piano
-            ' receives only the values set on the following lines.
-            mat = ZenvozoIO.ApriMateriale(piano.cat, 1, ZenvozoIO.conn, "6946", "")(0)
+            ' After this call piano holds the record read here, and the following lines set its
+            ' thickness, orientation and emissivities.
+            piano = ZenvozoIO.ApriMateriale(piano.cat, 1, ZenvozoIO.conn, "6946", "")(0)
             piano.Spess = 0.03
             piano.Orient = parete.Orient
             piano.EpsEst = 0.9
@@ -410,8 +412,7 @@ Public Class FrmParete
                 End If
             End If
         End If
-        ' This test sees the description that mat holds at this point, which the block above may
-        ' have replaced.
+        ' This test sees the description of the layer added above.
         If mat.descr Like "STIROBIT*" Then
             ' inserisce impermeabilizzante
             Dim Strato As New ClsMateriale
@@ -618,7 +619,7 @@ Public Class FrmParete
         updNr.Value = IDstrato
         btnSu.Enabled = False : btnSu.Image = My.Resources.frecciaSuN
         btnGiu.Enabled = False : btnGiu.Image = My.Resources.frecciaGiuN
-        If IDstrato > 1 Then
+        If IDstrato > 1 And IDstrato <= parete.materiali.Count Then
             btnSu.Enabled = True : btnSu.Image = My.Resources.frecciaSu
         End If
         If IDstrato < parete.materiali.Count Then
@@ -634,7 +635,7 @@ Public Class FrmParete
     Private Sub BtnSu_Click(sender As Object, e As EventArgs) Handles btnSu.Click
         Dim e1 As DataGridViewCellEventArgs
         Dim Pos As Integer
-        If IDstrato <= 1 Then Exit Sub
+        If IDstrato <= 1 Or IDstrato > parete.materiali.Count Then Exit Sub
         ' The layer is removed and reinserted one place earlier. With IDstrato = 3, item 2 moves
         ' to index 1.
         Dim Strato As ClsMateriale = parete.materiali.Item(IDstrato - 1).Clone
@@ -708,19 +709,19 @@ Public Class FrmParete
         Dim cmd As SQLiteCommand
         Dim rdr As SQLiteDataReader
         Dim IDpar As Integer
-        ' LIKE makes % and _ in the description act as wildcards, and SQLite compares ASCII
-        ' letters without regard to case. A similar name can therefore match an existing element.
-        cmd = New SQLiteCommand("SELECT * FROM pareti WHERE descr LIKE @descr", ZenvozoIO.connUte)
+        ' The description must match an existing element exactly.
+        cmd = New SQLiteCommand("SELECT * FROM pareti WHERE descr = @descr", ZenvozoIO.connUte)
         cmd.Parameters.AddWithValue("@descr", parete.descr)
         Try
             rdr = cmd.ExecuteReader
         Catch ex As Exception
-            ' A missing table is created and the query retried once. A second failure leaves
-            ' without saving and without a message.
+            ' A missing table is created and the query retried once. A second failure shows the
+            ' error and leaves without saving.
             If ex.Message Like "*no such table*" Then ZenvozoIO.CreaTabPareti(ZenvozoIO.connUte)
             Try
                 rdr = cmd.ExecuteReader
             Catch ex2 As Exception
+                MessageBox.Show(ex2.Message, "Salva")
                 Exit Sub
             End Try
         End Try
@@ -760,8 +761,9 @@ Public Class FrmParete
             If myDialogResult = DialogResult.Cancel Then
                 Exit Sub
             ElseIf myDialogResult = Windows.Forms.DialogResult.Yes Then
-                ' If that save exits early, the element is still replaced below.
+                ' If that save stops for a missing type or description, the element is kept.
                 BtnSalva_Click(Nothing, Nothing)
+                If parete.cat = "" Or parete.descr = "" Then Exit Sub
             End If
         End If
         parete = New ClsParete(Nothing)
