@@ -90,7 +90,7 @@ Public Class frmApriPar
                 .Rows(k).HeaderCell.Value = myReader("nr").ToString
                 .Rows(k).Cells(0).Value = myReader("cat")
                 .Rows(k).Cells(1).Value = myReader("descr")
-                .Rows(k).Cells(2).Value = myReader("spess")
+                .Rows(k).Cells(2).Value = CDbl(myReader("spess")) * 100
                 ' Layer surface mass is density times thickness, e.g. 1800 × 0.12 gives "216.0".
                 .Rows(k).Cells(3).Value = (CDbl(myReader("rho")) * CDbl(myReader("spess"))).ToString("0.0")
                 k = k + 1
