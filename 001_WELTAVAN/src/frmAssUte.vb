@@ -14,8 +14,8 @@ Public Class frmAssUte
     End Sub
 
     Private Sub FrmAssUte_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-        ' Every activation reloads all elements, whatever cboCat shows.
-        CaricaMat(2)
+        ' Every activation reloads the elements of the category cboCat shows.
+        CaricaMat(cboCat.SelectedIndex)
     End Sub
 
     Public Sub New()
@@ -96,6 +96,7 @@ Public Class frmAssUte
 
         ' The header cell holds nr as text, set in CaricaMat.
         IDel = grdElem.Rows(e.RowIndex).HeaderCell.Value
+        btnElimina.Enabled = True
         Dim cmdDB As New SQLiteCommand("SELECT * FROM alpha WHERE nr=" & IDel, ZenvozoIO.connUte)
         Dim DRAlpha As SQLiteDataReader = cmdDB.ExecuteReader()
 
@@ -223,6 +224,7 @@ Public Class frmAssUte
                 & "kHz4=" & VirgPunto(elem.coeff(5).ToString) _
                 & " WHERE nr=" & IDel
             cmdDB.ExecuteNonQuery()
+            btnElimina.Enabled = True
             ' SelectedIndex -1 falls into Case Else and lists every element.
             CaricaMat(cboCat.SelectedIndex)
         End If
@@ -251,6 +253,7 @@ Public Class frmAssUte
             If ris = DialogResult.Yes Then
                 cmdDB.CommandText = "DELETE FROM alpha WHERE nr=" & IDel
                 cmdDB.ExecuteNonQuery()
+                IDel = 0
                 CaricaMat(cboCat.SelectedIndex)
             End If
         End If
