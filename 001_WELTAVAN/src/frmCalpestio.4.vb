@@ -159,6 +159,9 @@ Partial Public Class FrmCalpestio
         ' SelectedIndex is 0-based and DestUso 1-based; with no selection DestUso becomes 0. Only
         ' the comparison is redone; CalcIndice is not called.
         calp.DestUso = cboDestUso.SelectedIndex + 1
+        For riga As Integer = 0 To GrdLij.RowCount - 1
+            GrdLij.Rows(riga).Cells(2).Style.BackColor = Color.White
+        Next
         Confr()
     End Sub
 
@@ -206,8 +209,8 @@ Partial Public Class FrmCalpestio
 
     Private Sub GrdLati_CellEndEdit(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdLati.CellEndEdit
 
-        ' Only rows 3 to 5 go through ValCella.
-        If (e.RowIndex > 2) And (e.RowIndex < 6) Then
+        ' Only columns 3 to 5 go through ValCella.
+        If (e.ColumnIndex > 2) And (e.ColumnIndex < 6) Then
             ValCella(GrdLati.Rows(e.RowIndex).Cells(e.ColumnIndex).Value, 0, -1, 0)
         End If
 
@@ -284,11 +287,11 @@ Partial Public Class FrmCalpestio
             End Select
             If calp.Tipo = 1 Then
                 If calp.BKijLab = 3 Then
-                    GrdLnfw.Rows(0).Cells(1).Value = calp.Lnfw(2, 1).ToString("0.00")
-                    GrdLnfw.Rows(1).Cells(1).Value = calp.Lnfw(2, 2).ToString("0.00")
+                    GrdLnfw.Rows(0).Cells(1).Value = calp.Lnfw(2, 2).ToString("0.00")
+                    GrdLnfw.Rows(1).Cells(1).Value = calp.Lnfw(2, 1).ToString("0.00")
                 Else
-                    GrdLnfw.Rows(0).Cells(1).Value = calp.Kij(2, 1).ToString("0.00")
-                    GrdLnfw.Rows(1).Cells(1).Value = calp.Kij(2, 2).ToString("0.00")
+                    GrdLnfw.Rows(0).Cells(1).Value = calp.Kij(2, 2).ToString("0.00")
+                    GrdLnfw.Rows(1).Cells(1).Value = calp.Kij(2, 1).ToString("0.00")
                 End If
             Else
                 For i = 1 To 4
