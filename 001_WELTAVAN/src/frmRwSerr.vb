@@ -26,6 +26,7 @@ Public Class frmRwSerr
             With grdRw
                 .Rows.Add()
                 .Rows(i - 1).HeaderCell.Value = i.ToString
+                .Rows(i - 1).Tag = CInt(R.Item("ID"))
                 .Rows(i - 1).Cells(0).Value = R.Item("descr").ToString
                 .Rows(i - 1).Cells(1).Value = CDbl(R.Item("Rw"))
             End With
@@ -36,11 +37,10 @@ Public Class frmRwSerr
     Private Sub grdRw_CellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles grdRw.CellClick
         If e.RowIndex < 0 Then Exit Sub
 
-        ' The header cell holds the 1-based row position written in caricaFin, and that number is
-        ' used here as the finestre ID.
-        Dim id As Integer = CInt(grdRw.Rows(e.RowIndex).HeaderCell.Value)
+        ' The row Tag holds the finestre ID written in caricaFin.
+        Dim id As Integer = CInt(grdRw.Rows(e.RowIndex).Tag)
 
-        ' A row without a header value converts to 0 and is ignored.
+        ' A row without a Tag value converts to 0 and is ignored.
         If id = 0 Then Exit Sub
 
         Dim C As New SQLiteCommand("SELECT * FROM finestre WHERE ID = @id", conn)
