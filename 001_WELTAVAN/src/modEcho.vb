@@ -103,7 +103,9 @@ Module modEcho
 
                         For Each fil In file
                             Try
-                                Img = Image.FromFile(fil.FullName)
+                                Using imgFile As Image = Image.FromFile(fil.FullName)
+                                    Img = New Bitmap(imgFile)
+                                End Using
                                 ' Assumes a three-letter extension, e.g. "muro1.png" becomes key
                                 ' "muro1". Files that fail to load are skipped.
                                 sChiave = fil.Name.Substring(0, fil.Name.Length - 4)
@@ -157,64 +159,74 @@ Module modEcho
             .Rows.Clear()
 
             Dim n As Integer
-            While rs.Read()
-                .Rows.Add()
-                .Rows(.Rows.Count - 1).HeaderCell.Value = rs("IDpar").ToString()
+            Try
+                While rs.Read()
+                    .Rows.Add()
+                    .Rows(.Rows.Count - 1).HeaderCell.Value = rs("IDpar").ToString()
 
-                If s1.Images.Count > 0 Then
-                    If cat Like "*A" Then
-                        ' Company rows find their picture by the key in the file field. Other rows
-                        ' take the picture at position n, so the IDpar order must match the image
-                        ' list order.
-                        .Rows(.Rows.Count - 1).Cells(0).Value = s1.Images.Item(rs("file").ToString())
-                    Else
-                        .Rows(.Rows.Count - 1).Cells(0).Value = s1.Images.Item(n)
+                    If s1.Images.Count > 0 Then
+                        If cat Like "*A" Then
+                            ' Company rows find their picture by the key in the file field. Other rows
+                            ' take the picture at their position n within the whole category, so the IDpar
+                            ' order must match the image list order.
+                            .Rows(.Rows.Count - 1).Cells(0).Value = s1.Images.Item(rs("file").ToString())
+                        Else
+                            If filtro <> "" Then
+                                Using cmdPos As New SQLiteCommand("SELECT COUNT(*) FROM Pareti WHERE cat = @cat AND IDpar < @id", cmd.Connection)
+                                    cmdPos.Parameters.AddWithValue("@cat", cat)
+                                    cmdPos.Parameters.AddWithValue("@id", rs("IDpar"))
+                                    n = CInt(cmdPos.ExecuteScalar())
+                                End Using
+                            End If
+                            .Rows(.Rows.Count - 1).Cells(0).Value = s1.Images.Item(n)
+                        End If
+
                     End If
 
-                End If
 
+                    .Rows(.Rows.Count - 1).Cells(1).Value = rs("descr")
+                    .Rows(.Rows.Count - 1).Cells(4).Value = Format(rs("massaSup"), "0.0")
 
-                .Rows(.Rows.Count - 1).Cells(1).Value = rs("descr")
-                .Rows(.Rows.Count - 1).Cells(4).Value = Format(rs("massaSup"), "0.0")
+                    If cat Like "T*" Or cat Like "A*" Then
 
-                If cat Like "T*" Or cat Like "A*" Then
+                        ' Thickness is multiplied by 100 for display, e.g. 0.12 becomes "12.0".
+                        .Rows(.Rows.Count - 1).Cells(2).Value = (CDbl(rs("spess")) * 100).ToString("0.0")
+                    ElseIf cat = "PE" Or cat = "SE" Then
+                        ' Windows and small elements show spess in column 3, whose header was set
+                        ' above.
+                        .Rows(.Rows.Count - 1).Cells(3).Value = CDbl(rs("spess"))
+                    Else
+                        .Rows(.Rows.Count - 1).Cells(3).Value = CDbl(rs("areaTot"))
+                    End If
 
-                    ' Thickness is multiplied by 100 for display, e.g. 0.12 becomes "12.0".
-                    .Rows(.Rows.Count - 1).Cells(2).Value = (CDbl(rs("spess")) * 100).ToString("0.0")
-                ElseIf cat = "PE" Or cat = "SE" Then
-                    ' Windows and small elements show spess in column 3, whose header was set
-                    ' above.
-                    .Rows(.Rows.Count - 1).Cells(3).Value = CDbl(rs("spess"))
-                Else
-                    .Rows(.Rows.Count - 1).Cells(3).Value = CDbl(rs("areaTot"))
-                End If
+                    If cat Like "P*" Then
 
-                If cat Like "P*" Then
+                        ' Under the Dnew header, P categories show the value stored in Lnw.
+                        .Rows(.Rows.Count - 1).Cells(5).Value = Format(rs("Lnw"), "0.0")
+                    Else
+                        Try
+                            .Rows(.Rows.Count - 1).Cells(5).Value = Format(rs("Rw"), "0.0")
+                        Catch
 
-                    ' Under the Dnew header, P categories show the value stored in Lnw.
-                    .Rows(.Rows.Count - 1).Cells(5).Value = Format(rs("Lnw"), "0.0")
-                Else
+                        End Try
+                    End If
+
+                    ' Column 6 falls back to "0" when Lnw cannot be read or formatted.
                     Try
-                        .Rows(.Rows.Count - 1).Cells(5).Value = Format(rs("Rw"), "0.0")
-                    Catch
-
+                        .Rows(.Rows.Count - 1).Cells(6).Value = Format(rs("Lnw"), "0.0")
+                    Catch ex As Exception
+                        .Rows(.Rows.Count - 1).Cells(6).Value = "0"
                     End Try
-                End If
 
-                ' Column 6 falls back to "0" when Lnw cannot be read or formatted.
-                Try
-                    .Rows(.Rows.Count - 1).Cells(6).Value = Format(rs("Lnw"), "0.0")
-                Catch ex As Exception
-                    .Rows(.Rows.Count - 1).Cells(6).Value = "0"
-                End Try
+                    If cat Like "AM*" Then
+                        .Rows(.Rows.Count - 1).Cells(7).Value = Format(rs("datoAdd"), "0.0")
+                    End If
+                    n += 1
+                End While
 
-                If cat Like "AM*" Then
-                    .Rows(.Rows.Count - 1).Cells(7).Value = Format(rs("datoAdd"), "0.0")
-                End If
-                n += 1
-            End While
-
-            rs.Close()
+            Finally
+                rs.Close()
+            End Try
 
             If nSpess = 1 Then
                 .Columns(2).Visible = False
