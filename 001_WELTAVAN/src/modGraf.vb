@@ -54,6 +54,7 @@ Module modGraf
                 step1 = s & "Hz"
             End If
         Next
+        Font.Dispose()
     End Sub
     ''' <summary>
     ''' Draws the six band values on the grid of InitGrafAss, with optional horizontal lines for the
@@ -110,6 +111,7 @@ Module modGraf
                         img.Save(sFile)
                         bRet = True
                     End If
+                    If pic Is Nothing Then img.Dispose()
                 Catch
 
                 End Try
@@ -139,7 +141,9 @@ Module modGraf
                     bRet = True
                 End If
                 If sFile <> "" Then
-                    CType(My.Resources.ResourceManager.GetObject(elem.file), Image).Save(sFile)
+                    Using resImg As Image = CType(My.Resources.ResourceManager.GetObject(elem.file), Image)
+                        resImg.Save(sFile)
+                    End Using
                     ' sFile is ByRef, so the caller gets the path of the reduced copy, not the
                     ' file just saved.
                     sFile = RidImg(sFile, 5, 0)
@@ -173,6 +177,7 @@ Module modGraf
         Dim H As Double = w * ImgOr.Height / ImgOr.Width
         If maxH > 0 Then
             If H > maxH Then
+                w = maxH * ImgOr.Width / ImgOr.Height
                 H = maxH
 
             End If
@@ -186,7 +191,10 @@ Module modGraf
         Dim g As Graphics = Graphics.FromImage(ImgResized)
         g.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
         g.DrawImage(ImgOr, 0, 0, W1, H1)
+        g.Dispose()
+        ImgOr.Dispose()
         ImgResized.Save(myImg, ImageFormat.Png)
+        ImgResized.Dispose()
         Return myImg
 
     End Function
