@@ -177,23 +177,26 @@ Public NotInheritable Class Database
         myAcCommand.Parameters.AddWithValue("@cat", If(sCat, String.Empty))
 
         ris = myAcCommand.ExecuteReader()
-        ' Only the first row is read. With no row, mat keeps its previous values.
-        If ris.HasRows Then
-            ris.Read()
-            mat.descr = ris("descr").ToString
-            Try
-                ' A null spess cannot be converted and is stored as 0. The other columns have no
-                ' such guard.
-                mat.Spess = CDbl(ris("spess"))
-            Catch ex As Exception
-                mat.Spess = 0
-            End Try
-            mat.Rho = CDbl(ris("rho"))
-            mat.C = CDbl(ris("C")) * ZenvozoUtil.CalToJ
-            mat.Mu = CDbl(ris("mu"))
-            mat.Lambda = CDbl(ris("lambda"))
-        End If
-        ris.Close()
+        Try
+            ' Only the first row is read. With no row, mat keeps its previous values.
+            If ris.HasRows Then
+                ris.Read()
+                mat.descr = ris("descr").ToString
+                Try
+                    ' A null spess cannot be converted and is stored as 0. The other columns have no
+                    ' such guard.
+                    mat.Spess = CDbl(ris("spess"))
+                Catch ex As Exception
+                    mat.Spess = 0
+                End Try
+                mat.Rho = CDbl(ris("rho"))
+                mat.C = CDbl(ris("C")) * ZenvozoUtil.CalToJ
+                mat.Mu = CDbl(ris("mu"))
+                mat.Lambda = CDbl(ris("lambda"))
+            End If
+        Finally
+            ris.Close()
+        End Try
     End Sub
 
 #End Region
