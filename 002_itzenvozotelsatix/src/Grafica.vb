@@ -124,7 +124,11 @@ Public NotInheritable Class Grafica
         If pic IsNot Nothing Then pic.Image = Nothing
         Dim r = par.materiali
         ' With no layers, the picture box is left cleared and no file is written.
-        If r.Count = 0 Then Exit Sub
+        If r.Count = 0 Then
+            g.Dispose()
+            img.Dispose()
+            Exit Sub
+        End If
 
         g.FillRectangle(Brushes.White, 0, 0, L, H)
         g.DrawRectangle(Pens.Black, bSx, bSopra, L - bSx - bDx, H - bSopra - bSotto)
@@ -158,11 +162,11 @@ Public NotInheritable Class Grafica
                 Case -1
                     ' Orientation -1 stacks layers upward from the bottom, so the first layer ends
                     ' up lowest.
-                    If matAtt.bUte = 1 Then g.FillRectangle(brdg, aX, H - bSopra - aY - H1, W, H1) Else g.FillRectangle(brsh, aX, H - bSopra - aY - H1, W, H1)
+                    If matAtt.bUte = 1 Then g.FillRectangle(brdg, aX, H - bSotto - (aY - bSopra) - H1, W, H1) Else g.FillRectangle(brsh, aX, H - bSotto - (aY - bSopra) - H1, W, H1)
 
-                    g.DrawRectangle(Pens.Black, aX, H - bSopra - aY - H1, W, H1)
+                    g.DrawRectangle(Pens.Black, aX, H - bSotto - (aY - bSopra) - H1, W, H1)
                     aY = aY + H1
-                Case 0
+                Case 0, -2
                     If matAtt.bUte = 1 Then g.FillRectangle(brdg, aX, aY, W, H1) Else g.FillRectangle(brsh, aX, aY, W, H1)
 
                     g.DrawRectangle(Pens.Black, aX, aY, W, H1)
@@ -203,7 +207,10 @@ Public NotInheritable Class Grafica
         Dim matAtt As ClsMateriale
         Dim f1 As New Font("MS Sans Serif", 10)
         Dim r = par.materiali
-        If r.Count = 0 Then Exit Sub
+        If r.Count = 0 Then
+            f1.Dispose()
+            Exit Sub
+        End If
 
 
         If par.Orient > 0 Then
@@ -231,7 +238,7 @@ Public NotInheritable Class Grafica
                     aY = aY + H1
 
                 Case -1
-                    g.DrawString(posI.ToString, f1, Brushes.Black, L - bDx, H - bSopra - aY - H1 / 2 - f1.Size / 2)
+                    g.DrawString(posI.ToString, f1, Brushes.Black, L - bDx, H - bSotto - (aY - bSopra) - H1 / 2 - f1.Size / 2)
                     aY = aY + H1
                 Case Else
 
@@ -244,6 +251,7 @@ Public NotInheritable Class Grafica
         Next
         r = Nothing
         g.Flush()
+        f1.Dispose()
 
     End Sub
 #End Region
