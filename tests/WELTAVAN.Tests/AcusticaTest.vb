@@ -204,6 +204,16 @@ Public Class AcusticaTest
                                   d.btnOk.PerformClick()
                               End Sub)
         Assert.Equal("77.3", f.txtLnw.Text)
+        ' A mass of two decimals comes back whole, though the dialog shows one decimal.
+        f.txtMassaSup.Text = "212,46"
+        Invoca(f, "TxtMassaSup_KeyUp", f.txtMassaSup, Nothing)
+        Guida(Of FrmRwMassa)(Sub() Invoca(f, "BtnRw_Click", f.btnRw, EventArgs.Empty),
+                             Sub(d)
+                                 d.rbtFormUNI.Checked = True
+                                 d.rbtUNI80.Checked = True
+                                 d.btnOk.PerformClick()
+                             End Sub)
+        Assert.Equal("212.46", f.txtMassaSup.Text)
         f.Close()
         m.Hide()
     End Sub

@@ -321,6 +321,8 @@ Public Class ArchiviTest
         clic()
         ConMessaggi(Sub() f.btnElimina.PerformClick(), DialogResult.Yes)
         Assert.Equal(0, f.grdElem.Rows.Count)
+        ' Elimina once more has nothing selected.
+        Assert.Contains("Selezionare", ConMessaggi(Sub() f.btnElimina.PerformClick())(0))
         f.Close()
         f.Dispose()
         m.Hide()

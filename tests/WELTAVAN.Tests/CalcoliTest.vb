@@ -65,8 +65,32 @@ Public Class CalcoliTest
         Assert.Equal(62.41, div.Rij(1, 1), 2)
         Assert.Equal(64.36, div.Rij(2, 3), 2)
         Assert.Equal(48.1, div.Rw, 2)
+        ' The uncertainty weighs each path by its own energy.
+        Assert.Equal(div.C(19) * 10 ^ ((div.Rij(1, 1) - div.Rij(1, 2)) / 10), div.C(23), 9)
         div.Vol = 45
         Assert.Equal(49.86, div.DnTw, 2)
+    End Sub
+
+    ''' <summary>
+    ''' Junctions 3 and 4 of no length are absent and carry nothing: with the direct 50 dB and
+    ''' junctions 1 (62.41, 63.40, 63.40) and 2 (62.85, 64.36, 64.36) R'w is 48.95. Kij typed by
+    ''' hand (BKijLab 1) stay in a copy, as FrmRap's Duplica makes it.
+    ''' </summary>
+    <Fact>
+    Public Sub Divisorio_GiuntiAssentiEKijScritti()
+        NuovoUtente()
+        Dim div As ClsDivisorio = Divisorio()
+        div.giunto(3).Lungh = 0
+        div.giunto(4).Lungh = 0
+        div.CalcIndice()
+        Assert.Equal(48.95, div.Rw, 2)
+        Assert.True(Double.IsPositiveInfinity(div.Rij(3, 1)))
+        div.BKijLab = 1
+        div.Kij(1, 1) = 10
+        div.CalcIndice()
+        Dim copia As ClsDivisorio = div.Clone()
+        copia.CalcIndice()
+        Assert.Equal(div.Rw, copia.Rw, 6)
     End Sub
 
     Private Shared Function Divisorio() As ClsDivisorio
@@ -151,6 +175,27 @@ Public Class CalcoliTest
         Assert.Equal(40.54, calp.Lij(2, 3), 2)
         Assert.Equal(53.81, calp.Indice, 2)
         Assert.True(calp.Indice < calp.IndiceRif)
+    End Sub
+
+    ''' <summary>
+    ''' A floor of one junction (Tipo 1) has two flanking paths, through the walls par(6) and par(0):
+    ''' the floor's Rw is in both, so its share C(3) of the uncertainty is one half, and each wall's
+    ''' share follows its own path.
+    ''' </summary>
+    <Fact>
+    Public Sub Calpestio_UnGiunto_IncertezzaDeiDuePercorsi()
+        NuovoUtente()
+        Dim calp As New ClsCalpestio(1)
+        calp.par(2) = Elemento("TSL", 20, 55, 400)
+        calp.par(2).acu.Lnw = 78
+        calp.par(6) = Elemento("TPU", 0, 50, 250)
+        calp.par(0) = Elemento("TPU", 0, 40, 150)
+        calp.giunto(2).Lungh = 4
+        calp.giunto(2).Tipo = 1
+        calp.CalcIndice()
+        Dim e1 As Double = 10 ^ (calp.Lij(2, 1) / 10), e2 As Double = 10 ^ (calp.Lij(2, 2) / 10)
+        Assert.Equal(0.5, calp.C(3), 9)
+        Assert.Equal(-0.5 * e2 / (e1 + e2), calp.C(5), 9)
     End Sub
 
     ''' <summary>DPCM 5-12-97, table B: uses 1-5 are residences, hotels, offices, hospitals, schools.</summary>

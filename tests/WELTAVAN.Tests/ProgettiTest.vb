@@ -177,6 +177,31 @@ Public Class ProgettiTest
     End Sub
 
     ''' <summary>
+    ''' A stored sample of 50 units, 8 tested and Mui 5, opened in a new FrmCampione keeps its Ch,
+    ''' its eight readings and its Mui: the ranges that Mh sets on the form don't write into it.
+    ''' </summary>
+    <Fact>
+    Public Sub Campione_Riaperto_TieneChMuiELetture()
+        NuovoUtente()
+        Principale()
+        Prog = New ClsUnitaImm(2) With {.Bfiducia = 10}
+        Dim camp As New ClsCampione(10) With {.descr = "Pareti alloggi", .Tipo = 2, .Mh = 50, .Ch = 8, .Mui = 5}
+        For i As Integer = 1 To 8
+            camp.X(i) = 50 + i
+        Next
+        Prog.calcoli(2).Add(camp)
+        Forms.FrmCampione = Nothing
+        Dim frm = Forms.FrmCampione
+        frm.TipoRap = 2
+        frm.ID = 1
+        frm.Show()
+        Application.DoEvents()
+        Assert.Equal({8, 5, 58}, {camp.Ch, camp.Mui, CInt(camp.X(8))})
+        Assert.Equal(8D, frm.numCh.Value)
+        frm.Hide()
+    End Sub
+
+    ''' <summary>
     ''' D2m,nT,w 41 → II; R'w of 57 and 52 → -10 lg((10^-5.7 + 10^-5.2)/2) = 53.8 → II; L'nw 60 → III;
     ''' Lic 30 → III; no Lid → NP; global class III.
     ''' </summary>
@@ -281,6 +306,33 @@ Public Class ProgettiTest
         Assert.Equal(46.6, c.Xh, 6)
         Assert.Equal(62, CType(letto.calcoli(3)(1), ClsCampione).X(2))
         Assert.StartsWith("WELTAVAN 7 - Classificazione acustica - Collaudo - " & sFile, Forms.FrmMainEcho.Text)
+    End Sub
+
+    ''' <summary>
+    ''' In a field test, Elimina of the archive list (FrmRap's Aggiungi da archivio) removes the chosen
+    ''' sample with its readings, and leaves the design partition saved in the archive under the same ID.
+    ''' </summary>
+    <Fact>
+    Public Sub Collaudo_EliminaDallArchivio_SoloIlCampione()
+        NuovoUtente()
+        Principale()
+        Prog = New ClsUnitaImm(2) With {.Bfiducia = 10}
+        CreaTabDiv(ZenvozoIO.connUte)
+        SalvaDiv(New ClsDivisorio(2) With {.descr = "Parete tra alloggi"}, ZenvozoIO.connUte, 1, 2)
+        Dim camp As New ClsCampione(10) With {.descr = "Pareti alloggi", .Tipo = 2, .Mh = 10}
+        CreaTabCampioni(ZenvozoIO.connUte)
+        SalvaCamp(2, 1, camp, ZenvozoIO.connUte)
+        Forms.FrmApriElem = Nothing
+        Dim f = Forms.FrmApriElem
+        f.tipoRap = 2
+        f.Show()
+        Application.DoEvents()
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.grdElem, {New DataGridViewCellEventArgs(0, 0)})
+        Dim testi = ConMessaggi(Sub() f.btnElim.PerformClick(), DialogResult.Yes)
+        Assert.Contains("Pareti alloggi", testi(0))
+        Dim righe = Function(t As String) CInt(New SQLiteCommand("SELECT COUNT(*) FROM " & t, ZenvozoIO.connUte).ExecuteScalar)
+        Assert.Equal({0, 0, 1}, {righe("calc"), righe("mis"), righe("divisori")})
+        f.Close()
     End Sub
 
     ''' <summary>
