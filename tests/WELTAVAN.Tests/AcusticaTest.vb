@@ -3,7 +3,7 @@ Imports it.zenvozo.base
 Imports WELTAVAN
 
 ''' <summary>
-''' Jobs 6, 7 and 15 (issue 4): the formulas of ClsAcu against hand computations, the mass ranges
+''' The formulas of ClsAcu against hand computations, the mass ranges
 ''' of the formula dialogs, and each dialog's result reaching the element it was opened for.
 ''' </summary>
 Public Class AcusticaTest

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports it.zenvozo.base
 Imports WELTAVAN
 
-''' <summary>Jobs 13-16, the archives: layered walls, materials, elements, absorbers; and the rules they rest on.</summary>
+''' <summary>The archives: layered walls, materials, elements, absorbers; and the rules they rest on.</summary>
 Public Class ArchiviTest
 
     ''' <summary>Runs a form's own (private) event handler, as the control would.</summary>

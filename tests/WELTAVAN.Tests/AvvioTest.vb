@@ -3,7 +3,7 @@ Imports it.zenvozo.base
 Imports it.zenvozo.telsatix
 Imports WELTAVAN
 
-''' <summary>Job 1, Start: the databases the splash opens and the two first windows.</summary>
+''' <summary>Start: the databases the splash opens and the two first windows.</summary>
 Public Class AvvioTest
 
     <Fact>

@@ -2,7 +2,7 @@ Imports it.zenvozo.base
 Imports WELTAVAN
 
 ''' <summary>
-''' Jobs 5, 6 and 7: façade D2m,nT,w, partition R'w / DnT,w and impact noise L'nw, through the
+''' Façade D2m,nT,w, partition R'w / DnT,w and impact noise L'nw, through the
 ''' classes as FrmFacciata, FrmDivInt and FrmCalpestio join them. Expected values are hand
 ''' computations of the formulas of ClsFacciata, ClsDivisorio and ClsCalpestio with the catalogue
 ''' rows of DATI/telsatix.calcoli.sql.
@@ -235,7 +235,7 @@ Public Class CalcoliTest
     <Fact>
     Public Sub SalvaEApri_RestituisconoICalcoli()
         NuovoUtente()
-        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, "calcoli-i6.eg")
+        Dim file As String = IO.Path.Combine(IO.Path.GetTempPath, "calcoli.eg")
         IO.File.Copy(IO.Path.Combine(ZenvozoIO.percorsoAppl, "PROG", "prog.eg"), file, True)
         Dim facc As New ClsFacciata With {.descr = "Facciata sud", .Mui = 2, .Vol = 60, .IndForma = 3, .IndH = 2, .IndAlpha = 1, .DestUso = 5}
         facc.elementi.Add(Elemento("TPU", 12, 55))

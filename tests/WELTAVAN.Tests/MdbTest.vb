@@ -6,7 +6,7 @@ Imports it.zenvozo.telsatix
 Imports WELTAVAN
 
 ''' <summary>
-''' Jobs 13 (the Telsatix source of Archivio stratigrafie) and 17 (Import): the Access files of the
+''' The Telsatix source of Archivio stratigrafie and Import: the Access files of the
 ''' Jet stand-in, made here from the SQL in Mdb\ as SQLite files.
 ''' </summary>
 Public Class MdbTest

@@ -6,7 +6,7 @@ Imports it.zenvozo.telsatix
 Imports WELTAVAN
 
 ''' <summary>
-''' Jobs 18-20 (archive path, help and About, close) and the public calls of the library that the
+''' Archive path, help and About, close, and the public calls of the library that the
 ''' program doesn't use itself.
 ''' </summary>
 Public Class PercorsoTest

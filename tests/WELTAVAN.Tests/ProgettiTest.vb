@@ -7,7 +7,7 @@ Imports WELTAVAN
 Imports WELTAVAN.My.MyProject
 
 ''' <summary>
-''' Jobs 2-4 and 8-11: projects saved and reopened, requirement lists, plant noise, T60, field-test
+''' Projects saved and reopened, requirement lists, plant noise, T60, field-test
 ''' samples and classification, through the forms and the modIO/FrmMainEcho code the program uses.
 ''' Limits: DPCM 5-12-97 table B; classes: UNI 11367 table 1.
 ''' </summary>

@@ -6,7 +6,7 @@ Imports it.zenvozo.base
 Imports WELTAVAN
 Imports WELTAVAN.My.MyProject
 
-''' <summary>Job 12, Reports: each report kind built, laid out in the preview and exported to PDF and RTF.</summary>
+''' <summary>Reports: each report kind built, laid out in the preview and exported to PDF and RTF.</summary>
 Public Class RelazioniTest
 
     ''' <summary>Exports the preview's document as the PDF and RTF buttons do; returns the PDF's text and the RTF.</summary>

@@ -1,4 +1,4 @@
--- Catalogue tables of the acoustic dialogs (issue 4): window types with their Rw and corrections
+-- Catalogue tables of the acoustic dialogs: window types with their Rw and corrections
 -- (frmRwSerr, after DIN 4109 Bbl. 1 Tab. 40) and resilient layers with their dynamic stiffness
 -- (FrmDeltaLw). frmRwSerr takes the grid row number as ID, so IDs run 1, 2, 3 ...
 CREATE TABLE finestre (ID INTEGER PRIMARY KEY, descr TEXT, Rw DOUBLE DEFAULT 0, Kra INTEGER DEFAULT 0, Kds INTEGER DEFAULT 0, Kfg INTEGER DEFAULT 0, Kf15 INTEGER DEFAULT 0, Kgb INTEGER DEFAULT 0);

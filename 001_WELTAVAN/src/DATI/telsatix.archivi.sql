@@ -1,4 +1,4 @@
--- Archives of the catalogue read by the layered-wall, material and element archives (issue 3).
+-- Archives of the catalogue read by the layered-wall, material and element archives.
 -- materiali: materials by source (norma = the Tag of FrmParete's source buttons); specific heat C
 -- in kcal/(kg K); masonry and floors (MUR, SOL) also give surface mass and resistance; vent of an
 -- air layer: 0 none, 1 slightly, 2 well ventilated.

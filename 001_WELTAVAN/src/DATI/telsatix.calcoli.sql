@@ -1,4 +1,4 @@
--- Catalogue tables of the façade, partition and impact-noise calculations (issue 6).
+-- Catalogue tables of the façade, partition and impact-noise calculations.
 -- DeltaLfs: façade shape level difference in dB (EN 12354-3 Annex C, fig. C.1), read by
 -- ClsFacciata: tipo = shape (frmFormaFacc list position 0-9), h = line-of-sight height (0: <1.5 m,
 -- 1: 1.5-2.5 m, 2: >2.5 m), a0..a2 = ceiling absorption alpha_w (<=0.3, 0.6, >=0.9); cells the

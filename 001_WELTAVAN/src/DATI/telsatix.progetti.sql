@@ -1,4 +1,4 @@
--- Catalogue tables of the projects (issue 5): absorption coefficients per octave band (alpha: tipo 0 a
+-- Catalogue tables of the projects: absorption coefficients per octave band (alpha: tipo 0 a
 -- surface, coefficient; tipo 1 an object, m2 each) and the factors of the field-test samples (tStud:
 -- two-sided Student t with prove - 1 degrees of freedom over sqrt(prove), by confidence level).
 CREATE TABLE alpha (nr INTEGER, cat TEXT, tipo INTEGER DEFAULT 0, descr TEXT, rif TEXT, Hz125 DOUBLE DEFAULT 0, Hz250 DOUBLE DEFAULT 0, Hz500 DOUBLE DEFAULT 0, kHz1 DOUBLE DEFAULT 0, kHz2 DOUBLE DEFAULT 0, kHz4 DOUBLE DEFAULT 0);

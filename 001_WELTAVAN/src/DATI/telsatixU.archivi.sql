@@ -1,4 +1,4 @@
--- Archive of the user's elements (issue 3): the same tables as ZenvozoIO.CreaTabPareti.
+-- Archive of the user's elements: the same tables as ZenvozoIO.CreaTabPareti.
 CREATE TABLE pareti (IDpar INT DEFAULT 0, cat VARCHAR(10), descr TEXT, descrDett TEXT, file VARCHAR(255), azienda VARCHAR(255),
   spess DOUBLE DEFAULT 0, massaSup DOUBLE DEFAULT 0, areaTot DOUBLE DEFAULT 0, orient INT DEFAULT 0, Rw DOUBLE DEFAULT 0,
   Lnw DOUBLE DEFAULT 0, datoAdd DOUBLE DEFAULT 0, tipoDeltaR TINYINT DEFAULT 0, tipoDeltaL TINYINT DEFAULT 0);

@@ -1,4 +1,4 @@
--- Tables of the project template (issue 5) that the saving code writes without creating them:
+-- Tables of the project template that the saving code writes without creating them:
 -- samples and readings of a field test, client data, layers of the elements.
 CREATE TABLE calc (tipo INTEGER DEFAULT 0, ID INTEGER DEFAULT 0, descr TEXT, Mh INTEGER DEFAULT 0, Ch INTEGER DEFAULT 0, mui INTEGER DEFAULT 0, Xh DOUBLE DEFAULT 0);
 CREATE TABLE mis (tipo INTEGER DEFAULT 0, ID INTEGER DEFAULT 0, IDmis INTEGER DEFAULT 0, X DOUBLE DEFAULT 0);
