@@ -419,28 +419,28 @@ Partial Public Class FrmDivInt
     End Sub
 
     Private Sub AggElem(Index As Integer)
-        ' Rw here is the grid row for the slot, not a sound reduction value. It inverts the
-        ' row-to-slot mapping of the grid handlers, so slot 3 goes to row 4.
-        Dim Rw As Integer
+        ' The grid row of the slot: it inverts the row-to-slot mapping of the grid handlers, so
+        ' slot 3 goes to row 4.
+        Dim riga As Integer
         Select Case Index
             Case enTipoParete.PareteInt
-                Rw = 0
+                riga = 0
             Case enTipoParete.StrAssoc
-                Rw = 1
+                riga = 1
             Case Else
-                Rw = Index + 1
+                riga = Index + 1
         End Select
 
         With Me.GrdElem         'elemento
             ' Slot 9 has no element of its own, so only its additive columns are written.
             If Index < 9 Then
-                .Rows(Rw).Cells(2).Value = div.par(Index).descr
-                .Rows(Rw).Cells(3).Value = div.par(Index).MassaSup.ToString("0.0")
-                .Rows(Rw).Cells(4).Value = div.par(Index).Area(0)
-                .Rows(Rw).Cells(5).Value = div.par(Index).acu.Rw.ToString("0.0")
+                .Rows(riga).Cells(2).Value = div.par(Index).descr
+                .Rows(riga).Cells(3).Value = div.par(Index).MassaSup.ToString("0.0")
+                .Rows(riga).Cells(4).Value = div.par(Index).Area(0)
+                .Rows(riga).Cells(5).Value = div.par(Index).acu.Rw.ToString("0.0")
             End If
 
-            .Rows(Rw).Cells(6).Value = div.strAdd(Index).descr                    'additivo associato
+            .Rows(riga).Cells(6).Value = div.strAdd(Index).descr                    'additivo associato
             If div.strAdd(Index).acu.TipoDeltaR > 0 Then
                 If Index = 9 Then
                     div.strAdd(Index).acu.CalcDeltaRw(div.par(0).MassaSup, div.par(0).acu.Rw, 0)
@@ -448,7 +448,7 @@ Partial Public Class FrmDivInt
                     div.strAdd(Index).acu.CalcDeltaRw(div.par(Index).MassaSup, div.par(Index).acu.Rw, 0)
                 End If
             End If
-            .Rows(Rw).Cells(7).Value = div.strAdd(Index).acu.DeltaRw.ToString("0.0")
+            .Rows(riga).Cells(7).Value = div.strAdd(Index).acu.DeltaRw.ToString("0.0")
 
             ' Slot 9's additive is always rated against par(0), the same base used when an element
             ' is placed in slot 0.
