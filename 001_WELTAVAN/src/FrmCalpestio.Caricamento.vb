@@ -192,7 +192,7 @@ Partial Public Class FrmCalpestio
         End If
 
     End Sub
-    Private Sub TabDivInt_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabCalp.SelectedIndexChanged
+    Private Sub TabCalp_SelectedIndexChanged(sender As Object, e As EventArgs) Handles tabCalp.SelectedIndexChanged
         If calp.Tipo = 0 Then
             Me.picDivInt.Image = My.Resources.neutraGirata
         Else

@@ -165,7 +165,7 @@ Partial Public Class FrmCalpestio
         Confr()
     End Sub
 
-    Private Sub GrdRij_CellMouseMove(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GrdLij.CellMouseMove
+    Private Sub GrdLij_CellMouseMove(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles GrdLij.CellMouseMove
         If e.RowIndex < 0 Then Exit Sub
         If calp.Tipo = 0 Then
             picDivInt.Image = imlPercG.Images(e.RowIndex)
@@ -247,7 +247,7 @@ Partial Public Class FrmCalpestio
 
     End Sub
 
-    Private Sub GrdDnfw_CellEndEdit(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdLnfw.CellEndEdit
+    Private Sub GrdLnfw_CellEndEdit(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdLnfw.CellEndEdit
         ValCella(GrdLnfw.Rows(e.RowIndex).Cells(1).Value, 0, -1, 0)
         Dim rij As Integer, colj As Integer
 

@@ -37,7 +37,7 @@ Public Class FrmCampione
         Aggiorna()
     End Sub
     
-    Private Sub FrmGruppo_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub FrmCampione_Load(sender As Object, e As EventArgs) Handles Me.Load
     End Sub
 
     Public Sub New()

@@ -133,7 +133,7 @@ Public Class FrmDeltaRw
     ''' <summary>
     ''' Gestisce la coperturato del rivestimento
     ''' </summary>
-    Private Sub TxtAreaColl_TextChanged(sender As Object, e As EventArgs) Handles TxtS0.TextChanged
+    Private Sub TxtS0_TextChanged(sender As Object, e As EventArgs) Handles TxtS0.TextChanged
         strAdd.acu.S0 = Val(ZenvozoUtil.VirgPunto(TxtS0.Text))
         Aggiorna()
     End Sub

@@ -555,7 +555,7 @@ Public Class FrmImporta
     ''' The grid is read-only, so the checkbox is toggled by hand on a click in column 0. Ticking
     ''' enables Import; unticking never disables it.
     ''' </summary>
-    Private Sub GrdPar_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grdImp.CellClick
+    Private Sub GrdImp_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grdImp.CellClick
         If e.ColumnIndex = 0 AndAlso e.RowIndex >= 0 Then
             grdImp.Rows(e.RowIndex).Cells(0).Value = Not CBool(grdImp.Rows(e.RowIndex).Cells(0).Value)
             If CBool(grdImp.Rows(e.RowIndex).Cells(0).Value) Then

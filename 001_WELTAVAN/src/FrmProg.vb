@@ -92,7 +92,7 @@ Public Class FrmProg
 
     End Sub
 
-    Private Sub TxtDescr_TextChanged_1(sender As Object, e As EventArgs) Handles TxtDescr.TextChanged
+    Private Sub TxtDescr_TextChanged(sender As Object, e As EventArgs) Handles TxtDescr.TextChanged
         ' The description is stored trimmed, so trailing spaces disappear on the next activation.
         Prog.descr = Trim(TxtDescr.Text)
     End Sub

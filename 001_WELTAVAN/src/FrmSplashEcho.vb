@@ -7,7 +7,7 @@ Public Class FrmSplashEcho
         Me.Close()
     End Sub
 
-    Private Sub FrmSplashAC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmSplashEcho_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -61,7 +61,7 @@ Public Class frmApriPar
         grdMat.Rows.Clear()
     End Sub
 
-    Private Sub CboOrient_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboTipo.SelectedIndexChanged
+    Private Sub CboTipo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboTipo.SelectedIndexChanged
         If cboTipo.SelectedIndex = -1 Then Exit Sub
         Select Case cboTipo.SelectedIndex
             Case 0 : catPar = "TPU"
