@@ -92,7 +92,7 @@ Module modEcho
                     .Images.Clear()
                     ' Company pictures are loaded from this folder. Each one is keyed by its file
                     ' name without the last four characters.
-                    Dim sImm As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Software Fonoval\WELTAVAN 7\" & azienda
+                    Dim sImm As String = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\Software ZENVOZO\WELTAVAN 7\" & azienda
                     If My.Computer.FileSystem.DirectoryExists(sImm) Then
                         Dim di As New DirectoryInfo(sImm)
                         Dim file As FileInfo()
