@@ -73,6 +73,9 @@ Public Class ClsCalpestio
                 mC(8) = -Exp(mLij(2, 1) * Math.Log(10) / 10)
                 If strAdd(2).acu.DeltaLw > 0 Then mC(8) = 0.5 * mC(8)
                 mC(8) = mC(8) / Rapp
+            End If
+            ' C(9) is the share of strAdd(9), the lining on the second path.
+            If Not (strAdd(9).acu.DeltaRw = 0 And strAdd(9).acu.MassaSup = 0 And strAdd(9).descr = "") Then
                 mC(9) = -Exp(mLij(2, 2) * Math.Log(10) / 10)
                 If strAdd(2).acu.DeltaLw > 0 Then mC(9) = 0.5 * mC(9)
                 mC(9) = mC(9) / Rapp

@@ -196,6 +196,11 @@ Public Class CalcoliTest
         Dim e1 As Double = 10 ^ (calp.Lij(2, 1) / 10), e2 As Double = 10 ^ (calp.Lij(2, 2) / 10)
         Assert.Equal(0.5, calp.C(3), 9)
         Assert.Equal(-0.5 * e2 / (e1 + e2), calp.C(5), 9)
+        ' A lining on the wall of the second path only has a share of its own.
+        calp.strAdd(9).acu.DeltaRw = 5
+        calp.CalcIndice()
+        Assert.Equal(0, calp.C(8))
+        Assert.True(calp.C(9) < 0)
     End Sub
 
     ''' <summary>DPCM 5-12-97, table B: uses 1-5 are residences, hotels, offices, hospitals, schools.</summary>
