@@ -63,10 +63,11 @@ Partial Public Class FrmDivInt
                 End If
                 ' Rows 1-12 are scanned for the lowest flanking value, which is then marked
                 ' yellow. A strict comparison keeps the first row on ties. If no row holds a value
-                ' under 1000, riga stays 0 and row 0 turns yellow instead.
+                ' under 1000, riga stays 0 and row 0 turns yellow instead. The path of an absent
+                ' junction carries nothing and is left out.
                 Dim mindiff As Double = 1000, riga As Integer
                 For i = 1 To 12
-                    If .Rows(i).Cells(2).Value IsNot Nothing Then
+                    If .Rows(i).Cells(2).Value IsNot Nothing AndAlso Not Double.IsInfinity(div.Rij((i - 1) Mod 4 + 1, (i - 1) \ 4 + 1)) Then
                         ' Values are read back from the displayed text, so they carry the
                         ' two-decimal rounding of the grid.
                         If Val(ZenvozoUtil.VirgPunto(.Rows(i).Cells(2).Value.ToString)) < mindiff Then

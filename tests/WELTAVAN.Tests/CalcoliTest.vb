@@ -93,6 +93,31 @@ Public Class CalcoliTest
         Assert.Equal(div.Rw, copia.Rw, 6)
     End Sub
 
+    ''' <summary>
+    ''' The same partition in FrmDivInt: its R'w, 48.9, fails the limit of 50 for homes, and the weakest
+    ''' flanking path marked is 1-5 (62.41), not a path of the absent junctions.
+    ''' </summary>
+    <Fact>
+    Public Sub Divisorio_GiuntiAssentiInFrmDivInt_PercorsoPiuDeboleTraIPresenti()
+        NuovoUtente()
+        ConMessaggi(Sub() WELTAVAN.My.MyProject.Forms.FrmMainEcho.Show())
+        Prog = New ClsUnitaImm(1) With {.DestUso = 1}
+        Dim div As ClsDivisorio = Divisorio()
+        div.giunto(3).Lungh = 0
+        div.giunto(4).Lungh = 0
+        div.DestUso = 1
+        Prog.calcoli(2).Add(div)
+        WELTAVAN.My.MyProject.Forms.FrmDivInt = Nothing
+        Dim f As FrmDivInt = WELTAVAN.My.MyProject.Forms.FrmDivInt
+        f.ID = 1
+        f.TipoRap = 2
+        ConMessaggi(Sub() f.Show())
+        ConMessaggi(Sub() f.tabDivInt.SelectedIndex = 2)
+        Assert.Equal("48.9", f.lblRw.Text)
+        Assert.Equal(Drawing.Color.Yellow, f.grdRij.Rows(1).Cells(2).Style.BackColor)
+        f.Hide()
+    End Sub
+
     Private Shared Function Divisorio() As ClsDivisorio
         Dim div As New ClsDivisorio(2)
         div.par(0) = Elemento("TPU", 10, 50, 200)
