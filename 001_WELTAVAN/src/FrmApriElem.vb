@@ -118,16 +118,16 @@ Public Class FrmApriElem
                 cmd.CommandText = "SELECT * FROM calc WHERE ID = @id"
                 cmd.Parameters.AddWithValue("@id", IDcalc)
             Else
-            Select Case tipoRap
-                Case 1
-                    cmd.CommandText = "SELECT * FROM facciate WHERE ID = " & IDcalc
-                Case 0, 2, 6, 8
-                    cmd.CommandText = "SELECT * FROM divisori WHERE ID = " & IDcalc
-                Case 3, 7
-                    cmd.CommandText = "SELECT * FROM calpestio WHERE ID = " & IDcalc
-                Case 9
-                    cmd.CommandText = "SELECT * FROM assorb WHERE ID = " & IDcalc
-            End Select
+                Select Case tipoRap
+                    Case 1
+                        cmd.CommandText = "SELECT * FROM facciate WHERE ID = " & IDcalc
+                    Case 0, 2, 6, 8
+                        cmd.CommandText = "SELECT * FROM divisori WHERE ID = " & IDcalc
+                    Case 3, 7
+                        cmd.CommandText = "SELECT * FROM calpestio WHERE ID = " & IDcalc
+                    Case 9
+                        cmd.CommandText = "SELECT * FROM assorb WHERE ID = " & IDcalc
+                End Select
             End If
             Dim rec As SQLite.SQLiteDataReader = cmd.ExecuteReader
             rec.Read()
@@ -141,16 +141,16 @@ Public Class FrmApriElem
                     cmd.ExecuteNonQuery()
                     cmd.CommandText = "DELETE FROM calc WHERE ID = @id"
                 Else
-                Select Case tipoRap
-                    Case 1
-                        cmd.CommandText = "DELETE FROM facciate WHERE ID = " & IDcalc
-                    Case 0, 2, 6, 8
-                        cmd.CommandText = "DELETE FROM divisori WHERE ID = " & IDcalc
-                    Case 3, 7
-                        cmd.CommandText = "DELETE FROM calpestio WHERE ID = " & IDcalc
-                    Case 9
-                        cmd.CommandText = "DELETE FROM assorb WHERE ID = " & IDcalc
-                End Select
+                    Select Case tipoRap
+                        Case 1
+                            cmd.CommandText = "DELETE FROM facciate WHERE ID = " & IDcalc
+                        Case 0, 2, 6, 8
+                            cmd.CommandText = "DELETE FROM divisori WHERE ID = " & IDcalc
+                        Case 3, 7
+                            cmd.CommandText = "DELETE FROM calpestio WHERE ID = " & IDcalc
+                        Case 9
+                            cmd.CommandText = "DELETE FROM assorb WHERE ID = " & IDcalc
+                    End Select
                 End If
                 cmd.ExecuteNonQuery()
                 Carica(txtFiltro.Text)
