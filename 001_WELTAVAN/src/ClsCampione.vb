@@ -137,7 +137,6 @@ Public Class ClsCampione
                         reader.Read()
                         ' The column is picked by position, so Bfiducia is a column ordinal in tStud.
                         mK = Math.Round(CDbl(reader(mBfiducia)), 2)
-                        reader.Close()
                     End If
                 End Using
             End Using

@@ -317,8 +317,8 @@ Partial Public Class FrmDivInt
                 Case 7
                     Try
                         div.strAdd(IDelem).acu.DeltaRw = Val(ZenvozoUtil.VirgPunto(GrdElem.Rows(e.RowIndex).Cells(7).Value.ToString()))
-                        ' With TipoDeltaR at 0, the check in AggElem does not recalculate the
-                        ' typed DeltaRw before showing it.
+                        ' With TipoDeltaR at 0, CalcDeltaRw in AggElem keeps the typed DeltaRw
+                        ' that it shows.
                         div.strAdd(IDelem).acu.TipoDeltaR = 0
                     Catch ex As Exception
                     End Try
@@ -441,15 +441,6 @@ Partial Public Class FrmDivInt
             End If
 
             .Rows(riga).Cells(6).Value = div.strAdd(Index).descr                    'additivo associato
-            If div.strAdd(Index).acu.TipoDeltaR > 0 Then
-                If Index = 9 Then
-                    div.strAdd(Index).acu.CalcDeltaRw(div.par(0).MassaSup, div.par(0).acu.Rw, 0)
-                Else
-                    div.strAdd(Index).acu.CalcDeltaRw(div.par(Index).MassaSup, div.par(Index).acu.Rw, 0)
-                End If
-            End If
-            .Rows(riga).Cells(7).Value = div.strAdd(Index).acu.DeltaRw.ToString("0.0")
-
             ' Slot 9's additive is always rated against par(0), the same base used when an element
             ' is placed in slot 0.
             If Index = 9 Then
@@ -457,6 +448,7 @@ Partial Public Class FrmDivInt
             Else
                 div.strAdd(Index).acu.CalcDeltaRw(div.par(Index).MassaSup, div.par(Index).acu.Rw, 0)
             End If
+            .Rows(riga).Cells(7).Value = div.strAdd(Index).acu.DeltaRw.ToString("0.0")
 
 
         End With
