@@ -84,11 +84,6 @@ Partial Public Class FrmCalpestio
                     .Rows(i).Cells(2).Value = Format(calp.Lij(i, 3), "0.00")
                 Next
             End If
-            ' Clears earlier highlights. Confr, below, recolours only a failing result and reads
-            ' back the text just written to column 2, so it must run after the values are filled.
-            For i = 0 To .Rows.Count - 1
-                .Rows(i).Cells(2).Style.BackColor = Color.White
-            Next
         End With
         LblLnw.Text = Format(calp.Indice, "0.0")
         Confr()
@@ -112,15 +107,14 @@ Partial Public Class FrmCalpestio
             LblLnw.BackColor = Color.Red
         End If
 
-        ' Path cells are highlighted only when the index fails.
-        If calp.Indice < calp.IndiceRif Then
-            With GrdLij
-                For i = 0 To .RowCount - 1
-                    .Rows(i).Cells(2).Style.BackColor = Color.White
-                Next
-            End With
-            Exit Sub
-        End If
+        ' Earlier highlights are cleared first; path cells are painted again only when the index
+        ' fails.
+        With GrdLij
+            For i = 0 To .RowCount - 1
+                .Rows(i).Cells(2).Style.BackColor = Color.White
+            Next
+        End With
+        If calp.Indice < calp.IndiceRif Then Exit Sub
 
         With GrdLij
             If calp.Lij(0, 0) > calp.IndiceRif Then
@@ -159,9 +153,6 @@ Partial Public Class FrmCalpestio
         ' SelectedIndex is 0-based and DestUso 1-based; with no selection DestUso becomes 0. Only
         ' the comparison is redone; CalcIndice is not called.
         calp.DestUso = cboDestUso.SelectedIndex + 1
-        For riga As Integer = 0 To GrdLij.RowCount - 1
-            GrdLij.Rows(riga).Cells(2).Style.BackColor = Color.White
-        Next
         Confr()
     End Sub
 

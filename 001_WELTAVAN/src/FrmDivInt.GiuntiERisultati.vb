@@ -28,11 +28,6 @@ Partial Public Class FrmDivInt
                 .Rows(kij + 4).Cells(2).Value = div.Rij(kij, 2).ToString("0.00")
                 .Rows(kij + 8).Cells(2).Value = div.Rij(kij, 3).ToString("0.00")
             Next
-            ' Colours are reset here because Confr only paints cells and never clears them when
-            ' the index fails.
-            For riga = 0 To .RowCount - 1
-                .Rows(riga).Cells(2).Style.BackColor = Color.White
-            Next
         End With
         lblRw.Text = div.Rw.ToString("0.0")
         lblDnTw.Text = div.DnTw.ToString("0.0")
@@ -51,12 +46,12 @@ Partial Public Class FrmDivInt
             lblRw.BackColor = Color.Red
         End If
         With grdRij
-            If div.Indice > div.IndiceRif + div.URw Then
-                Dim i As Integer
-                For i = 0 To .RowCount - 1
-                    .Rows(i).Cells(2).Style.BackColor = Color.White
-                Next
-            Else
+            ' Earlier highlights are cleared first; path cells are painted again only when the
+            ' index fails.
+            For i As Integer = 0 To .RowCount - 1
+                .Rows(i).Cells(2).Style.BackColor = Color.White
+            Next
+            If div.Indice <= div.IndiceRif + div.URw Then
                 ' The direct path turns red only when it alone is below the limit.
                 If div.Rij(0, 0) < div.IndiceRif Then
                     .Rows(0).Cells(2).Style.BackColor = Color.Red
@@ -84,9 +79,6 @@ Partial Public Class FrmDivInt
     Private Sub CboDestUso_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboDestUso.SelectedIndexChanged
         ' The combo index is 0-based and DestUso is 1-based.
         div.DestUso = cboDestUso.SelectedIndex + 1
-        For riga As Integer = 0 To grdRij.RowCount - 1
-            grdRij.Rows(riga).Cells(2).Style.BackColor = Color.White
-        Next
         Confr()
         ' The panel is shown for uses 2 and 4 upward.
         If div.DestUso = 2 Or div.DestUso > 3 Then

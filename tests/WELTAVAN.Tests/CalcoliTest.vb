@@ -115,6 +115,11 @@ Public Class CalcoliTest
         ConMessaggi(Sub() f.tabDivInt.SelectedIndex = 2)
         Assert.Equal("48.9", f.lblRw.Text)
         Assert.Equal(Drawing.Color.Yellow, f.grdRij.Rows(1).Cells(2).Style.BackColor)
+        ' Hotels (limit 55) mark the direct 50 dB red; back to homes (50) it is not below the limit.
+        f.cboDestUso.SelectedIndex = 3
+        Assert.Equal(Drawing.Color.Red, f.grdRij.Rows(0).Cells(2).Style.BackColor)
+        f.cboDestUso.SelectedIndex = 0
+        Assert.Equal(Drawing.Color.White, f.grdRij.Rows(0).Cells(2).Style.BackColor)
         f.Hide()
     End Sub
 
