@@ -194,7 +194,11 @@ Public Class FrmAssorb
             reader = comm.ExecuteReader
         End Try
 
-        reader.Read()
+        ' A row deleted from the archive since the list was read is not found: nothing is loaded.
+        If Not reader.Read() Then
+            reader.Close()
+            Exit Sub
+        End If
 
         With elem
             .descr = reader.Item("descr").ToString
@@ -231,8 +235,9 @@ Public Class FrmAssorb
     End Sub
 
     Private Sub TxtArea_TextChanged(sender As Object, e As EventArgs) Handles txtArea.TextChanged
-        ' An element carries either an area or a count, so typing one empties the other box.
-        txtNr.Text = ""
+        ' An element carries either an area or a count, so typing one empties the other box; the
+        ' other box emptied in turn leaves this one as typed.
+        If txtArea.Text <> "" Then txtNr.Text = ""
         elem.Area = Val(ZenvozoUtil.VirgPunto(txtArea.Text))
         If elem.Area > 0 Then btnAgg.Enabled = True Else btnAgg.Enabled = False
     End Sub
@@ -493,7 +498,7 @@ Public Class FrmAssorb
     End Sub
 
     Private Sub TxtNr_TextChanged(sender As Object, e As EventArgs) Handles txtNr.TextChanged
-        txtArea.Text = ""
+        If txtNr.Text <> "" Then txtArea.Text = ""
 
         If txtNr.Text = "" Then
             elem.Nr = 0

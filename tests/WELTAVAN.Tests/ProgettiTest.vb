@@ -439,4 +439,40 @@ Public Class ProgettiTest
         Forms.FrmAssorb.Hide()
     End Sub
 
+    ''' <summary>
+    ''' Calcoli › T60, elements from the lists: the first digit of an area typed while a count stands
+    ''' in Nr is kept; a user absorber deleted in its archive meanwhile, then clicked in the list read
+    ''' before, loads nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub T60_ElementiDalleListe_AreaDopoUnConteggioEAssorbenteEliminato()
+        NuovoUtente()
+        Dim m As FrmMainEcho = Principale()
+        SalvaMatAss(1, New ClsElemAssorb With {.descr = "Pannello in poliestere", .azienda = "UTE"}, ZenvozoIO.connUte)
+        Forms.FrmAssorb = Nothing
+        m.T60ToolStripMenuItem.PerformClick()
+        Dim f = Forms.FrmAssorb
+        Dim clic = Sub(g As DataGridView) GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(g, {New DataGridViewCellEventArgs(0, 0)})
+        f.cboCat.SelectedIndex = 5
+        clic(f.grdElem)
+        f.txtNr.Text = "2"
+        f.btnAgg.PerformClick()
+        f.cboCat.SelectedIndex = 0
+        clic(f.grdElem)
+        f.txtArea.Text = "3"
+        f.btnAgg.PerformClick()
+        Assert.Equal({2.0, 3.0}, {CDbl(f.grdStrutt(0, 0).Value), CDbl(f.grdStrutt(0, 1).Value)})
+        f.cboCat.SelectedIndex = 8
+        m.ArchivioMaterialeFonoassorbentiToolStripMenuItem.PerformClick()
+        clic(Forms.frmAssUte.grdElem)
+        ConMessaggi(Sub() Forms.frmAssUte.btnElimina.PerformClick(), DialogResult.Yes)
+        Forms.frmAssUte.Close()
+        Forms.frmAssUte.Dispose()
+        m.T60ToolStripMenuItem.PerformClick()
+        Assert.Equal(1, f.grdElem.Rows.Count)
+        clic(f.grdElem)
+        Assert.False(f.pnlArea.Visible Or f.pnlNr.Visible)
+        f.Hide()
+    End Sub
+
 End Class
