@@ -137,10 +137,10 @@ Public Class FrmAssorb
                 r.Cells(0).Value = reader.Item("descr")
                 For i = 1 To 6
                     If cat = "UTE" Or cat = "azienda" Then
-                        ' Coefficient columns start one position earlier in the user table than in
-                        ' the main table. Cells 1 to 6 receive the 125 Hz to 4 kHz values in both
-                        ' cases.
-                        r.Cells(i).Value = reader.Item(i + 3)
+                        ' In the user table the coefficients start at Hz125, one place earlier
+                        ' where an older table got azienda appended. Cells 1 to 6 receive the
+                        ' 125 Hz to 4 kHz values in both cases.
+                        r.Cells(i).Value = reader.Item(reader.GetOrdinal("Hz125") + i - 1)
                     Else
                         r.Cells(i).Value = reader.Item(i + 4)
                     End If

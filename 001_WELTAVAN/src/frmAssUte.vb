@@ -79,9 +79,9 @@ Public Class frmAssUte
                     .HeaderCell.Value = DRAlpha.Item("nr").ToString
                     .Cells(0).Value = DRAlpha.Item("descr")
                     For cnt As Integer = 1 To 6
-                        ' Band values are read by position (ordinals 4 to 9), so the table's
-                        ' column order must stay tipo-independent and fixed.
-                        .Cells(cnt).Value = DRAlpha(cnt + 3)
+                        ' Band values are read by position from Hz125 on, which an azienda column
+                        ' appended to an older table moves one place earlier.
+                        .Cells(cnt).Value = DRAlpha(DRAlpha.GetOrdinal("Hz125") + cnt - 1)
                     Next
                 End With
             Loop
@@ -106,8 +106,8 @@ Public Class frmAssUte
             .Tipo = DRAlpha("tipo")
             .descr = DRAlpha.Item("descr").ToString
             For cnt As Integer = 0 To 5
-                ' Same ordinals as in CaricaMat: coeff(0) to coeff(5) come from columns 4 to 9.
-                .coeff(cnt) = DRAlpha(cnt + 4)
+                ' Same ordinals as in CaricaMat: coeff(0) to coeff(5) come from Hz125 on.
+                .coeff(cnt) = DRAlpha(DRAlpha.GetOrdinal("Hz125") + cnt)
             Next
         End With
 

@@ -1004,9 +1004,9 @@ Module modIO
             .Descr = dr("descr").ToString
 
             For i As Integer = 0 To 5
-                ' The ordinals follow CreaTabAlpha's layout. nr, tipo, azienda and descr occupy
-                ' 0–3, so i + 4 covers Hz125 to kHz4.
-                .alpha(i) = dr(i + 4)
+                ' Hz125 to kHz4 follow each other from Hz125 on, both in CreaTabAlpha's layout
+                ' and in an older table whose azienda was appended at the end.
+                .alpha(i) = dr(dr.GetOrdinal("Hz125") + i)
             Next
         End With
         dr.Close()

@@ -231,11 +231,20 @@ Public Class MdbTest
 
     ''' <summary>
     ''' Absorbers imported from another user's telsatixU.db and from an echo7ute.mdb are listed by
-    ''' Archivio materiale fonoassorbenti among the user's own, with their six coefficients.
+    ''' Archivio materiale fonoassorbenti among the user's own, with their six coefficients; so also
+    ''' in an older user table without azienda, which the first import appends at its end: in the
+    ''' list, in the absorber clicked, in Calcoli › T60's list of user materials and for ApriMatAss.
     ''' </summary>
-    <Fact>
-    Public Sub Importa_FonoassorbentiDiUtente_ElencatiNellArchivio()
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub Importa_FonoassorbentiDiUtente_ElencatiNellArchivio(tabellaVecchia As Boolean)
         NuovoUtente()
+        If tabellaVecchia Then
+            Using cmd As New SQLiteCommand("CREATE TABLE alpha (nr INT, tipo TINYINT, descr TEXT, Hz125 DOUBLE, Hz250 DOUBLE, Hz500 DOUBLE, kHz1 DOUBLE, kHz2 DOUBLE, kHz4 DOUBLE)", ZenvozoIO.connUte)
+                cmd.ExecuteNonQuery()
+            End Using
+        End If
         Dim frm As New FrmImporta
         frm.Show()
         ScegliFile(frm, CreaFile("zenvozoU.sql", "telsatixU.db", ""), 2)
@@ -251,8 +260,19 @@ Public Class MdbTest
         Assert.Equal({"Moquette su sottofondo", "Intonaco liscio"}, {righe(0).Cells(0).Value, righe(1).Cells(0).Value})
         Assert.Equal({0.08, 0.24, 0.57, 0.69, 0.71, 0.73}, alfa(0))
         Assert.Equal({0.01, 0.01, 0.02, 0.02, 0.02, 0.03}, alfa(1))
+        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.grdElem, {New DataGridViewCellEventArgs(0, 0)})
+        Assert.Equal(0.73, Val(ZenvozoUtil.VirgPunto(f.grdAlpha(0, 5).Value.ToString)))
         f.Close()
         f.Dispose()
+        Dim ass As New ClsElemAssorb
+        ApriMatAss(1, ass, ZenvozoIO.connUte)
+        Assert.Equal({0.08, 0.24, 0.57, 0.69, 0.71, 0.73}, ass.alpha)
+        WELTAVAN.My.MyProject.Forms.FrmAssorb = Nothing
+        Principale().T60ToolStripMenuItem.PerformClick()
+        WELTAVAN.My.MyProject.Forms.FrmAssorb.cboCat.SelectedIndex = 8
+        righe = WELTAVAN.My.MyProject.Forms.FrmAssorb.grdElem.Rows
+        Assert.Equal({0.08, 0.24, 0.57, 0.69, 0.71, 0.73}, alfa(0))
+        WELTAVAN.My.MyProject.Forms.FrmAssorb.Hide()
     End Sub
 
 End Class
