@@ -93,6 +93,12 @@ Partial Public Class FrmCalpestio
         Dim ris As DialogResult = MessageBox.Show( _
                           "Inserire le stratigrafie in relazione?", "Relazione",
                           MessageBoxButtons.YesNo)
+        ' 2 adds the layer build-ups to the report and 0 leaves them out.
+        If ris = DialogResult.Yes Then
+            FrmRTFrep.CreaDocCalp(calp, 2)
+        Else
+            FrmRTFrep.CreaDocCalp(calp, 0)
+        End If
 
         FrmRTFrep.ShowDialog()
 
