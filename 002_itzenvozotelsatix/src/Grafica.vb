@@ -184,7 +184,7 @@ Public NotInheritable Class Grafica
         Next
         r = Nothing
         ' Numbers are drawn on the same bitmap before the copy and save, so they appear in both.
-        If bNumeri = 1 Then ScriviGraf(g, par, bSx, bDx, bSopra, bSotto, L, H)
+        If bNumeri = 1 Then ScriviGraf(g, par, bSx, bDx, bSopra, bSotto, L, H, ori)
 
 
         g.Flush()
@@ -198,9 +198,9 @@ Public NotInheritable Class Grafica
     End Sub
     ''' <summary>
     ''' Writes each layer's 1-based position beside or below its rectangle, using the same
-    ''' proportional sizes as GrafTelsatix.
+    ''' orientation ori and proportional sizes as GrafTelsatix.
     ''' </summary>
-    Private Shared Sub ScriviGraf(ByRef g As Graphics, ByRef par As ClsParete, ByVal bSx As Single, ByVal bDx As Single, ByVal bSopra As Single, ByVal bSotto As Single, ByVal L As Single, ByVal H As Single)
+    Private Shared Sub ScriviGraf(ByRef g As Graphics, ByRef par As ClsParete, ByVal bSx As Single, ByVal bDx As Single, ByVal bSopra As Single, ByVal bSotto As Single, ByVal L As Single, ByVal H As Single, ByVal ori As Integer)
         Dim aX, aY As Single
         Dim W, H1 As Single
         Dim posI As Integer
@@ -213,7 +213,7 @@ Public NotInheritable Class Grafica
         End If
 
 
-        If par.Orient > 0 Then
+        If ori > 0 Then
             aX = bSx
             aY = bSopra
             H1 = H - bSopra - bSotto
@@ -224,13 +224,13 @@ Public NotInheritable Class Grafica
         End If
         For posI = 1 To r.Count
             matAtt = r(posI - 1)
-            If par.Orient > 0 Then
+            If ori > 0 Then
                 W = matAtt.Spess * (L - bSx - bDx) / par.Spess
             Else
                 H1 = matAtt.Spess * (H - bSopra - bSotto) / par.Spess
 
             End If
-            Select Case par.Orient
+            Select Case ori
                 Case 0, -2
                     ' Labels go in the right margin, roughly level with the middle of the layer.
                     ' Font size in points stands in for a pixel offset.

@@ -114,6 +114,26 @@ Public Class PercorsoTest
         Assert.Equal(Color.Empty, Grafica.ColTelsatix("iso"))
     End Sub
 
+    ''' <summary>
+    ''' The layer numbers follow the orientation drawn: a wall stored upright (Orient 0) and drawn
+    ''' across (orient 1) has them under its layers, none in the right margin, where its own
+    ''' orientation puts them.
+    ''' </summary>
+    <Fact>
+    Public Sub GrafTelsatix_NumeriNellOrientamentoDisegnato()
+        Dim par As New ClsParete With {.Orient = 0}
+        par.materiali.Add(New ClsMateriale With {.cat = "LEG", .Spess = 0.1})
+        par.materiali.Add(New ClsMateriale With {.cat = "ISO", .Spess = 0.1})
+        Dim margineScritto = Function(orient As Integer) As Boolean
+                                 Dim pic As New PictureBox With {.Width = 200, .Height = 200}
+                                 Grafica.GrafTelsatix(pic, par, 10, 20, 10, 20, 1, "", 0, 0, orient)
+                                 Dim bm As Bitmap = pic.Image
+                                 Return Enumerable.Range(182, 18).Any(Function(x) Enumerable.Range(0, 200).Any(Function(y) bm.GetPixel(x, y).GetBrightness < 0.5))
+                             End Function
+        Assert.True(margineScritto(100))
+        Assert.False(margineScritto(1))
+    End Sub
+
     <Fact>
     Public Sub AiutoEInformazioni_ManualiEFinestraAbout()
         NuovoUtente()
